@@ -1,0 +1,60 @@
+Partial Class FormMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox161 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label121 As System.Windows.Forms.Label
+    Friend WithEvents TextBox126 As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox160 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label119 As System.Windows.Forms.Label
+    Friend WithEvents TextBox125 As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox148 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label113 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox147 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label111 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox146 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label109 As System.Windows.Forms.Label
+    Friend WithEvents DataGridView1 As System.Windows.Forms.DataGridView
+    Friend WithEvents TextBox129 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox128 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox127 As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox11 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents TextBox66 As System.Windows.Forms.TextBox
+    Friend WithEvents DataGridView2 As System.Windows.Forms.DataGridView
+    Friend WithEvents Label32 As System.Windows.Forms.Label
+    Friend WithEvents TabControl3 As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage13 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage7 As System.Windows.Forms.TabPage
+    Friend WithEvents GroupBox76 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox157 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label112 As System.Windows.Forms.Label
+    Friend WithEvents TextBox71 As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox162 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label116 As System.Windows.Forms.Label
+    Friend WithEvents TextBox120 As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox163 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label118 As System.Windows.Forms.Label
+    Friend WithEvents TextBox130 As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox150 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents TextBox68 As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox151 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label108 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox152 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label110 As System.Windows.Forms.Label
+    Friend WithEvents ComboBox43 As System.Windows.Forms.ComboBox
+    Friend WithEvents ComboBox7 As System.Windows.Forms.ComboBox
+    Friend WithEvents GroupBox164 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label120 As System.Windows.Forms.Label
+    Friend WithEvents TextBox69 As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox23 As System.Windows.Forms.GroupBox
+    Friend WithEvents TextBox43 As System.Windows.Forms.TextBox
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox9 As System.Windows.Forms.GroupBox
+    Friend WithEvents TextBox33 As System.Windows.Forms.TextBox
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents DataGridView3 As System.Windows.Forms.DataGridView
+    Friend WithEvents GroupBox17 As System.Windows.Forms.GroupBox
+
+End Class

@@ -1,0 +1,56 @@
+Partial Class FormMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TextBox14 As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox34 As System.Windows.Forms.GroupBox
+    Friend WithEvents TextBox124 As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox53 As System.Windows.Forms.GroupBox
+    Friend WithEvents TextBox45 As System.Windows.Forms.TextBox
+    Friend WithEvents Label41 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox52 As System.Windows.Forms.GroupBox
+    Friend WithEvents TextBox46 As System.Windows.Forms.TextBox
+    Friend WithEvents Label39 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox31 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents TextBox12 As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox35 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox36 As System.Windows.Forms.GroupBox
+    Friend WithEvents TextBox15 As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox32 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents TextBox13 As System.Windows.Forms.TextBox
+    Friend WithEvents TabPage9 As System.Windows.Forms.TabPage
+    Friend WithEvents GroupBox134 As System.Windows.Forms.GroupBox
+    Friend WithEvents CheckBox1 As System.Windows.Forms.CheckBox
+    Friend WithEvents Label99 As System.Windows.Forms.Label
+    Friend WithEvents TextBox113 As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox129 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox130 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label96 As System.Windows.Forms.Label
+    Friend WithEvents TextBox110 As System.Windows.Forms.TextBox
+    Friend WithEvents PictureBox3 As System.Windows.Forms.PictureBox
+    Friend WithEvents GroupBox132 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label97 As System.Windows.Forms.Label
+    Friend WithEvents TextBox111 As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox133 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label98 As System.Windows.Forms.Label
+    Friend WithEvents TextBox112 As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox126 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox127 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label93 As System.Windows.Forms.Label
+    Friend WithEvents TextBox107 As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox131 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label95 As System.Windows.Forms.Label
+    Friend WithEvents TextBox109 As System.Windows.Forms.TextBox
+    Friend WithEvents PictureBox2 As System.Windows.Forms.PictureBox
+    Friend WithEvents GroupBox128 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label94 As System.Windows.Forms.Label
+    Friend WithEvents TextBox108 As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox125 As System.Windows.Forms.GroupBox
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents GroupBox124 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label92 As System.Windows.Forms.Label
+    Friend WithEvents TextBox106 As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox123 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label91 As System.Windows.Forms.Label
+End Class

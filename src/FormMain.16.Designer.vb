@@ -1,0 +1,55 @@
+Partial Class FormMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TextBox105 As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox122 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label90 As System.Windows.Forms.Label
+    Friend WithEvents TextBox104 As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox121 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label89 As System.Windows.Forms.Label
+    Friend WithEvents TextBox103 As System.Windows.Forms.TextBox
+    Friend WithEvents TabPage11 As System.Windows.Forms.TabPage
+    Friend WithEvents GroupBox169 As System.Windows.Forms.GroupBox
+    Friend WithEvents TextBox133 As System.Windows.Forms.TextBox
+    Friend WithEvents Label126 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox168 As System.Windows.Forms.GroupBox
+    Friend WithEvents TextBox132 As System.Windows.Forms.TextBox
+    Friend WithEvents Label125 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox167 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label124 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox166 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label123 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox158 As System.Windows.Forms.GroupBox
+    Friend WithEvents ComboBox41 As System.Windows.Forms.ComboBox
+    Friend WithEvents TextBox131 As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox154 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label88 As System.Windows.Forms.Label
+    Friend WithEvents ComboBox30 As System.Windows.Forms.ComboBox
+    Friend WithEvents GroupBox120 As System.Windows.Forms.GroupBox
+    Friend WithEvents TextBox70 As System.Windows.Forms.TextBox
+    Friend WithEvents Label87 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox119 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label86 As System.Windows.Forms.Label
+    Friend WithEvents TextBox123 As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox118 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents TextBox122 As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox117 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents TextBox102 As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox115 As System.Windows.Forms.GroupBox
+    Friend WithEvents ComboBox46 As System.Windows.Forms.ComboBox
+    Friend WithEvents TextBox114 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox100 As System.Windows.Forms.TextBox
+    Friend WithEvents ComboBox47 As System.Windows.Forms.ComboBox
+    Friend WithEvents GroupBox114 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label37 As System.Windows.Forms.Label
+    Friend WithEvents ComboBox42 As System.Windows.Forms.ComboBox
+    Friend WithEvents GroupBox136 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label43 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox165 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label100 As System.Windows.Forms.Label
+    Friend WithEvents Label81 As System.Windows.Forms.Label
+    Friend WithEvents Label85 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox174 As System.Windows.Forms.GroupBox
+End Class

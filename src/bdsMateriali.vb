@@ -1,0 +1,6 @@
+Partial Class bdsMateriali
+End Class
+
+Namespace bdsMaterialiTableAdapters
+	
+End Namespace

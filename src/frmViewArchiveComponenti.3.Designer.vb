@@ -1,0 +1,53 @@
+Partial Class frmViewArchiveComponenti
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents tsbModificaTrova As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator12 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents spcArchivioAndItem As System.Windows.Forms.SplitContainer
+    Friend WithEvents spContViewDatiMateriali As System.Windows.Forms.SplitContainer
+    Friend WithEvents spContViewDettagli As System.Windows.Forms.SplitContainer
+    Friend WithEvents tsModificaMateriali As System.Windows.Forms.ToolStrip
+    Friend WithEvents tsbNuovoStrato As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsbSpostaStratoInterno As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbSpostaStratoEsterno As System.Windows.Forms.ToolStripButton
+    Friend WithEvents spContCategorieItem As System.Windows.Forms.SplitContainer
+    Friend WithEvents spContItemDettagli As System.Windows.Forms.SplitContainer
+    Friend WithEvents panDettagliPontiTermici As System.Windows.Forms.Panel
+    Friend WithEvents lbArchivioPontiTermici As System.Windows.Forms.ListBox
+    Friend WithEvents panItemPontiTermici As System.Windows.Forms.Panel
+    Friend WithEvents lbCategorie As System.Windows.Forms.ListBox
+    Friend WithEvents BdsPontiTermici As BEES.bdsPontiTermici
+    Friend WithEvents TbPontiTermiciBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents TbPontiTermiciTableAdapter As BEES.bdsPontiTermiciTableAdapters.tbPontiTermiciTableAdapter
+    Friend WithEvents RES_PONTETextBox As System.Windows.Forms.TextBox
+    Friend WithEvents NOMETextBox As System.Windows.Forms.TextBox
+    Friend WithEvents lbNomePontiTermici As System.Windows.Forms.Label
+    Friend WithEvents panDettagliPareti As System.Windows.Forms.Panel
+    Friend WithEvents panDettagliPorteFinestre As System.Windows.Forms.Panel
+    Friend WithEvents panItemPareti As System.Windows.Forms.Panel
+    Friend WithEvents panItemPorteFinestre As System.Windows.Forms.Panel
+    Friend WithEvents lbArchivioPorteFinestre As System.Windows.Forms.ListBox
+    Friend WithEvents lbArchivioPareti As System.Windows.Forms.ListBox
+    Friend WithEvents lbNomePareti As System.Windows.Forms.Label
+    Friend WithEvents RESISTENZATextBox As System.Windows.Forms.TextBox
+    Friend WithEvents TRASMITTANZATextBox As System.Windows.Forms.TextBox
+    Friend WithEvents NUM_ELEMSTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents NOMETextBox1 As System.Windows.Forms.TextBox
+    Friend WithEvents spContPorteFinestreLabelDettagli As System.Windows.Forms.SplitContainer
+    Friend WithEvents lbNomePorteFinestre As System.Windows.Forms.Label
+    Friend WithEvents tcPorteFinestreDettagli As System.Windows.Forms.TabControl
+    Friend WithEvents tpPorteFinestreInfisso As System.Windows.Forms.TabPage
+    Friend WithEvents tpPorteFinestreVetro As System.Windows.Forms.TabPage
+    Friend WithEvents tpPorteFinestreGenerale As System.Windows.Forms.TabPage
+    Friend WithEvents BdsPareti As BEES.bdsPareti
+    Friend WithEvents TbParetiBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents TbParetiTableAdapter As BEES.bdsParetiTableAdapters.tbParetiTableAdapter
+    Friend WithEvents BdsPorteFinestre As BEES.bdsPorteFinestre
+    Friend WithEvents TbPorteFinestreBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents TbPorteFinestreTableAdapter As BEES.bdsPorteFinestreTableAdapters.tbPorteFinestreTableAdapter
+    Friend WithEvents NUM_ANTETextBox As System.Windows.Forms.TextBox
+    Friend WithEvents NOMETextBox2 As System.Windows.Forms.TextBox
+    Friend WithEvents TRASM_TELAIOTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents TIPO_LEGNOTextBox As System.Windows.Forms.TextBox
+End Class

@@ -1,0 +1,61 @@
+Partial Class frmViewArchiveComponenti
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents SPESSORETextBox As System.Windows.Forms.TextBox
+    Friend WithEvents NUM_ELEMSTextBox1 As System.Windows.Forms.TextBox
+    Friend WithEvents FATT_SOLARE_GTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents TRASM_VETROTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents NOMELabel4 As System.Windows.Forms.Label
+    Friend WithEvents NOMELabel5 As System.Windows.Forms.Label
+    Friend WithEvents NOMELabel6 As System.Windows.Forms.Label
+    Friend WithEvents RESISTENZALabel3 As System.Windows.Forms.Label
+    Friend WithEvents TRASMITTANZALabel3 As System.Windows.Forms.Label
+    Friend WithEvents NUM_ELEMSLabel3 As System.Windows.Forms.Label
+    Friend WithEvents RES_PONTELabel2 As System.Windows.Forms.Label
+    Friend WithEvents TRASM_PONTELabel2 As System.Windows.Forms.Label
+    Friend WithEvents TRASM_VETROLabel2 As System.Windows.Forms.Label
+    Friend WithEvents TRASM_TELAIOLabel2 As System.Windows.Forms.Label
+    Friend WithEvents NUM_ELEMSLabel5 As System.Windows.Forms.Label
+    Friend WithEvents ToolStripSeparator14 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tslCoerenza As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents tsbCoerenza As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbEliminaStrato As System.Windows.Forms.ToolStripButton
+    Friend WithEvents BdsMateriali As BEES.bdsMateriali
+    Friend WithEvents TcParetiMaterialiTableAdapter As BEES.bdsMaterialiTableAdapters.tcParetiMaterialiTableAdapter
+    Friend WithEvents TcPorteMaterialiTableAdapter As BEES.bdsMaterialiTableAdapters.tcPorteMaterialiTableAdapter
+    Friend WithEvents TcPorteMaterialiBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents TcParetiMaterialiBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents dgvPareti As System.Windows.Forms.DataGridView
+    Friend WithEvents dgvPorteFinestre As System.Windows.Forms.DataGridView
+    Friend WithEvents bArchivioTelai As System.Windows.Forms.Button
+    Friend WithEvents bArchivioFattoreG As System.Windows.Forms.Button
+    Friend WithEvents lUnMisDTrasmGiunto As System.Windows.Forms.Label
+    Friend WithEvents lUnMisDTrasmVetro As System.Windows.Forms.Label
+    Friend WithEvents lUnMisDTrasmTelaio As System.Windows.Forms.Label
+    Friend WithEvents bArchivioPonteTelaio As System.Windows.Forms.Button
+    Friend WithEvents TRASM_PONTETextBox As System.Windows.Forms.TextBox
+    Friend WithEvents lUnMisDResistenzaParete As System.Windows.Forms.Label
+    Friend WithEvents lUnMisDTrasmittanzaParete As System.Windows.Forms.Label
+    Friend WithEvents lUnMisDTrasmittanzaPonte As System.Windows.Forms.Label
+    Friend WithEvents lUnMisResistenzaPareti As System.Windows.Forms.Label
+    Friend WithEvents lUnMinTrasmittanzaPareti As System.Windows.Forms.Label
+    Friend WithEvents lUnMisTrasmittanzaGiunto As System.Windows.Forms.Label
+    Friend WithEvents lUnMisTrasmittanzaPonte As System.Windows.Forms.Label
+    Friend WithEvents lUnMisTrasmittanzaTelaio As System.Windows.Forms.Label
+    Friend WithEvents lUnMisTrasmittanzaVetro_N As System.Windows.Forms.Label
+    Friend WithEvents lUnMisFattoreG As System.Windows.Forms.Label
+    Friend WithEvents lUnMisVerificaLegge As System.Windows.Forms.Label
+    Friend WithEvents tbVerificaLegge As System.Windows.Forms.TextBox
+    Friend WithEvents lUnMisTrasmittanzaVetro_N1 As System.Windows.Forms.Label
+    Friend WithEvents TRASM_VETROTextBox1 As System.Windows.Forms.TextBox
+    Friend WithEvents lUnMisTrasmittanzaTelaio1 As System.Windows.Forms.Label
+    Friend WithEvents TRASM_TELAIOTextBox1 As System.Windows.Forms.TextBox
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents POSIZIONEDataGridViewTextBoxColumn1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents NOMEDataGridViewTextBoxColumn1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents CODICEUNIDataGridViewTextBoxColumn1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DESCRDataGridViewTextBoxColumn1 As System.Windows.Forms.DataGridViewTextBoxColumn
+
+End Class

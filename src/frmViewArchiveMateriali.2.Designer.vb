@@ -1,0 +1,57 @@
+Partial Class frmViewArchiveMateriali
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents RightToolStripPanel As System.Windows.Forms.ToolStripPanel
+    Friend WithEvents LeftToolStripPanel As System.Windows.Forms.ToolStripPanel
+    Friend WithEvents BottomToolStripPanel As System.Windows.Forms.ToolStripPanel
+    Friend WithEvents TopToolStripPanel As System.Windows.Forms.ToolStripPanel
+    Friend WithEvents StatusStrip1 As System.Windows.Forms.StatusStrip
+    Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
+    Friend WithEvents tsmiArchivio As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiArchivioNuovoTipo As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiArchivioNuovoOggetto As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiArchivioSalvaOggetto As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiArchivioSalvaTutto As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsmiArchivioEsporta As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsmiArchivioImpostaPagina As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiArchivioAnteprima As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiArchivioStampa As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsmiArchivioEsci As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiModifica As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiModificaAnnulla As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiModificaRipeti As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsmiModificaCopia As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiModificaTaglia As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiModificaIncolla As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiModificaElimina As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsmiModificaTrova As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiVisualizza As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiVisualizzaMinima As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiVisualizzaStandard As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator13 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsmiVisualizzaDettagli As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStrip1 As System.Windows.Forms.ToolStrip
+    Friend WithEvents tsbArchivioNuovoTipo As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbArchivioNuovoOggetto As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbArchivioSalvaOggetto As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbArchivioSalvaTutto As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator7 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsbArchivioEsporta As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator8 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsbArchivioImpostaPagina As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbArchivioAnteprima As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbArchivioStampa As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator9 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsbModificaAnnulla As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbModificaRipeti As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator10 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsbModificaCopia As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbModificaTaglia As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbModificaIncolla As System.Windows.Forms.ToolStripButton
+End Class
