@@ -64,6 +64,35 @@ Module ComboDuale
             Return (Max + 10)
         End Function
 
+        ''' <summary>
+        ''' Draws the row's CLCampi columns side by side at the widths vettLung, the selected row in
+        ''' m_SelectedFont.
+        ''' </summary>
+        Public Sub cmbTableOwnerDraw_DrawItem(ByVal sender As Object, ByVal e As DrawItemEventArgs)
+            Dim Riga As DataRowView
+            Dim Fnt As Font
+            Dim X As Single
+            Dim a As Integer
+
+            If e.Index < 0 Then Exit Sub
+            e.DrawBackground()
+            Riga = CType(cmbTableOwnerDraw.Items(e.Index), DataRowView)
+            If (e.State And DrawItemState.Selected) = DrawItemState.Selected Then
+                Fnt = m_SelectedFont
+            Else
+                Fnt = InternalFont
+            End If
+            X = e.Bounds.X
+            Using Pennello As New SolidBrush(e.ForeColor)
+                For a = 0 To CLCampi.Length - 1
+                    RectCampi(a) = New RectangleF(X, e.Bounds.Y, vettLung(a), e.Bounds.Height)
+                    e.Graphics.DrawString(Riga.Item(CLCampi(a)).ToString(), Fnt, Pennello, RectCampi(a))
+                    X = X + vettLung(a)
+                Next
+            End Using
+            e.DrawFocusRectangle()
+        End Sub
+
     End Class
 
 End Module

@@ -1,15 +1,15 @@
 Imports System.IO
 Imports System.Data
-Imports System.Data.OleDb
+Imports System.Data.Odbc
 Imports Microsoft.Office.Interop
 Imports System.Data.SqlClient
 
 Module DataBaseComuni
 
-    Public Const STRINGCONNECT_COMUNI As String = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source="
-    Private Cn As OleDbConnection
-    Private dr As OleDbDataReader
-    Private cmd As OleDbCommand
+    Public Const STRINGCONNECT_COMUNI As String = "Driver=SQLite3;NoCreat=1;Database="
+    Private Cn As OdbcConnection
+    Private dr As OdbcDataReader
+    Private cmd As OdbcCommand
     Private pathComuni As String = ""
     Private sql As String
 
@@ -19,7 +19,7 @@ Module DataBaseComuni
         ' StartupPath may or may not end in a backslash; either way the result is the Archivi
         ' folder directly beneath it.
         If Not pathComuni.EndsWith("\") Then
-            pathComuni = pathComuni & "\Archivi"
+            pathComuni = IO.Path.Combine(pathComuni, "Archivi")
         Else
             pathComuni = pathComuni & "Archivi"
         End If
@@ -29,7 +29,7 @@ Module DataBaseComuni
         End If
         ' Only the folder is created here, not the database file. The other functions build their
         ' connection from pathComuni, so this must run first.
-        pathComuni = pathComuni & "\BeesComGen.mdb"
+        pathComuni = IO.Path.Combine(pathComuni, "BeesComGen.mdb")
 
 
     End Sub
@@ -50,11 +50,11 @@ Module DataBaseComuni
         LoadDT.Columns.Add("Riga1", Type.GetType("System.String"))
 
 
-        Cn = New OleDbConnection(STRINGCONNECT_COMUNI & pathComuni)
+        Cn = New OdbcConnection(STRINGCONNECT_COMUNI & pathComuni)
         Cn.Open()
 
         sql = "SELECT Mkey, Riga1 FROM tCategorie"
-        cmd = New OleDbCommand(sql, Cn)
+        cmd = New OdbcCommand(sql, Cn)
 
         Try
             dr = cmd.ExecuteReader()
@@ -80,12 +80,12 @@ Module DataBaseComuni
     Public Function Dammi_Elenco_provincie(ByRef Vettore() As String) As Integer
 
         Dim Lettura As Integer
-        Cn = New OleDbConnection(STRINGCONNECT_COMUNI & pathComuni)
+        Cn = New OdbcConnection(STRINGCONNECT_COMUNI & pathComuni)
 
         Cn.Open()
 
         sql = "SELECT MKey FROM tLrif"
-        cmd = New OleDbCommand(sql, Cn)
+        cmd = New OdbcCommand(sql, Cn)
 
 
         Try

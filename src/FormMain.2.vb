@@ -4,7 +4,7 @@ Partial Public Class FormMain
     Inherits System.Windows.Forms.Form
 
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' The start-up cursor stays on until the last line of this method. Every load step below
         ' runs while it is shown.

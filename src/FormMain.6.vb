@@ -44,7 +44,7 @@ Partial Public Class FormMain
         CalcoloDIVI_Temporaneo()
     End Sub
 
-    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
+    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click, Button7.Click
         ' Only the zone panel is read into ZonaTemporanea and written back; the rest of the form
         ' is not touched.
         Get_Data_from_Panel1(Me, ZonaTemporanea)

@@ -1,14 +1,14 @@
 Imports System
 Imports System.IO
-Imports System.Data.OleDb
+Imports System.Data.Odbc
 ''' <summary>
 ''' Modal town picker over Archivi\BeesComGen.mdb. Typing filters towns by name prefix, and Enter or
 ''' a row click copies the town's data into ProgettoTemporaneo and STR_DatiE.
 ''' </summary>
 Public Class Frm_Comuni
-    Dim Cn As OleDbConnection
-    Dim dr As OleDbDataReader
-    Dim cmd As OleDbCommand
+    Dim Cn As OdbcConnection
+    Dim dr As OdbcDataReader
+    Dim cmd As OdbcCommand
     Dim sql As String
     ''' <summary>
     ''' Rebuilt on every search; columns 0-3 are always idComune, Comune, Cap, Provincia, and the
@@ -34,7 +34,7 @@ Public Class Frm_Comuni
         pathComuni = Application.StartupPath
         ' The backslash check avoids a doubled separator when StartupPath already ends with one.
         If Not pathComuni.EndsWith("\") Then
-            pathComuni = pathComuni & "\Archivi"
+            pathComuni = IO.Path.Combine(pathComuni, "Archivi")
         Else
             pathComuni = pathComuni & "Archivi"
         End If
@@ -43,9 +43,9 @@ Public Class Frm_Comuni
             System.IO.Directory.CreateDirectory(pathComuni)
         End If
 
-        pathComuni = pathComuni & "\BeesComGen.mdb"
+        pathComuni = IO.Path.Combine(pathComuni, "BeesComGen.mdb")
         '-------------------------Apro Database indirizzi
-        Cn = New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & pathComuni)
+        Cn = New OdbcConnection(STRINGCONNECT_COMUNI & pathComuni)
         Cn.Open()
 
         InizializzaGriglia()
@@ -72,7 +72,7 @@ Public Class Frm_Comuni
                     & "FROM comuni " _
                     & "WHERE (Descr LIKE ?)"
 
-            cmd = New OleDbCommand(sql, Cn)
+            cmd = New OdbcCommand(sql, Cn)
             ' Prefix match: "ROM" becomes "ROM%", which matches every Descr starting with ROM.
             cmd.Parameters.AddWithValue("?", CompXPwhere & "%")
             Try
@@ -181,7 +181,7 @@ Public Class Frm_Comuni
                     & "FROM comuni " _
                     & "WHERE (Descr LIKE ?)"
 
-            cmd = New OleDbCommand(sql, Cn)
+            cmd = New OdbcCommand(sql, Cn)
             cmd.Parameters.AddWithValue("?", CompXPwhere & "%")
             Try
                 dr = cmd.ExecuteReader()
@@ -262,7 +262,7 @@ NoC:
                     & "FROM comuni " _
                     & "WHERE (idComune LIKE ?)"
 
-        cmd = New OleDbCommand(sql, Cn)
+        cmd = New OdbcCommand(sql, Cn)
         ' Indice has no wildcard, so LIKE matches only that exact id.
         cmd.Parameters.AddWithValue("?", Indice)
 
@@ -297,7 +297,7 @@ NoC:
         'ricerca della provincia
         sql = "SELECT id FROM tLrif " _
         & "WHERE (Prov LIKE ?)"
-        cmd = New OleDbCommand(sql, Cn)
+        cmd = New OdbcCommand(sql, Cn)
         cmd.Parameters.AddWithValue("?", provincia)
         Try
             dr = cmd.ExecuteReader()

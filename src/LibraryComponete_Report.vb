@@ -333,6 +333,33 @@ Module LibraryComponete_Report
         Case_Record_Componente_Igro.Rows.Add(Rx)
     End Sub
 
+    ''' <summary>
+    ''' Hygrometric table as on screen: for an opaque component, Gc and Ma of the 12 months from
+    ''' Indice_mese at the condensing interface IndiceStratoNF (slot interface * 12 + month), then
+    ''' the verdicts; otherwise the single row MsR(31).
+    ''' </summary>
+    Private Sub GET_Opaco_Igrometria(ByVal myC As EComponente)
+        Dim Igro As Componente_Igrometria = myC.Igrometria
+        Dim idx As Integer
+
+        If myC.IComponente.tipo <> COMPONENTE_TIPO_DLL.PARETE Or Igro.g_strato Is Nothing Then
+            add_rigaIgro(MsR(31))
+            Exit Sub
+        End If
+
+        add_rigaIgro(Mes(1033), Mes(1034) & " " & Mes(1010), Mes(1035) & " " & Mes(1010))
+        For Each m As Integer In DammiVettore_mesi(Igro.Indice_mese)
+            idx = Igro.IndiceStratoNF * 12 + m
+            add_rigaIgro(Mes(340 + m), String.Format(Mes(412), Igro.g_strato(idx)), String.Format(Mes(412), Igro.gtot_strato(idx)))
+        Next
+
+        add_rigaIgro(Mes(1025 + Igro.flagcondensa))
+        add_rigaIgro(Mes(1045 + Igro.flagcondensa_SUP))
+        add_rigaIgro(Mes(1029 + Igro.flagverifica))
+        ' With condensation: Mes(1027) if it evaporates (verified), Mes(1028) if it stays.
+        If Igro.flagcondensa = 1 Then add_rigaIgro(Mes(1027 + Igro.flagverifica))
+    End Sub
+
     Public Sub Dammi_Risultati_Igro_per_Report_Comp(ByRef DT_C() As DataTable, ByVal cc As EComponente)
         ' New tables are needed for the same reason as in Dammi_risultati_per_Report_Comp: init
         ' would otherwise clear tables a caller still holds.

@@ -8,6 +8,9 @@ Module LibraryDefine
         PARETE = 0
         FINESTRA = 10
         PONTETERMICO = 20
+        OPACO = PARETE
+        TRASPARENTE = FINESTRA
+        PONTE = PONTETERMICO
     End Enum
     Public Enum COMPONENTE_TIPO_FORM
         PARETE = 0
@@ -24,6 +27,13 @@ Module LibraryDefine
         INTERNO_ESTERNO = 0
         INTERNO_TERRENO = 1
         INTERNO_INTERNO = 2
+    End Enum
+    ''' <summary>
+    ''' Values of EComponente.Localizzazione, a copy of its partition's localizz. INTERNO is the
+    ''' component between the inside and the outside air, the one the Glaser check applies to.
+    ''' </summary>
+    Public Enum COMPONENTE_LOCALIZZAZIONE
+        INTERNO = DIVISORIO_INTERNO_VERSO.INTERNO_ESTERNO
     End Enum
     Public Enum TIPO_DIVI_AB
         NONTIPO = 0

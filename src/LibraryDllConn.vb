@@ -379,6 +379,8 @@ Partial Module LibraryDllConn
         End If
         ParamG = MD_GlobalVar.ProgettoTemporaneo.IProgetto
         OggC = OggCE.IComponente
+        OggC.n_el = 0
+        If Not OggCE.VettoreElementi Is Nothing Then OggC.n_el = OggCE.VettoreElementi.Count
         Igro = OggCE.Igrometria
 
         ' No type override here, unlike the window calculations; the component's own tipo is sent.
@@ -401,6 +403,76 @@ Partial Module LibraryDllConn
         Return (IndZ)
     End Function
 
+    ''' <summary>
+    ''' Recomputes one stored partition addressed by Cod and, on success, writes it back into the
+    ''' global tree. It shows the result only when ConVisualizzazione is set.
+    ''' </summary>
+    Public Function CalcoloDIVI_Progetto(ByVal Cod As LibraryStrutture.StrAlb_Gestore, Optional ByVal ConVisualizzazione As Boolean = False) As Integer
+        Dim OggZE As LibraryStrutture.EZona
+        Dim OggDE As LibraryStrutture.EDivisorio
+        Dim IndZ As Integer
+
+        If MD_GlobalVar.VettoreZone.Count < 1 Then Return (0)
+        OggZE = MD_GlobalVar.VettoreZone.Item(Cod.Indice_ZONA_Albero)
+        If OggZE.VettoreDivisori Is Nothing Then Return (0)
+        OggDE = OggZE.VettoreDivisori.Item(Cod.Indice_DIVISORIO_Albero)
+        IndZ = Calcolo_Divisorio(OggDE, Cod.Indice_ZONA_Albero)
+        If IndZ = 0 Then
+            OggZE.VettoreDivisori.Item(Cod.Indice_DIVISORIO_Albero) = OggDE
+            If ConVisualizzazione Then Set_Output_Dati_Divisorio(FormMain, OggDE)
+        End If
+        Return (IndZ)
+    End Function
+
+    ''' <summary>
+    ''' Runs partition OggDE of zone IndZonaA through the library, its components passed as one
+    ''' contiguous array counted in n_comp. On success the partition, each component (for its
+    ''' PerditaDivisorio shares) and ParamG are written back.
+    ''' </summary>
+    Private Function Calcolo_Divisorio(ByRef OggDE As LibraryStrutture.EDivisorio, ByVal IndZonaA As Integer) As Integer
+        Dim VettZ(1) As LibraryStrutture.Zona
+        Dim VettC(0) As LibraryStrutture.Componente
+        Dim OggCE As LibraryStrutture.EComponente
+        Dim OggZE As LibraryStrutture.EZona
+        Dim OggD As LibraryStrutture.Divisorio
+        Dim ParamG As LibraryStrutture.Parametri_Generali
+        Dim IndC As Integer
+        Dim Esito As Integer
+
+        OggZE = MD_GlobalVar.VettoreZone.Item(IndZonaA)
+        VettZ(0) = OggZE.IZona
+        If OggDE.IDivisorio.localizz = 2 Then
+            OggZE = MD_GlobalVar.VettoreZone.Item(OggDE.CoordinateDivisorioB.Indice_ZONA_Albero)
+        Else
+            OggZE = MD_GlobalVar.ZOnaEsterna
+        End If
+        VettZ(1) = OggZE.IZona
+        OggD = OggDE.IDivisorio
+        OggD.n_comp = 0
+        If Not OggDE.VettoreComponenti Is Nothing Then
+            OggD.n_comp = OggDE.VettoreComponenti.Count
+            For IndC = 0 To OggDE.VettoreComponenti.Count - 1
+                OggCE = OggDE.VettoreComponenti.Item(IndC)
+                ReDim Preserve VettC(IndC)
+                VettC(IndC) = OggCE.IComponente
+            Next
+        End If
+        ParamG = MD_GlobalVar.ProgettoTemporaneo.IProgetto
+        Esito = Trasm_DIVI(ParamG, VettZ(0), OggD, VettC(0))
+        If Esito = 0 Then
+            OggDE.IDivisorio = OggD
+            If Not OggDE.VettoreComponenti Is Nothing Then
+                For IndC = 0 To OggDE.VettoreComponenti.Count - 1
+                    OggCE = OggDE.VettoreComponenti.Item(IndC)
+                    OggCE.IComponente = VettC(IndC)
+                    OggDE.VettoreComponenti.Item(IndC) = OggCE
+                Next
+            End If
+            MD_GlobalVar.ProgettoTemporaneo.IProgetto = ParamG
+        End If
+        Return (Esito)
+    End Function
+
 
     ''' <summary>
     ''' Computes ventilation and then energy demand for one stored zone. Its partitions are copied
@@ -421,7 +493,9 @@ Partial Module LibraryDllConn
 
         OggZE = MD_GlobalVar.VettoreZone.Item(Cod.Indice_ZONA_Albero)
         VettZC(0) = OggZE.IZona
+        VettZC(0).n_div = 0
         If Not OggZE.VettoreDivisori Is Nothing Then
+            VettZC(0).n_div = OggZE.VettoreDivisori.Count
             For IndZ = 0 To OggZE.VettoreDivisori.Count - 1
                 OggDE = OggZE.VettoreDivisori.Item(IndZ)
                 ReDim Preserve VettDi(IndZ)
@@ -436,6 +510,7 @@ Partial Module LibraryDllConn
         IndZ = Trasm_ZONA(ParamG, VettZC(0), VettDi(0))
         If IndZ = 0 Then
             OggZE.IZona = VettZC(0)
+            Riporta_Divisori(OggZE.VettoreDivisori, VettDi, VettZC(0).n_div)
             MD_GlobalVar.VettoreZone.Item(Cod.Indice_ZONA_Albero) = OggZE
             MD_GlobalVar.ProgettoTemporaneo.IProgetto = ParamG
             If ConVisualizzazione Then Set_Output_Dati_Zona(FormMain, OggZE)
@@ -443,6 +518,21 @@ Partial Module LibraryDllConn
         End If
         Return (IndZ)
     End Function
+
+    ''' <summary>
+    ''' Writes the first n_div partitions computed with their zone (their PerditaZona shares) back
+    ''' into the zone's list.
+    ''' </summary>
+    Private Sub Riporta_Divisori(ByVal VettoreDivisori As ArrayList, ByVal VettDi() As LibraryStrutture.Divisorio, ByVal n_div As Integer)
+        Dim OggDE As LibraryStrutture.EDivisorio
+        Dim IndD As Integer
+
+        For IndD = 0 To n_div - 1
+            OggDE = VettoreDivisori.Item(IndD)
+            OggDE.IDivisorio = VettDi(IndD)
+            VettoreDivisori.Item(IndD) = OggDE
+        Next
+    End Sub
 
     ''' <summary>
     ''' Collects every zone into one array and passes its first slot to the building demand call.
@@ -650,6 +740,8 @@ Partial Module LibraryDllConn
             Next
         End If
         OggC = MD_GlobalVar.ComponenteTemporaneo.IComponente
+        OggC.n_el = 0
+        If Not MD_GlobalVar.ComponenteTemporaneo.VettoreElementi Is Nothing Then OggC.n_el = MD_GlobalVar.ComponenteTemporaneo.VettoreElementi.Count
         ParamG = MD_GlobalVar.ProgettoTemporaneo.IProgetto
         Igro = MD_GlobalVar.ComponenteTemporaneo.Igrometria
         IndZ = Trasm_Comp(ParamG, VettZ(0), OggD, OggC, VettE(0), Igro)
@@ -662,6 +754,25 @@ Partial Module LibraryDllConn
             GSave.Componente_Modificato()
         End If
         CalcoloCOMP_Temporaneo = IndZ
+    End Function
+
+    ''' <summary>
+    ''' Same as CalcoloDIVI_Progetto but on DivisorioTemporaneo read from panel 2. On success it
+    ''' updates the panel output and marks the partition modified.
+    ''' </summary>
+    Public Function CalcoloDIVI_Temporaneo() As Integer
+        Dim IndZ As Integer
+
+        IndZ = Set_Up_Calcolo_ZonaE()
+
+        Get_data_from_Panel2(FormMain, MD_GlobalVar.DivisorioTemporaneo)
+        If MD_GlobalVar.VettoreZone.Count < 1 Then Return (0)
+        IndZ = Calcolo_Divisorio(MD_GlobalVar.DivisorioTemporaneo, MD_GlobalVar.DivisorioTemporaneo.CoordinateDivisorioA.Indice_ZONA_Albero)
+        If IndZ = 0 Then
+            Set_Output_Dati_Divisorio(FormMain, MD_GlobalVar.DivisorioTemporaneo)
+            GSave.Divisorio_Modificato()
+        End If
+        Return (IndZ)
     End Function
 
 
@@ -687,8 +798,10 @@ Partial Module LibraryDllConn
 
         ' Ogg is taken after ventilation so the demand step sees the zone as updated by it.
         Ogg = MD_GlobalVar.ZonaTemporanea.IZona
+        Ogg.n_div = 0
 
         If Not MD_GlobalVar.ZonaTemporanea.VettoreDivisori Is Nothing Then
+            Ogg.n_div = MD_GlobalVar.ZonaTemporanea.VettoreDivisori.Count
             For IndD = 0 To MD_GlobalVar.ZonaTemporanea.VettoreDivisori.Count - 1
                 OggDE = MD_GlobalVar.ZonaTemporanea.VettoreDivisori.Item(IndD)
                 ReDim Preserve VettDi(IndD)
@@ -699,6 +812,7 @@ Partial Module LibraryDllConn
         IndD = Trasm_ZONA(ParamG, Ogg, VettDi(0))
         If IndD = 0 Then
             MD_GlobalVar.ZonaTemporanea.IZona = Ogg
+            Riporta_Divisori(MD_GlobalVar.ZonaTemporanea.VettoreDivisori, VettDi, Ogg.n_div)
             Set_Data_To_Panel1(FormMain, MD_GlobalVar.ZonaTemporanea)
             MD_GlobalVar.ProgettoTemporaneo.IProgetto = ParamG
             GSave.Zona_Modificata()

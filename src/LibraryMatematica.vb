@@ -200,7 +200,7 @@ Module LibraryMatematica
     ''' Writes degrees to Angolo and only reads X, Y and Z. Prior 1 uses the rise Y-X over Z, Prior
     ''' 2 and 3 use X over Z, and any other Prior gives 0. Example: a rise of 1 over 1 gives 45.
     ''' </summary>
-    Sub CalcoloAngolo(ByRef X As String, ByRef Y As String, ByRef Z As String, ByRef Angolo As String, ByVal Prior As Byte)
+    Sub CalcoloAngolo(ByRef X As String, Optional ByRef Y As String = "0", Optional ByRef Z As String = "0", Optional ByRef Angolo As String = "", Optional ByVal Prior As Byte = 0)
         Dim kk As Double = 0
         Dim AX, AY, AZ As Double
         Try

@@ -16,6 +16,13 @@ Module LibraryMessaggi
     Public MesErr(NUMEROMESSAGGI_ERRORE) As String : Private Const NUMEROMESSAGGI_ERRORE As Integer = 100 '<------------------------ INSERIRE +1
 
     ''' <summary>
+    ''' Indexes of Mes holding format strings: Test is "{0:N2}".
+    ''' </summary>
+    Public Enum TipoTxt
+        Test = 412
+    End Enum
+
+    ''' <summary>
     ''' Each label is padded to 20 characters so the version numbers start in the same column in a
     ''' fixed-width font. For example, "SetUp" is 5 characters plus 15 spaces. Keep that width when
     ''' renaming a label.

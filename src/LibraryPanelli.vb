@@ -73,6 +73,12 @@ Module LibraryPanelli
 
 #Region "Var"
     ''' <summary>
+    ''' Tab to show when a panel is loaded, as passed to Set_Data_To_Panel3.
+    ''' </summary>
+    Public Enum ENUM_NomePannelli
+        COMPONENTE = 0
+    End Enum
+    ''' <summary>
     ''' Changed by the AllEx = 1 branches, which set it to W_BASE_2 and then write back the literal
     ''' 75 rather than the prior value. Every other formula here assumes it holds 75 between calls.
     ''' </summary>

@@ -160,7 +160,7 @@ Public Structure Componente_Igrometria
     ''' must hold that many elements. It does not allocate the array; New does.
     ''' </summary>
     <MarshalAs(UnmanagedType.ByValArray, SizeConst:=DIM_STRATI_MESI)> Private T_strato As Double()                    ' Valori di Temperatura degli strati        (Numero degli strati * 12 mesi)
-    <MarshalAs(UnmanagedType.ByValArray, SizeConst:=DIM_STRATI_MESI)> Private Pvap_strato As Double()                 ' Valori di Pressione di Vapore degli strati   (Numero degli strati * 12 mesi)
+    <MarshalAs(UnmanagedType.ByValArray, SizeConst:=DIM_STRATI_MESI)> Public Pvap_strato As Double()                 ' Valori di Pressione di Vapore degli strati   (Numero degli strati * 12 mesi)
     <MarshalAs(UnmanagedType.ByValArray, SizeConst:=DIM_STRATI_MESI)> Private Psat_strato As Double()                 ' Valori di Pressione di Vapore saturo ai diversi strati
     <MarshalAs(UnmanagedType.ByValArray, SizeConst:=DIM_STRATI_MESI)> Dim g_strato() As Double                    ' Valori di condensa giornaliera per ciascuno strato      (Numero degli strati * 12 mesi)
     <MarshalAs(UnmanagedType.ByValArray, SizeConst:=DIM_STRATI_MESI)> Dim gtot_strato() As Double                 ' valori di condensa accumulata nei vani componente      (Numero degli strati * 12 mesi)
@@ -654,6 +654,10 @@ Public Structure Str_SalvaProgetto
     Public CloneDatiEdificio As STR_Dati_Edificio
     Public CloneProgetto As Eprogetto
     Public CloneVettoreZone As ArrayList
+
+    Public Sub New(ByVal a As Byte)
+        Me.CloneVettoreZone = New ArrayList
+    End Sub
 End Structure
 
 #Region "Tipi definiti per il EXE"
@@ -737,6 +741,10 @@ Public Structure Eprogetto
     ''' </summary>
     Public IProgetto As Parametri_Generali
 
+    Public Sub New(ByVal a As Byte)
+        Me.IProgetto = New Parametri_Generali(1)
+    End Sub
+
 End Structure
 
 ''' <summary>
@@ -758,6 +766,14 @@ Public Structure EZona
     Public StatoCalcolo As STATO_CALCOLI
 
     Public VettoreDivisori As ArrayList
+
+    ''' <summary>
+    ''' T1 and T2 are the winter and summer interior design temperatures.
+    ''' </summary>
+    Public Sub New(ByVal T1 As Double, ByVal T2 As Double)
+        Me.IZona = New Zona(T1, T2)
+        Me.VettoreDivisori = New ArrayList
+    End Sub
 
 End Structure
 
@@ -783,6 +799,14 @@ End Structure
     ''' </summary>
     Public VettoreComponenti As ArrayList
 
+    ''' <summary>
+    ''' Side B starts outside (-5), as for an outside or ground boundary.
+    ''' </summary>
+    Public Sub New(ByVal a As Byte)
+        Me.CoordinateDivisorioB.Indice_ZONA_Albero = -5
+        Me.TipoDivisorio = TIPO_DIVI_AB.NATIVO
+        Me.VettoreComponenti = New ArrayList
+    End Sub
 
 End Structure
 
@@ -837,6 +861,11 @@ Public Structure EComponente
 
     Public ConnessoAdArchivio As Integer ' Punta all'indice all'interno dell'archivio
 
+    Public Sub New(ByVal a As Byte)
+        Me.IComponente = New Componente(1)
+        Me.Igrometria = New Componente_Igrometria(1)
+        Me.VettoreElementi = New ArrayList
+    End Sub
 
 End Structure
 

@@ -97,6 +97,41 @@ Module LibrayRisultatiLibraryRisultatiIgro
         Return True
     End Function
 
+    ''' <summary>
+    ''' Indice 0 shows the interior and exterior vapour pressures, Indice k the condensate Gc and
+    ''' Ma at the interface between layers k and k+1. Values sit at interface * 12 + month, where
+    ''' interface 0 is the inner surface and interface n (n layers) the outer one. Rows start at
+    ''' the month Indice_mese.
+    ''' </summary>
+    Function Set_Dati_GrigliaRisultati_Igro(ByRef gri As DataGridView, ByVal Indice As Integer, ByVal MyComp As EComponente) As Boolean
+        Dim r As DataRow
+        Dim Mesi() As Integer
+        Dim Est As Integer
+        Dim Xj As Integer
+
+        ' Unbound first, so the grid takes the new headers of the rebuilt table.
+        gri.DataSource = Nothing
+        Call Compila_Grilgia_Risultati_Igro(gri, Indice = 0)
+        Try
+            Mesi = DammiVettore_mesi(MyComp.Igrometria.Indice_mese)
+            Est = MyComp.VettoreElementi.Count * 12
+            For Xj = 0 To 11
+                r = DataTableDispayRisultatiIgro.Rows(Xj)
+                r(0) = Mes(340 + Mesi(Xj))
+                If Indice = 0 Then
+                    r(1) = MyComp.Igrometria.Pvap_strato(Mesi(Xj))
+                    r(2) = MyComp.Igrometria.Pvap_strato(Est + Mesi(Xj))
+                Else
+                    r(1) = MyComp.Igrometria.g_strato(Indice * 12 + Mesi(Xj))
+                    r(2) = MyComp.Igrometria.gtot_strato(Indice * 12 + Mesi(Xj))
+                End If
+            Next
+            Return True
+        Catch ex As Exception
+            Return False
+        End Try
+    End Function
+
     ' stagioni
     Function DammiVettore_mesi(ByVal MStart As Integer) As Integer()
         ' Returns the twelve 0-based month indexes in order, starting from MStart and wrapping

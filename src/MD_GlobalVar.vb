@@ -5,6 +5,8 @@ Option Explicit On
 Module MD_GlobalVar
     'Variabile che contiene l'albero degli oggetti
     Public GTree As LibraryAlbero.GestoreAlbero
+    'Gestore del salvataggio dell'elemento aperto nei pannelli
+    Public GSave As New LibraryGestioneSalvataggio.GestoreSalvataggio
     Public STR_DatiD As LibraryStrutture.STR_Dati_Ditta
     Public STR_DatiO As LibraryStrutture.STR_Dati_Operatore
     Public STR_DatiE As LibraryStrutture.STR_Dati_Edificio
@@ -14,7 +16,7 @@ Module MD_GlobalVar
     ''' Untyped list: items come back as Object, and with Option Strict Off the cast to a zone type
     ''' can be implicit.
     ''' </summary>
-    Public VettoreZone As ArrayList
+    Public VettoreZone As New ArrayList
     'IL VETTORE PER LE ZONE
 
     'DEFINIZIONE VARIABILI PRINCIPALI (INIZIALE)

@@ -856,4 +856,74 @@ Module Report_Ufficiale
     End Sub
 
 
+    ''' <summary>
+    ''' Word twins of the Report_Ufficiale_Text helpers: Titolo1 in capitals, then indents of 2, 4, 6
+    ''' and 8 characters (6 pt each), titles in bold, each paragraph followed by an empty one.
+    ''' </summary>
+    Public Sub Inserisci_Titolo1(ByVal doc As Document, ByVal Testo As String)
+        Inserisci_Testo_Word(doc, Testo, 1, 1, 0)
+    End Sub
+
+    Public Sub Inserisci_Titolo2(ByVal doc As Document, ByVal Testo As String)
+        Inserisci_Testo_Word(doc, Testo, 1, 0, 12)
+    End Sub
+
+    Public Sub Inserisci_Titolo3(ByVal doc As Document, ByVal Testo As String)
+        Inserisci_Testo_Word(doc, Testo, 1, 0, 24)
+    End Sub
+
+    Public Sub Inserisci_Riga1(ByVal doc As Document, ByVal Testo As String)
+        Inserisci_Testo_Word(doc, Testo, 0, 0, 36)
+    End Sub
+
+    Public Sub Inserisci_Riga2(ByVal doc As Document, ByVal Testo As String)
+        Inserisci_Testo_Word(doc, Testo, 0, 0, 48)
+    End Sub
+
+    ' Section heading of the detailed report, written with Titolo1 as Report_Dettaglio_Text does.
+    Public Sub Inserisci_Paragrafo(ByVal doc As Document, ByVal Testo As String)
+        Inserisci_Titolo1(doc, Testo)
+    End Sub
+
+    Public Sub Inserisci_Interruzione_pagina(ByVal doc As Document)
+        doc.Content.Paragraphs.Add().Range.InsertBreak(WdBreakType.wdPageBreak)
+    End Sub
+
+    ''' <summary>
+    ''' Word twin of Inserisci_Tabella_Testo: a null or empty table is skipped, title included; the
+    ''' title is a Titolo1, then one row per DataRow with every column, no header row, and an empty
+    ''' paragraph after it.
+    ''' </summary>
+    Public Sub Inserisci_Tabella(ByVal doc As Document, ByVal Dati As DataTable, ByVal Titolo As String)
+        Dim tabella As Table
+
+        If Dati Is Nothing Then Exit Sub
+        If Dati.Rows.Count < 1 Then Exit Sub
+
+        Inserisci_Titolo1(doc, Titolo)
+        tabella = doc.Tables.Add(doc.Content.Paragraphs.Add().Range, Dati.Rows.Count, Dati.Columns.Count)
+        For r As Integer = 0 To Dati.Rows.Count - 1
+            For c As Integer = 0 To Dati.Columns.Count - 1
+                tabella.Cell(r + 1, c + 1).Range.Text = Dati.Rows(r)(c).ToString
+            Next
+        Next
+        doc.Content.Paragraphs.Add()
+    End Sub
+
+    ' Every attribute is set, because a new paragraph takes on the previous paragraph's format.
+    Private Sub Inserisci_Testo_Word(ByVal doc As Document, ByVal Testo As String, ByVal Grassetto As Integer, _
+                                     ByVal Maiuscolo As Integer, ByVal Rientro As Single)
+        Dim paragrafo As Paragraph = doc.Content.Paragraphs.Add()
+        paragrafo.Range.Text = Testo
+        paragrafo.Range.Font.Bold = Grassetto
+        paragrafo.Range.Font.Italic = 0
+        paragrafo.Range.Font.AllCaps = Maiuscolo
+        paragrafo.Range.Font.Name = "Times New Roman"
+        paragrafo.Range.Font.Size = 11
+        paragrafo.Format.Alignment = WdParagraphAlignment.wdAlignParagraphLeft
+        paragrafo.Format.LeftIndent = Rientro
+        paragrafo.Format.SpaceAfter = 0
+        paragrafo.Range.InsertParagraphAfter()
+    End Sub
+
 End Module

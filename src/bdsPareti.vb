@@ -1,0 +1,9 @@
+Namespace bdsParetiTableAdapters
+    Public Class tbParetiTableAdapter
+        Inherits LibraryTableAdapter
+
+        Public Sub New()
+            MyBase.New("tbPareti")
+        End Sub
+    End Class
+End Namespace

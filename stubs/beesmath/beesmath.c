@@ -1,0 +1,733 @@
+/* STAND-IN for Beesmath.dll, the native calculation library BEES declares in LibraryDllConn.vb,
+ * which is not available here. It is NOT that library: it computes the results BEES reads back
+ * with plain textbook formulas (UNI EN ISO 6946, 10077-1, 13788 Glaser, 0.34 n V ventilation,
+ * f-chart) from the data it is handed, and holds no legal or climatic tables (only the
+ * degree-day bounds of the climatic zones and their heating days).
+ * Built with gcc -shared -fPIC as libBeesmath.so beside BEES.exe; BEES.exe.config maps
+ * Beesmath.dll and its decorated entry names (_energia_solare@4 ...) to the plain names below.
+ * The structs match the VB Structures of LibraryStrutture.vb as Mono marshals them. Units: energy
+ * Q in MJ over the calculation period, power P in W, losses negative, efficiencies in %; suffix
+ * I = winter, E = summer. */
+#include <math.h>
+#include <stdint.h>
+#include <string.h>
+
+/* Componente */
+typedef struct Componente {
+    int32_t tipo;  /* LibraryStrutture.vb:61 */
+    double sup_totale;  /* LibraryStrutture.vb:64 */
+    int32_t n_el;  /* LibraryStrutture.vb:68 */
+    double ResistenzaSuperficialeA;  /* LibraryStrutture.vb:71 */
+    double ResistenzaSuperficialeB;  /* LibraryStrutture.vb:72 */
+    double Resistenza_Struttura;  /* LibraryStrutture.vb:74 */
+    double Correz_Resistenza;  /* LibraryStrutture.vb:75 */
+    double Angolo_Ombra_Esterni;  /* LibraryStrutture.vb:78 */
+    double Angolo_Ombra_Agg_Oriz;  /* LibraryStrutture.vb:80 */
+    double Angolo_Ombra_Agg_Verti;  /* LibraryStrutture.vb:81 */
+    int32_t Sceta_Ombra;  /* LibraryStrutture.vb:82 */
+    double Fraz_ombra;  /* LibraryStrutture.vb:83 */
+    double sup_telaio;  /* LibraryStrutture.vb:86 */
+    double sup_trasparente;  /* LibraryStrutture.vb:88 */
+    double perimetro_ponte;  /* LibraryStrutture.vb:90 */
+    double Trasmittanza_Telaio;  /* LibraryStrutture.vb:91 */
+    double Trasmittanza_Vetro;  /* LibraryStrutture.vb:92 */
+    double Trasmittanza_Ponte;  /* LibraryStrutture.vb:93 */
+    double Fattore_Solare_G;  /* LibraryStrutture.vb:95 */
+    double Res_Addizionale_Imposte;  /* LibraryStrutture.vb:97 */
+    double Frazione_Tempo_Imposte;  /* LibraryStrutture.vb:98 */
+    double Fattore_Tenda;  /* LibraryStrutture.vb:99 */
+    double Frazione_Tempo_Tenda;  /* LibraryStrutture.vb:100 */
+    int32_t Id_Colore;  /* LibraryStrutture.vb:103 */
+    double Trasm_ponte;  /* LibraryStrutture.vb:107 */
+    double Capacita_Termica;  /* LibraryStrutture.vb:109 */   /* Private in VB */
+    double trasmittanza;  /* LibraryStrutture.vb:110 */
+    double resistenza;  /* LibraryStrutture.vb:111 */
+    double coeff_H;  /* LibraryStrutture.vb:112 */   /* Private in VB */
+    double Q_trasmessoI;  /* LibraryStrutture.vb:113 */
+    double Q_trasmessoE;  /* LibraryStrutture.vb:114 */
+    double P_trasmessoI;  /* LibraryStrutture.vb:115 */
+    double P_trasmessoE;  /* LibraryStrutture.vb:116 */
+    double Q_SolareI;  /* LibraryStrutture.vb:118 */
+    double Q_SolareE;  /* LibraryStrutture.vb:119 */
+    double P_SolareI;  /* LibraryStrutture.vb:120 */
+    double P_SolareE;  /* LibraryStrutture.vb:121 */
+    double Limite_Trasm;  /* LibraryStrutture.vb:122 */
+    double Limite_Trasm_Trasparente;  /* LibraryStrutture.vb:123 */
+    int32_t Verifica_TRASM;  /* LibraryStrutture.vb:124 */
+    int32_t Verifica_Vetro;  /* LibraryStrutture.vb:125 */
+    double PerditaDivisorioI;  /* LibraryStrutture.vb:127 */
+    double PerditaDivisorioE;  /* LibraryStrutture.vb:128 */
+    double PerditaZonaI;  /* LibraryStrutture.vb:129 */
+    double PerditaZonaE;  /* LibraryStrutture.vb:130 */
+    double PerditaEdificioI;  /* LibraryStrutture.vb:131 */
+    double PerditaEdificioE;  /* LibraryStrutture.vb:132 */
+} Componente;
+
+/* Componente_Igrometria */
+typedef struct Componente_Igrometria {
+    double T_strato[132];  /* LibraryStrutture.vb:162 */   /* Private in VB */
+    double Pvap_strato[132];  /* LibraryStrutture.vb:163 */   /* Private in VB */
+    double Psat_strato[132];  /* LibraryStrutture.vb:164 */   /* Private in VB */
+    double g_strato[132];  /* LibraryStrutture.vb:165 */
+    double gtot_strato[132];  /* LibraryStrutture.vb:166 */
+    int32_t flagcondensa;  /* LibraryStrutture.vb:167 */
+    int32_t flagverifica;  /* LibraryStrutture.vb:168 */
+    int32_t Indice_mese;  /* LibraryStrutture.vb:173 */
+    int32_t flagcondensa_SUP;  /* LibraryStrutture.vb:175 */
+    int32_t IndiceStratoNF;  /* LibraryStrutture.vb:176 */
+} Componente_Igrometria;
+
+/* Divisorio */
+typedef struct Divisorio {
+    int32_t tipo;  /* LibraryStrutture.vb:202 */
+    int32_t localizz;  /* LibraryStrutture.vb:203 */
+    double sup_totale;  /* LibraryStrutture.vb:209 */
+    int32_t n_comp;  /* LibraryStrutture.vb:210 */
+    int32_t Id_orientazione;  /* LibraryStrutture.vb:213 */
+    double Spess_Med_Pareti_Perim;  /* LibraryStrutture.vb:214 */
+    double Capacita_Termica;  /* LibraryStrutture.vb:218 */   /* Private in VB */
+    double trasmittanza;  /* LibraryStrutture.vb:222 */
+    double resistenza;  /* LibraryStrutture.vb:223 */
+    double coeff_H;  /* LibraryStrutture.vb:224 */   /* Private in VB */
+    double Q_trasmessoI;  /* LibraryStrutture.vb:225 */
+    double Q_trasmessoE;  /* LibraryStrutture.vb:226 */
+    double P_trasmessoI;  /* LibraryStrutture.vb:227 */
+    double P_trasmessoE;  /* LibraryStrutture.vb:228 */
+    double Q_ApportiSolari_OpacoI;  /* LibraryStrutture.vb:229 */
+    double Q_ApportiSolari_OpacoE;  /* LibraryStrutture.vb:230 */
+    double P_ApportiSolari_OpacoI;  /* LibraryStrutture.vb:231 */
+    double P_ApportiSolari_OpacoE;  /* LibraryStrutture.vb:232 */
+    double Q_ApportiSolari_FinestraI;  /* LibraryStrutture.vb:233 */
+    double Q_ApportiSolari_FinestraE;  /* LibraryStrutture.vb:234 */
+    double P_ApportiSolari_FinestraI;  /* LibraryStrutture.vb:235 */
+    double P_ApportiSolari_FinestraE;  /* LibraryStrutture.vb:236 */
+    double PerditaZonaI;  /* LibraryStrutture.vb:239 */
+    double PerditaZonaE;  /* LibraryStrutture.vb:240 */
+    double PerditaEdificioI;  /* LibraryStrutture.vb:241 */
+    double PerditaEdificioE;  /* LibraryStrutture.vb:242 */
+} Divisorio;
+
+/* Zona */
+typedef struct Zona {
+    int32_t tipo;  /* LibraryStrutture.vb:259 */
+    int32_t Tipoclima_LocalePredefinito;  /* LibraryStrutture.vb:260 */
+    int32_t n_div;  /* LibraryStrutture.vb:261 */
+    double temp_progettoI;  /* LibraryStrutture.vb:263 */
+    double temp_progettoE;  /* LibraryStrutture.vb:264 */
+    double sup_calpestabile;  /* LibraryStrutture.vb:266 */
+    double AltezzaMedia;  /* LibraryStrutture.vb:267 */
+    double Volume;  /* LibraryStrutture.vb:268 */
+    double Sup_Tot_Esterna;  /* LibraryStrutture.vb:270 */   /* Private in VB */
+    double Capacita_Termica;  /* LibraryStrutture.vb:274 */
+    double RicAriaN;  /* LibraryStrutture.vb:275 */
+    double RicAriaF;  /* LibraryStrutture.vb:276 */
+    double Temperatura_Rec_Q;  /* LibraryStrutture.vb:277 */
+    double DurataGionaliera;  /* LibraryStrutture.vb:278 */
+    double Q_Occupanti;  /* LibraryStrutture.vb:279 */
+    double Q_Apparati;  /* LibraryStrutture.vb:280 */
+    double Q_Illuminazione;  /* LibraryStrutture.vb:281 */
+    double Q_Condutture;  /* LibraryStrutture.vb:282 */
+    double Lunghezza_Condutture;  /* LibraryStrutture.vb:283 */
+    double Q_SistemiInterni;  /* LibraryStrutture.vb:284 */
+    int32_t Check_dettagli_App_Int;  /* LibraryStrutture.vb:285 */
+    double Q_tot_Interno;  /* LibraryStrutture.vb:289 */
+    double Q_trasmessoI;  /* LibraryStrutture.vb:291 */
+    double Q_trasmessoE;  /* LibraryStrutture.vb:292 */
+    double P_trasmessoI;  /* LibraryStrutture.vb:293 */
+    double P_trasmessoE;  /* LibraryStrutture.vb:294 */
+    double Q_PerditeVentilazioneI;  /* LibraryStrutture.vb:296 */
+    double Q_PerditeVentilazioneE;  /* LibraryStrutture.vb:297 */
+    double P_PerditeVentilazioneI;  /* LibraryStrutture.vb:298 */
+    double P_PerditeVentilazioneE;  /* LibraryStrutture.vb:299 */
+    double Q_ApportiSolari_OpacoI;  /* LibraryStrutture.vb:301 */
+    double Q_ApportiSolari_OpacoE;  /* LibraryStrutture.vb:302 */
+    double P_ApportiSolari_OpacoI;  /* LibraryStrutture.vb:303 */
+    double P_ApportiSolari_OpacoE;  /* LibraryStrutture.vb:304 */
+    double Q_ApportiSolari_FinestraI;  /* LibraryStrutture.vb:305 */
+    double Q_ApportiSolari_FinestraE;  /* LibraryStrutture.vb:306 */
+    double P_ApportiSolari_FinestraI;  /* LibraryStrutture.vb:307 */
+    double P_ApportiSolari_FinestraE;  /* LibraryStrutture.vb:308 */
+    double Q_ApportiInterniI;  /* LibraryStrutture.vb:310 */
+    double Q_ApportiInterniE;  /* LibraryStrutture.vb:311 */
+    double P_ApportiInterniI;  /* LibraryStrutture.vb:312 */
+    double P_ApportiInterniE;  /* LibraryStrutture.vb:313 */
+    double FabbisognoI;  /* LibraryStrutture.vb:316 */
+    double FabbisognoE;  /* LibraryStrutture.vb:317 */
+} Zona;
+
+/* Parametri_Generali */
+typedef struct Parametri_Generali {
+    int32_t IdProvincia;  /* LibraryStrutture.vb:337 */
+    int32_t IdComune;  /* LibraryStrutture.vb:338 */
+    int32_t IdClasse;  /* LibraryStrutture.vb:339 */
+    int32_t IdDataLimiti;  /* LibraryStrutture.vb:340 */
+    int32_t Nabitative;  /* LibraryStrutture.vb:342 */
+    int32_t zona_clima;  /* LibraryStrutture.vb:343 */
+    int32_t IdZonaGeo;  /* LibraryStrutture.vb:344 */
+    double gradi_giorno;  /* LibraryStrutture.vb:345 */
+    double altezza_slm;  /* LibraryStrutture.vb:346 */
+    int32_t lat_gradi;  /* LibraryStrutture.vb:347 */
+    int32_t lat_primi;  /* LibraryStrutture.vb:348 */
+    int32_t lon_gradi;  /* LibraryStrutture.vb:349 */
+    int32_t lon_primi;  /* LibraryStrutture.vb:350 */
+    int32_t IdZonaVento;  /* LibraryStrutture.vb:351 */
+    double vel_vento;  /* LibraryStrutture.vb:352 */
+    int32_t dir_vento;  /* LibraryStrutture.vb:353 */
+    int32_t Id_vento_Schermo;  /* LibraryStrutture.vb:354 */
+    int32_t IdCatTerreno;  /* LibraryStrutture.vb:356 */
+    double cond_terreno;  /* LibraryStrutture.vb:357 */
+    double temp_terreno;  /* LibraryStrutture.vb:358 */
+    double T_conv_inv;  /* LibraryStrutture.vb:359 */
+    double T_Max_Inv;  /* LibraryStrutture.vb:360 */
+    double T_Max_Est;  /* LibraryStrutture.vb:361 */
+    double T_Med_Inv;  /* LibraryStrutture.vb:362 */   /* Private in VB */
+    double T_Med_Est;  /* LibraryStrutture.vb:363 */   /* Private in VB */
+    double T_media_mese[12];  /* LibraryStrutture.vb:367 */
+    double T_Int_Def_Inv;  /* LibraryStrutture.vb:370 */
+    double T_Int_Def_Est;  /* LibraryStrutture.vb:371 */
+    int32_t Durata_riscaldamento;  /* LibraryStrutture.vb:373 */
+    double Umid_Interna;  /* LibraryStrutture.vb:374 */
+    double Umid_Esterna;  /* LibraryStrutture.vb:375 */
+    double correz_esposizione[8];  /* LibraryStrutture.vb:380 */
+    int32_t Usa_Correzione_ESP;  /* LibraryStrutture.vb:382 */
+    double Irr_Hdh[12];  /* LibraryStrutture.vb:383 */
+    double Irr_Hbh[12];  /* LibraryStrutture.vb:384 */
+    double Irr_Hv_N[12];  /* LibraryStrutture.vb:385 */
+    double Irr_Hv_NoNe[12];  /* LibraryStrutture.vb:386 */
+    double Irr_Hv_OE[12];  /* LibraryStrutture.vb:387 */
+    double Irr_Hv_SoSe[12];  /* LibraryStrutture.vb:388 */
+    double Irr_Hv_S[12];  /* LibraryStrutture.vb:389 */
+    int32_t IdProv1;  /* LibraryStrutture.vb:393 */
+    int32_t IdProv2;  /* LibraryStrutture.vb:394 */
+    int32_t idTipoGeneratore;  /* LibraryStrutture.vb:395 */
+    int32_t idCombustibile;  /* LibraryStrutture.vb:396 */
+    int32_t idUbicazioneGeneratore;  /* LibraryStrutture.vb:397 */
+    int32_t IdTermoVettore;  /* LibraryStrutture.vb:398 */
+    double T_Nomi_TermV;  /* LibraryStrutture.vb:399 */
+    double T_Eserc_TermV;  /* LibraryStrutture.vb:400 */
+    double P_Generatore;  /* LibraryStrutture.vb:401 */
+    double Ren30Gen;  /* LibraryStrutture.vb:402 */
+    double Ren100Gen;  /* LibraryStrutture.vb:403 */
+    double Pot_Emissione_Terminali;  /* LibraryStrutture.vb:406 */
+    double PotPompeImpanto;  /* LibraryStrutture.vb:407 */
+    double PotMotoriBrucia;  /* LibraryStrutture.vb:408 */
+    double Temp_Locale_Caldaia;  /* LibraryStrutture.vb:409 */
+    double Rendimento_Generatore;  /* LibraryStrutture.vb:410 */
+    double Rendimento_Regolazione;  /* LibraryStrutture.vb:411 */
+    double Rendimento_Distribuzione;  /* LibraryStrutture.vb:412 */
+    double Rendimento_Emissione;  /* LibraryStrutture.vb:413 */
+    double Indice_COP;  /* LibraryStrutture.vb:414 */
+    double Potenza_Utile_Efficace_Read;  /* LibraryStrutture.vb:416 */
+    double Potenza_Utile_Efficace_Write;  /* LibraryStrutture.vb:417 */
+    double tempo_accensione;  /* LibraryStrutture.vb:419 */
+    int32_t idSistemaReg;  /* LibraryStrutture.vb:421 */
+    int32_t idTipologiaReg;  /* LibraryStrutture.vb:422 */
+    int32_t idTerminaleErog;  /* LibraryStrutture.vb:423 */
+    int32_t idDistribuzione;  /* LibraryStrutture.vb:424 */
+    int32_t idTipoTerminali;  /* LibraryStrutture.vb:426 */
+    double Vol_H20Sani;  /* LibraryStrutture.vb:428 */
+    double T_IN_H2OSani;  /* LibraryStrutture.vb:429 */
+    double T_Out_H2OSani;  /* LibraryStrutture.vb:430 */
+    int32_t IdTipoCalc;  /* LibraryStrutture.vb:432 */
+    double Tempo[2];  /* LibraryStrutture.vb:436 */   /* Private in VB */
+    int32_t n_zone;  /* LibraryStrutture.vb:438 */
+    int32_t n_divisori;  /* LibraryStrutture.vb:439 */   /* Private in VB */
+    int32_t EdificioNuovo;  /* LibraryStrutture.vb:443 */
+    int32_t IdTipologiaEdilizia;  /* LibraryStrutture.vb:444 */
+    double max_trasm_parete;  /* LibraryStrutture.vb:445 */   /* Private in VB */
+    double max_trasm_finestra;  /* LibraryStrutture.vb:446 */   /* Private in VB */
+    double max_trasm_vetro;  /* LibraryStrutture.vb:447 */   /* Private in VB */
+    double Superficie_Ext_Edificio;  /* LibraryStrutture.vb:449 */
+    double Volume_Int_Edificio;  /* LibraryStrutture.vb:450 */
+    double Rapporto_S_V;  /* LibraryStrutture.vb:451 */
+    double SuperficieUtile;  /* LibraryStrutture.vb:453 */
+    int32_t Flag_Calcolo_Automatico;  /* LibraryStrutture.vb:454 */
+    double Rend_Tot_Generatore[2];  /* LibraryStrutture.vb:458 */
+    double Rend_Tot_Sistema[2];  /* LibraryStrutture.vb:463 */
+    double Q_Giorno_H20Sani[2];  /* LibraryStrutture.vb:464 */
+    double Q_trasmesso_edificio[2];  /* LibraryStrutture.vb:468 */
+    double Q_ventilazione[2];  /* LibraryStrutture.vb:469 */
+    double Q_Solare_Opaco[2];  /* LibraryStrutture.vb:470 */
+    double Q_Solare_Finestra[2];  /* LibraryStrutture.vb:471 */
+    double Q_Interno[2];  /* LibraryStrutture.vb:472 */
+    double Q_acqua_san[2];  /* LibraryStrutture.vb:473 */
+    double Fabbisogno_termico[2];  /* LibraryStrutture.vb:474 */
+    double Fabbisogno_Totale_Termico[2];  /* LibraryStrutture.vb:477 */
+    double Fabbisogno_Totale_Elettrico[2];  /* LibraryStrutture.vb:478 */
+    double Energia_Primaria[2];  /* LibraryStrutture.vb:479 */
+    int32_t Flag_Verifica;  /* LibraryStrutture.vb:482 */
+    double FEP_KwhM2Anno[2];  /* LibraryStrutture.vb:483 */
+    double Limite_Legge_KWhM2Anno[2];  /* LibraryStrutture.vb:484 */
+    double FattoreConversioneTermico;  /* LibraryStrutture.vb:487 */
+    double FattoreConversioneElettrico;  /* LibraryStrutture.vb:488 */
+    double Sup_collettore;  /* LibraryStrutture.vb:489 */
+    double Inclin_collettore;  /* LibraryStrutture.vb:490 */
+    double Azimuth_collettore;  /* LibraryStrutture.vb:491 */
+    double Coeff_rimozione;  /* LibraryStrutture.vb:492 */
+    double Coeff_dispersione;  /* LibraryStrutture.vb:493 */
+    double Tau_alfa;  /* LibraryStrutture.vb:494 */
+    double Albedo;  /* LibraryStrutture.vb:495 */
+    double Portata_fluido;  /* LibraryStrutture.vb:496 */
+    double Volume_accumulo;  /* LibraryStrutture.vb:497 */
+    double declinazione[12];  /* LibraryStrutture.vb:498 */   /* Private in VB */
+    double Q_mensile_acqua[13];  /* LibraryStrutture.vb:503 */
+    double fraz_solare_acqua[13];  /* LibraryStrutture.vb:504 */
+    double energia_pannello_solare[13];  /* LibraryStrutture.vb:505 */
+} Parametri_Generali;
+
+/* Elemento */
+typedef struct Elemento {
+    int32_t tipo;  /* LibraryStrutture.vb:871 */
+    double lambda;  /* LibraryStrutture.vb:872 */
+    double spessore;  /* LibraryStrutture.vb:873 */
+    double densita;  /* LibraryStrutture.vb:874 */
+    double Cal_specifico;  /* LibraryStrutture.vb:875 */
+    double Fatt_Permab_Vap;  /* LibraryStrutture.vb:876 */
+    double conduttanza;  /* LibraryStrutture.vb:877 */
+    double resistenza;  /* LibraryStrutture.vb:878 */
+} Elemento;
+
+
+typedef Parametri_Generali PG;
+
+static const int giorni_mese[12] = {31, 28, 31, 30, 31, 30, 31, 31, 30, 31, 30, 31};
+
+/* Days of month m inside the winter (s = 0) or summer (s = 1) period: the one month IdTipoCalc
+ * when it is 0..11; otherwise Durata_riscaldamento days centred on 15 January, and June-August. */
+static double giorni_periodo(const PG *pg, int m, int s)
+{
+    double inizio = 0, a, b, g = 0;
+    int k;
+
+    if (pg->IdTipoCalc >= 0 && pg->IdTipoCalc < 12)
+        return m == pg->IdTipoCalc ? giorni_mese[m] : 0;
+    if (s == 1)
+        return m >= 5 && m <= 7 ? giorni_mese[m] : 0;
+    for (k = 0; k < m; k++)
+        inizio += giorni_mese[k];
+    a = 15 - pg->Durata_riscaldamento / 2.0;
+    b = a + pg->Durata_riscaldamento;
+    for (k = -365; k <= 365; k += 365)
+        g += fmax(0, fmin(inizio + giorni_mese[m], b + k) - fmax(inizio, a + k));
+    return g;
+}
+
+static double quota(double parte, double tutto)
+{
+    return tutto != 0 ? 100 * parte / tutto : 0;
+}
+
+/* Heat over the period (MJ) and at design conditions (W) through H (W/K) from zone z[0] to
+ * outside (localizz 0), the ground (1) or zone z[1] (2). Losses are negative. */
+static void scambio(const PG *pg, const Zona *z, int localizz, double H,
+                    double *QI, double *QE, double *PI, double *PE)
+{
+    double tmI = pg->T_Med_Inv, tmE = pg->T_Med_Est, tpI = pg->T_Max_Inv, tpE = pg->T_Max_Est;
+
+    if (localizz == 1)
+        tmI = tmE = tpI = tpE = pg->temp_terreno;
+    if (localizz == 2) {
+        tmI = tpI = z[1].temp_progettoI;
+        tmE = tpE = z[1].temp_progettoE;
+    }
+    *QI = -H * (z[0].temp_progettoI - tmI) * pg->Tempo[0] / 1e6;
+    *QE = -H * (z[0].temp_progettoE - tmE) * pg->Tempo[1] / 1e6;
+    *PI = -H * (z[0].temp_progettoI - tpI);
+    *PE = -H * (z[0].temp_progettoE - tpE);
+}
+
+/* Solar irradiation (MJ/m2) over period s on an outside partition: vertical ones by orientation
+ * 0..7 (N, NE, E, SE, S, SW, W, NW), roofs on the horizontal, floors none. */
+static double irradiazione(const PG *pg, const Divisorio *d, int s)
+{
+    const double *v[8] = {pg->Irr_Hv_N, pg->Irr_Hv_NoNe, pg->Irr_Hv_OE, pg->Irr_Hv_SoSe,
+                          pg->Irr_Hv_S, pg->Irr_Hv_SoSe, pg->Irr_Hv_OE, pg->Irr_Hv_NoNe};
+    double I = 0;
+    int m;
+
+    if (d->localizz != 0 || d->tipo == 1)
+        return 0;
+    for (m = 0; m < 12; m++)
+        I += giorni_periodo(pg, m, s) *
+             (d->tipo == 0 ? v[d->Id_orientazione & 7][m] : pg->Irr_Hbh[m] + pg->Irr_Hdh[m]);
+    return I;
+}
+
+/* Layer resistance (m2K/W): s/lambda with the thickness in cm, else the one it carries. */
+static double resistenza_strato(const Elemento *e)
+{
+    if (e->lambda > 0 && e->spessore > 0)
+        return e->spessore / 100 / e->lambda;
+    if (e->resistenza > 0)
+        return e->resistenza;
+    return e->conduttanza > 0 ? 1 / e->conduttanza : 0;
+}
+
+static double psat(double t)
+{
+    return t >= 0 ? 610.5 * exp(17.269 * t / (237.3 + t)) : 610.5 * exp(21.875 * t / (265.5 + t));
+}
+
+/* Vapour pressure p and condensation rate g (kg/m2s, < 0 evaporation) at interfaces 0..n: the
+ * taut line from (0, p[0]) to (Z[n], p[n]) kept under the saturation pressures ps, through every
+ * wet interface (Ma > 0) at saturation. */
+static void profilo(int n, const double *Z, const double *ps, const double *Ma, double *p, double *g)
+{
+    int h[11], nh = 0, i, k, a;
+
+    for (i = 1; i < n; i++)
+        p[i] = ps[i];
+    for (i = 0; i <= n; i++) {
+        g[i] = 0;
+        /* lower convex hull, restarted at every wet interface */
+        while (nh >= 2 && Ma[h[nh - 1]] <= 0 &&
+               (Z[h[nh - 1]] - Z[h[nh - 2]]) * (p[i] - p[h[nh - 2]]) -
+               (p[h[nh - 1]] - p[h[nh - 2]]) * (Z[i] - Z[h[nh - 2]]) <= 0)
+            nh--;
+        h[nh++] = i;
+    }
+    for (k = 1; k < nh; k++) {
+        a = h[k - 1];
+        for (i = a + 1; i < h[k]; i++)
+            p[i] = p[a] + (p[h[k]] - p[a]) * (Z[i] - Z[a]) / (Z[h[k]] - Z[a]);
+    }
+    for (k = 1; k < nh - 1; k++)
+        g[h[k]] = (Z[h[k]] > Z[h[k - 1]] ? (p[h[k - 1]] - p[h[k]]) / (Z[h[k]] - Z[h[k - 1]]) : 0) -
+                  (Z[h[k + 1]] > Z[h[k]] ? (p[h[k]] - p[h[k + 1]]) / (Z[h[k + 1]] - Z[h[k]]) : 0);
+}
+
+/* Monthly Glaser check (UNI EN ISO 13788) of an opaque wall of n layers, inner first. Interface i
+ * (0 inner surface, n outer surface) of month m sits at index i*12 + m. Starts from the first
+ * month that condenses after one that does not; Ma is the condensate built up (g/m2). */
+static void glaser(const PG *pg, const Zona *z, const Componente *c, const Elemento *e,
+                   Componente_Igrometria *ig)
+{
+    int n = c->n_el, i, j, k, m, primo = 0, bagnato[12];
+    double r[11], Z[11], ps[11], p[11], g[11], Ma[11] = {0}, max = 0, te, ti, Rt;
+
+    memset(ig, 0, sizeof *ig);
+    r[0] = c->ResistenzaSuperficialeA;
+    Z[0] = 0;
+    for (j = 0; j < n; j++) {
+        r[j + 1] = r[j] + resistenza_strato(&e[j]);
+        Z[j + 1] = Z[j] + (e[j].Fatt_Permab_Vap > 0 ? e[j].spessore / 100 / (e[j].Fatt_Permab_Vap * 1e-12) : 1e15);
+    }
+    Rt = r[n] + c->ResistenzaSuperficialeB;
+    for (k = 0; k < 24; k++) {
+        m = k < 12 ? k : (primo + k) % 12;
+        /* inside never colder, nor drier in vapour pressure, than outside */
+        te = pg->T_media_mese[m];
+        ti = fmax(z[0].temp_progettoI, te);
+        for (i = 0; i <= n; i++) {
+            ig->T_strato[i * 12 + m] = ti - (ti - te) * r[i] / Rt;
+            ig->Psat_strato[i * 12 + m] = ps[i] = psat(ig->T_strato[i * 12 + m]);
+        }
+        p[n] = pg->Umid_Esterna / 100 * psat(te);
+        p[0] = fmax(pg->Umid_Interna / 100 * psat(ti), p[n]);
+        if (k < 12) {           /* first pass, dry wall: which months condense */
+            profilo(n, Z, ps, Ma, p, g);
+            for (bagnato[m] = 0, i = 1; i < n; i++)
+                if (g[i] > 0) bagnato[m] = 1;
+            if (p[0] > ps[0]) ig->flagcondensa_SUP = 1;
+            if (k == 11)
+                for (j = 0; j < 12; j++)
+                    if (bagnato[j] && !bagnato[(j + 11) % 12]) { primo = j; break; }
+            continue;
+        }
+        profilo(n, Z, ps, Ma, p, g);
+        for (i = 0; i <= n; i++) {
+            g[i] *= giorni_mese[m] * 86400.0 * 1000;
+            Ma[i] = fmax(0, Ma[i] + g[i]);
+            if (g[i] > 0) ig->flagcondensa = 1;
+            if (Ma[i] > max) { max = Ma[i]; ig->IndiceStratoNF = i; }
+            ig->Pvap_strato[i * 12 + m] = p[i];
+            ig->g_strato[i * 12 + m] = g[i];
+            ig->gtot_strato[i * 12 + m] = Ma[i];
+        }
+    }
+    for (i = 0; i <= n; i++)
+        if (Ma[i] > 0 || max > 500) ig->flagverifica = 1;
+    ig->Indice_mese = primo + 1;
+}
+
+int setup_calcolo(int id, PG *pg, Zona *est)
+{
+    int m, s;
+    double giorni, tm;
+
+    pg->IdTipoCalc = id;
+    for (s = 0; s < 2; s++) {
+        giorni = tm = 0;
+        for (m = 0; m < 12; m++) {
+            giorni += giorni_periodo(pg, m, s);
+            tm += giorni_periodo(pg, m, s) * pg->T_media_mese[m];
+        }
+        pg->Tempo[s] = giorni * 86400;
+        tm = giorni > 0 ? tm / giorni : 0;
+        if (s == 0) pg->T_Med_Inv = tm; else pg->T_Med_Est = tm;
+    }
+    /* degree-days are the sum over the season of 20 - Te */
+    if ((id < 0 || id > 11) && pg->gradi_giorno > 0 && pg->Durata_riscaldamento > 0)
+        pg->T_Med_Inv = 20 - pg->gradi_giorno / pg->Durata_riscaldamento;
+    est->tipo = 0;
+    est->n_div = 0;
+    est->temp_progettoI = pg->T_Max_Inv;
+    est->temp_progettoE = pg->T_Max_Est;
+    return 0;
+}
+
+/* Climatic zone A..F (0..5) and heating days from the degree-days; the rest is the user's. */
+int dati_climatici(PG *pg)
+{
+    static const double soglia[5] = {600, 900, 1400, 2100, 3000};
+    static const int giorni[6] = {105, 121, 137, 166, 183, 200};
+    int z = 0;
+
+    while (z < 5 && pg->gradi_giorno > soglia[z])
+        z++;
+    pg->zona_clima = z;
+    pg->Durata_riscaldamento = giorni[z];
+    return 0;
+}
+
+/* tipo 0 opaque wall, 10 (11, 12) window, 20 thermal bridge. */
+int trasmissione_componente(PG *pg, Zona *z, Divisorio *d, Componente *c, Elemento *e,
+                            Componente_Igrometria *ig)
+{
+    double Rs = c->ResistenzaSuperficialeA + c->ResistenzaSuperficialeB, R = 0, U, Ug, f, sol;
+    int j;
+
+    if (c->tipo == 20) {
+        U = c->Trasm_ponte;     /* psi (W/mK) over the length in sup_totale */
+        sol = 0;
+    } else if (c->tipo >= 10) {
+        Ug = c->Trasmittanza_Vetro > 0 ? 1 / (1 / c->Trasmittanza_Vetro + Rs) : 0;
+        U = c->sup_trasparente + c->sup_telaio > 0 ?
+            (c->sup_trasparente * Ug + c->sup_telaio * c->Trasmittanza_Telaio +
+             c->perimetro_ponte * c->Trasmittanza_Ponte) / (c->sup_trasparente + c->sup_telaio) : 0;
+        if (c->Res_Addizionale_Imposte > 0 && U > 0) {
+            f = c->Frazione_Tempo_Imposte / 24;
+            U = U * (1 - f) + f / (1 / U + c->Res_Addizionale_Imposte);
+        }
+        c->Verifica_Vetro = c->Limite_Trasm_Trasparente > 0 && Ug > c->Limite_Trasm_Trasparente;
+        sol = c->Fattore_Solare_G * c->Fattore_Tenda * c->sup_trasparente;
+    } else {
+        for (j = 0; j < c->n_el; j++)
+            R += resistenza_strato(&e[j]);
+        if (c->n_el > 0) c->Resistenza_Struttura = R; else R = c->Resistenza_Struttura;
+        U = Rs + R > 0 ? 1 / (Rs + R) : 0;
+        /* absorptance 0.3/0.6/0.9 by colour, re-emitted share Rse U */
+        sol = (0.3 + 0.3 * c->Id_Colore) * c->ResistenzaSuperficialeB * U * c->sup_totale;
+        if (c->n_el > 0)
+            glaser(pg, z, c, e, ig);
+    }
+    c->trasmittanza = U;
+    c->resistenza = U > 0 ? 1 / U : 0;
+    c->coeff_H = U * c->sup_totale;
+    c->Verifica_TRASM = c->Limite_Trasm > 0 && U > c->Limite_Trasm;
+    scambio(pg, z, d->localizz, c->coeff_H, &c->Q_trasmessoI, &c->Q_trasmessoE, &c->P_trasmessoI, &c->P_trasmessoE);
+    if (c->Sceta_Ombra == 1)
+        sol *= 1 - c->Fraz_ombra / 100;
+    c->Q_SolareI = sol * irradiazione(pg, d, 0);
+    c->Q_SolareE = sol * irradiazione(pg, d, 1);
+    c->P_SolareI = pg->Tempo[0] > 0 ? c->Q_SolareI * 1e6 / pg->Tempo[0] : 0;
+    c->P_SolareE = pg->Tempo[1] > 0 ? c->Q_SolareE * 1e6 / pg->Tempo[1] : 0;
+    c->PerditaDivisorioI = quota(c->Q_trasmessoI, d->Q_trasmessoI);
+    c->PerditaDivisorioE = quota(c->Q_trasmessoE, d->Q_trasmessoE);
+    c->PerditaZonaI = quota(c->Q_trasmessoI, z[0].Q_trasmessoI);
+    c->PerditaZonaE = quota(c->Q_trasmessoE, z[0].Q_trasmessoE);
+    c->PerditaEdificioI = quota(c->Q_trasmessoI, pg->Q_trasmesso_edificio[0]);
+    c->PerditaEdificioE = quota(c->Q_trasmessoE, pg->Q_trasmesso_edificio[1]);
+    return 0;
+}
+
+/* Sums over its n_comp components; without components, its own U (or R) over its area. */
+int trasmissione_divisorio(PG *pg, Zona *z, Divisorio *d, Componente *c)
+{
+    double H = 0, A = 0;
+    int i;
+
+    d->Q_trasmessoI = d->Q_trasmessoE = d->P_trasmessoI = d->P_trasmessoE = 0;
+    d->Q_ApportiSolari_OpacoI = d->Q_ApportiSolari_OpacoE = d->P_ApportiSolari_OpacoI = d->P_ApportiSolari_OpacoE = 0;
+    d->Q_ApportiSolari_FinestraI = d->Q_ApportiSolari_FinestraE = 0;
+    d->P_ApportiSolari_FinestraI = d->P_ApportiSolari_FinestraE = 0;
+    if (d->n_comp == 0) {
+        if (d->trasmittanza <= 0 && d->resistenza > 0)
+            d->trasmittanza = 1 / d->resistenza;
+        H = d->trasmittanza * d->sup_totale;
+        scambio(pg, z, d->localizz, H, &d->Q_trasmessoI, &d->Q_trasmessoE, &d->P_trasmessoI, &d->P_trasmessoE);
+    }
+    for (i = 0; i < d->n_comp; i++) {
+        H += c[i].coeff_H;
+        if (c[i].tipo != 20) A += c[i].sup_totale;
+        d->Q_trasmessoI += c[i].Q_trasmessoI;
+        d->Q_trasmessoE += c[i].Q_trasmessoE;
+        d->P_trasmessoI += c[i].P_trasmessoI;
+        d->P_trasmessoE += c[i].P_trasmessoE;
+        if (c[i].tipo >= 10 && c[i].tipo < 20) {
+            d->Q_ApportiSolari_FinestraI += c[i].Q_SolareI;
+            d->Q_ApportiSolari_FinestraE += c[i].Q_SolareE;
+            d->P_ApportiSolari_FinestraI += c[i].P_SolareI;
+            d->P_ApportiSolari_FinestraE += c[i].P_SolareE;
+        } else {
+            d->Q_ApportiSolari_OpacoI += c[i].Q_SolareI;
+            d->Q_ApportiSolari_OpacoE += c[i].Q_SolareE;
+            d->P_ApportiSolari_OpacoI += c[i].P_SolareI;
+            d->P_ApportiSolari_OpacoE += c[i].P_SolareE;
+        }
+    }
+    for (i = 0; i < d->n_comp; i++) {
+        c[i].PerditaDivisorioI = quota(c[i].Q_trasmessoI, d->Q_trasmessoI);
+        c[i].PerditaDivisorioE = quota(c[i].Q_trasmessoE, d->Q_trasmessoE);
+    }
+    if (d->n_comp > 0) {
+        d->sup_totale = A;
+        d->trasmittanza = A > 0 ? H / A : 0;
+    }
+    d->resistenza = d->trasmittanza > 0 ? 1 / d->trasmittanza : 0;
+    d->coeff_H = H;
+    d->PerditaZonaI = quota(d->Q_trasmessoI, z[0].Q_trasmessoI);
+    d->PerditaZonaE = quota(d->Q_trasmessoE, z[0].Q_trasmessoE);
+    d->PerditaEdificioI = quota(d->Q_trasmessoI, pg->Q_trasmesso_edificio[0]);
+    d->PerditaEdificioE = quota(d->Q_trasmessoE, pg->Q_trasmesso_edificio[1]);
+    return 0;
+}
+
+/* H = 0.34 (n V + mechanical flow over its hours a day) W/K. */
+int ventilazione_zona(Zona *z, PG *pg)
+{
+    double H = 0.34 * (z->RicAriaN * z->Volume + z->RicAriaF * z->DurataGionaliera / 24);
+
+    z->Q_PerditeVentilazioneI = -H * (z->temp_progettoI - pg->T_Med_Inv) * pg->Tempo[0] / 1e6;
+    z->Q_PerditeVentilazioneE = -H * (z->temp_progettoE - pg->T_Med_Est) * pg->Tempo[1] / 1e6;
+    z->P_PerditeVentilazioneI = -H * (z->temp_progettoI - pg->T_Max_Inv);
+    z->P_PerditeVentilazioneE = -H * (z->temp_progettoE - pg->T_Max_Est);
+    return 0;
+}
+
+/* Sums over its n_div partitions, internal gains (W/m2) over the floor area, and the need:
+ * losses minus gains in winter, gains minus losses in summer. Reads only z[0]. */
+int fabbisogno_zona(PG *pg, Zona *z, Divisorio *d)
+{
+    int i;
+
+    z->Q_trasmessoI = z->Q_trasmessoE = z->P_trasmessoI = z->P_trasmessoE = 0;
+    z->Q_ApportiSolari_OpacoI = z->Q_ApportiSolari_OpacoE = z->P_ApportiSolari_OpacoI = z->P_ApportiSolari_OpacoE = 0;
+    z->Q_ApportiSolari_FinestraI = z->Q_ApportiSolari_FinestraE = 0;
+    z->P_ApportiSolari_FinestraI = z->P_ApportiSolari_FinestraE = 0;
+    z->Sup_Tot_Esterna = 0;
+    for (i = 0; i < z->n_div; i++) {
+        z->Q_trasmessoI += d[i].Q_trasmessoI;
+        z->Q_trasmessoE += d[i].Q_trasmessoE;
+        z->P_trasmessoI += d[i].P_trasmessoI;
+        z->P_trasmessoE += d[i].P_trasmessoE;
+        z->Q_ApportiSolari_OpacoI += d[i].Q_ApportiSolari_OpacoI;
+        z->Q_ApportiSolari_OpacoE += d[i].Q_ApportiSolari_OpacoE;
+        z->P_ApportiSolari_OpacoI += d[i].P_ApportiSolari_OpacoI;
+        z->P_ApportiSolari_OpacoE += d[i].P_ApportiSolari_OpacoE;
+        z->Q_ApportiSolari_FinestraI += d[i].Q_ApportiSolari_FinestraI;
+        z->Q_ApportiSolari_FinestraE += d[i].Q_ApportiSolari_FinestraE;
+        z->P_ApportiSolari_FinestraI += d[i].P_ApportiSolari_FinestraI;
+        z->P_ApportiSolari_FinestraE += d[i].P_ApportiSolari_FinestraE;
+        if (d[i].localizz != 2) z->Sup_Tot_Esterna += d[i].sup_totale;
+    }
+    for (i = 0; i < z->n_div; i++) {
+        d[i].PerditaZonaI = quota(d[i].Q_trasmessoI, z->Q_trasmessoI);
+        d[i].PerditaZonaE = quota(d[i].Q_trasmessoE, z->Q_trasmessoE);
+    }
+    if (z->Check_dettagli_App_Int == 1)
+        z->Q_tot_Interno = z->Q_Occupanti + z->Q_Apparati + z->Q_Illuminazione + z->Q_SistemiInterni +
+            (z->sup_calpestabile > 0 ? z->Q_Condutture * z->Lunghezza_Condutture / z->sup_calpestabile : 0);
+    z->P_ApportiInterniI = z->P_ApportiInterniE = z->Q_tot_Interno * z->sup_calpestabile;
+    z->Q_ApportiInterniI = z->P_ApportiInterniI * pg->Tempo[0] / 1e6;
+    z->Q_ApportiInterniE = z->P_ApportiInterniE * pg->Tempo[1] / 1e6;
+    z->FabbisognoI = fmax(0, -(z->Q_trasmessoI + z->Q_PerditeVentilazioneI) -
+                             (z->Q_ApportiSolari_OpacoI + z->Q_ApportiSolari_FinestraI + z->Q_ApportiInterniI));
+    z->FabbisognoE = fmax(0, z->Q_trasmessoE + z->Q_PerditeVentilazioneE +
+                             z->Q_ApportiSolari_OpacoE + z->Q_ApportiSolari_FinestraE + z->Q_ApportiInterniE);
+    return 0;
+}
+
+/* Sums over the n_zone zones included in the calculation (tipo 1). */
+int fabbisogno_edificio(PG *pg, Zona *z)
+{
+    double A = 0, V = 0, S = 0, P = 0;
+    int i;
+
+    memset(pg->Q_trasmesso_edificio, 0, sizeof pg->Q_trasmesso_edificio);
+    memset(pg->Q_ventilazione, 0, sizeof pg->Q_ventilazione);
+    memset(pg->Q_Solare_Opaco, 0, sizeof pg->Q_Solare_Opaco);
+    memset(pg->Q_Solare_Finestra, 0, sizeof pg->Q_Solare_Finestra);
+    memset(pg->Q_Interno, 0, sizeof pg->Q_Interno);
+    memset(pg->Fabbisogno_termico, 0, sizeof pg->Fabbisogno_termico);
+    for (i = 0; i < pg->n_zone; i++) {
+        if (z[i].tipo != 1) continue;
+        pg->Q_trasmesso_edificio[0] += z[i].Q_trasmessoI;
+        pg->Q_trasmesso_edificio[1] += z[i].Q_trasmessoE;
+        pg->Q_ventilazione[0] += z[i].Q_PerditeVentilazioneI;
+        pg->Q_ventilazione[1] += z[i].Q_PerditeVentilazioneE;
+        pg->Q_Solare_Opaco[0] += z[i].Q_ApportiSolari_OpacoI;
+        pg->Q_Solare_Opaco[1] += z[i].Q_ApportiSolari_OpacoE;
+        pg->Q_Solare_Finestra[0] += z[i].Q_ApportiSolari_FinestraI;
+        pg->Q_Solare_Finestra[1] += z[i].Q_ApportiSolari_FinestraE;
+        pg->Q_Interno[0] += z[i].Q_ApportiInterniI;
+        pg->Q_Interno[1] += z[i].Q_ApportiInterniE;
+        pg->Fabbisogno_termico[0] += z[i].FabbisognoI;
+        pg->Fabbisogno_termico[1] += z[i].FabbisognoE;
+        A += z[i].sup_calpestabile;
+        V += z[i].Volume;
+        S += z[i].Sup_Tot_Esterna;
+        P -= z[i].P_trasmessoI + z[i].P_PerditeVentilazioneI;
+    }
+    if (pg->Flag_Calcolo_Automatico == 1) {
+        pg->SuperficieUtile = A;
+        pg->Volume_Int_Edificio = V;
+        pg->Superficie_Ext_Edificio = S;
+    }
+    pg->Rapporto_S_V = pg->Volume_Int_Edificio > 0 ? pg->Superficie_Ext_Edificio / pg->Volume_Int_Edificio : 0;
+    pg->Potenza_Utile_Efficace_Read = P / 1000;
+    return 0;
+}
+
+/* Generation x regulation x distribution x emission efficiency (%), and the need it draws. */
+int rendimento_generatore(PG *pg)
+{
+    pg->Rend_Tot_Generatore[0] = pg->Rendimento_Generatore * pg->Rendimento_Regolazione *
+                                 pg->Rendimento_Distribuzione * pg->Rendimento_Emissione / 1e6;
+    pg->Fabbisogno_Totale_Termico[0] = pg->Rend_Tot_Generatore[0] > 0 ?
+                                       pg->Fabbisogno_termico[0] * 100 / pg->Rend_Tot_Generatore[0] : 0;
+    return 0;
+}
+
+/* Solar hot water: daily and monthly demand (MJ) and the monthly share the collectors give, by
+ * the f-chart with the irradiation on the tilted south-facing collector (isotropic sky). */
+int energia_solare(PG *pg)
+{
+    double fi = (pg->lat_gradi + pg->lat_primi / 60.0) * M_PI / 180, beta = pg->Inclin_collettore * M_PI / 180;
+    double acc = pg->Volume_accumulo > 0 ? pow(pg->Volume_accumulo / 75, -0.25) : 1;
+    double dec, ws, ws1, Rb, HT, L, X, Y, f;
+    int m, n = 0;
+
+    pg->Q_Giorno_H20Sani[0] = pg->Vol_H20Sani * 4.186e-3 * (pg->T_Out_H2OSani - pg->T_IN_H2OSani);
+    for (m = 0; m < 12; n += giorni_mese[m++]) {
+        dec = 23.45 * M_PI / 180 * sin(2 * M_PI * (284 + n + 15) / 365);
+        ws = acos(-tan(fi) * tan(dec));
+        ws1 = fmin(ws, acos(-tan(fi - beta) * tan(dec)));
+        Rb = (cos(fi - beta) * cos(dec) * sin(ws1) + ws1 * sin(fi - beta) * sin(dec)) /
+             (cos(fi) * cos(dec) * sin(ws) + ws * sin(fi) * sin(dec));
+        HT = pg->Irr_Hbh[m] * Rb + pg->Irr_Hdh[m] * (1 + cos(beta)) / 2 +
+             (pg->Irr_Hbh[m] + pg->Irr_Hdh[m]) * pg->Albedo * (1 - cos(beta)) / 2;
+        L = pg->Q_Giorno_H20Sani[0] * giorni_mese[m];
+        f = 0;
+        if (L > 0) {
+            X = pg->Coeff_rimozione * pg->Coeff_dispersione * acc * pg->Sup_collettore * giorni_mese[m] * 86400 / 1e6 / L *
+                (11.6 + 1.18 * pg->T_Out_H2OSani + 3.86 * pg->T_IN_H2OSani - 2.32 * pg->T_media_mese[m]);
+            Y = pg->Coeff_rimozione * pg->Tau_alfa * HT * giorni_mese[m] * pg->Sup_collettore / L;
+            f = fmin(1, fmax(0, 1.029 * Y - 0.065 * X - 0.245 * Y * Y + 0.0018 * X * X + 0.0215 * Y * Y * Y));
+        }
+        pg->Q_mensile_acqua[m] = L;
+        pg->fraz_solare_acqua[m] = f;
+        pg->energia_pannello_solare[m] = f * L;
+    }
+    return 0;
+}
