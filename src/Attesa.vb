@@ -4,23 +4,22 @@
 Public Class Attesa
 
     Private Sub Attesa_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
-        Label1.Text = MsR(40)
-        Genera(Me, AddressOf ButtonReport, AddressOf Genera_Report_Dettaglio_Text)
-    End Sub
-
-    ''' <summary>
-    ''' Also used by Attesa_RepUff. Runs the Word report, or the text one when the Word option is
-    ''' off; an error is shown, not thrown. The window closes in either case.
-    ''' </summary>
-    Friend Shared Sub Genera(ByVal Finestra As Form, ByVal ReportWord As Action, ByVal ReportText As Action)
-        Finestra.Refresh()
         Try
-            If Leggi_Opzione_WORD() Then ReportWord() Else ReportText()
+            Genera_Report()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, Mes(50))
         End Try
         ' Posted, so that it comes after ShowDialog has started: Mono ignores a Close made in Shown.
-        Finestra.BeginInvoke(New MethodInvoker(AddressOf Finestra.Close))
+        BeginInvoke(New MethodInvoker(AddressOf Close))
+    End Sub
+
+    ''' <summary>
+    ''' The Word report, or the text one when the Word option is off.
+    ''' </summary>
+    Protected Overridable Sub Genera_Report()
+        Label1.Text = MsR(40)
+        Refresh()
+        If Leggi_Opzione_WORD() Then ButtonReport() Else Genera_Report_Dettaglio_Text()
     End Sub
 
 End Class

@@ -1,11 +1,13 @@
 ''' <summary>
-''' Wait window of the official report (Allegato E); see Attesa.Genera.
+''' Wait window of the official report (Allegato E), as Attesa.
 ''' </summary>
 Public Class Attesa_RepUff
+    Inherits Attesa
 
-    Private Sub Attesa_RepUff_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
+    Protected Overrides Sub Genera_Report()
         Label1.Text = MsR(41)
-        Attesa.Genera(Me, AddressOf ButtonReportUfficiale, AddressOf ButtonReportUfficiale_Text)
+        Refresh()
+        If Leggi_Opzione_WORD() Then ButtonReportUfficiale() Else ButtonReportUfficiale_Text()
     End Sub
 
 End Class

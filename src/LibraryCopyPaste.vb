@@ -119,7 +119,7 @@ Module LibraryCopyPaste
         Dim VecComponente As New EComponente(1)
         Dim TempZona As EZona = VettoreZone.Item(CopyPaste_C.CoordSource.Indice_ZONA_Albero)
         Dim VecDivisori As EDivisorio = TempZona.VettoreDivisori.Item(CopyPaste_C.CoordSource.Indice_DIVISORIO_Albero)
-        VecComponente = VecDivisori.VettoreComponenti.Item(CopyPaste_C.CoordSource.Indice_COMPONENTE_Albero)
+        VecComponente = CopiaProfonda(VecDivisori.VettoreComponenti.Item(CopyPaste_C.CoordSource.Indice_COMPONENTE_Albero))
         ' The source coordinates are reset before the target zone and partition indices are
         ' written.
         VecComponente.CoordinateComponente.Indice_COMPONENTE_Albero = -1
@@ -176,18 +176,19 @@ Module LibraryCopyPaste
         Dim VecComponente As EComponente
         Dim VecDivisori As New EDivisorio(1)
         Dim TempZona As EZona = VettoreZone.Item(CopyPaste_D.CoordSource.Indice_ZONA_Albero)
-        VecDivisori = TempZona.VettoreDivisori.Item(CopyPaste_D.CoordSource.Indice_DIVISORIO_Albero)
+        VecDivisori = CopiaProfonda(TempZona.VettoreDivisori.Item(CopyPaste_D.CoordSource.Indice_DIVISORIO_Albero))
         With VecDivisori
+            Dim Sorgente As ArrayList = .VettoreComponenti
             VecDivisori.VettoreComponenti = New ArrayList
-            If .VettoreComponenti Is Nothing Then
+            If Sorgente Is Nothing Then
 
-            ElseIf .VettoreComponenti.Count = 0 Then
+            ElseIf Sorgente.Count = 0 Then
 
             Else
                 Dim A As Integer
-                For A = 0 To .VettoreComponenti.Count - 1 Step 1
+                For A = 0 To Sorgente.Count - 1 Step 1
                     VecComponente = New EComponente(1)
-                    VecComponente = .VettoreComponenti.Item(A)
+                    VecComponente = Sorgente.Item(A)
                     VecComponente.CoordinateComponente.Indice_COMPONENTE_Albero = -1
                     VecComponente.CoordinateComponente.Indice_DIVISORIO_Albero = -1
                     VecComponente.CoordinateComponente.Indice_ZONA_Albero = -1
@@ -233,7 +234,7 @@ Module LibraryCopyPaste
             Return -1
         End If
         Dim NewZona As New EZona(ProgettoTemporaneo.IProgetto.T_Int_Def_Inv, ProgettoTemporaneo.IProgetto.T_Int_Def_Est)
-        NewZona = VettoreZone.Item(CopyPaste_Z.CoordSource.Indice_ZONA_Albero)
+        NewZona = CopiaProfonda(VettoreZone.Item(CopyPaste_Z.CoordSource.Indice_ZONA_Albero))
         NewZona.NomeZona = Mes(49) & CopyPaste_Z.NomeZona
         NewZona.CoorinateZona.Indice_ZONA_Albero = Indice_ZONA_Albero
         Nome = Mes(49) & CopyPaste_Z.NomeZona
@@ -249,5 +250,16 @@ Module LibraryCopyPaste
         ' component slots are kept.
         CopyPaste_Z.ZonaOccupata = False
         Adegua_Indici()
+    End Function
+
+    ''' <summary>
+    ''' A pasted element gets its own lists and arrays, not the source's.
+    ''' </summary>
+    Private Function CopiaProfonda(ByVal Sorgente As Object) As Object
+        Dim Flusso As New IO.MemoryStream
+        Dim Formattatore As New Runtime.Serialization.Formatters.Binary.BinaryFormatter
+        Formattatore.Serialize(Flusso, Sorgente)
+        Flusso.Position = 0
+        Return Formattatore.Deserialize(Flusso)
     End Function
 End Module

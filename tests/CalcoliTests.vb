@@ -1,0 +1,264 @@
+Imports System.Data
+Imports System.Linq
+Imports System.Windows.Forms
+Imports BEES.LibraryStrutture
+
+''' <summary>
+''' Calculation jobs through LibraryDllConn with the Beesmath stand-in: component U, Glaser check
+''' and its results grid, the whole-building run and its sums.
+''' The panel routine CalcoloCOMP_Temporaneo reads panel 3 of FormMain, so the component is
+''' computed here by CalcoloCOMP_Progetto, the routine Calcolo_Generale runs for stored components.
+''' </summary>
+Public Class CalcoliTests
+
+    Private Const RSI As Double = 0.13
+    Private Const RSE As Double = 0.04
+    Private Const TOLL As Double = 0.000001
+
+    ''' <summary>
+    ''' New project as NuovoProgetto clears it, with a cold-winter climate typed in (12 = seasonal).
+    ''' </summary>
+    Private Sub Progetto_Di_Prova()
+        Dim TMese() As Double = {1, 3, 7, 11, 15, 20, 23, 22, 18, 13, 7, 3}
+        Dim ParamG As Parametri_Generali
+        Dim m As Integer
+
+        Load_Tabelle()
+        Clear_ProgettoTemporaneo()
+        Clear_STR_DatiE()
+        VettoreZone.Clear()
+        ZOnaEsterna = New EZona
+        ParamG = ProgettoTemporaneo.IProgetto
+        ParamG.gradi_giorno = 2400
+        ParamG.Durata_riscaldamento = 183
+        ParamG.T_Max_Inv = -5
+        ParamG.T_Max_Est = 32
+        ParamG.Umid_Esterna = 80
+        For m = 0 To 11
+            ParamG.T_media_mese(m) = TMese(m)
+            ParamG.Irr_Hv_S(m) = 10
+            ParamG.Irr_Hbh(m) = 8
+            ParamG.Irr_Hdh(m) = 4
+        Next
+        ParamG.Rendimento_Generatore = 90
+        ParamG.Rendimento_Regolazione = 95
+        ParamG.Rendimento_Distribuzione = 95
+        ParamG.Rendimento_Emissione = 95
+        ProgettoTemporaneo.IProgetto = ParamG
+    End Sub
+
+    Private Function Strato(ByVal Spessore_cm As Double, ByVal Lambda As Double, Optional ByVal Permeab As Double = 0) As EElemento
+        Dim E As EElemento
+        E.IElemento.spessore = Spessore_cm
+        E.IElemento.lambda = Lambda
+        E.IElemento.Fatt_Permab_Vap = Permeab
+        Return E
+    End Function
+
+    Private Function Coord(ByVal IZ As Integer, ByVal ID As Integer, ByVal IC As Integer) As StrAlb_Gestore
+        Dim C As StrAlb_Gestore
+        C.Indice_ZONA_Albero = IZ
+        C.Indice_DIVISORIO_Albero = ID
+        C.Indice_COMPONENTE_Albero = IC
+        Return C
+    End Function
+
+    ''' <summary>
+    ''' Adds a partition to zone IZ as the tree does, and types in its kind, location, orientation.
+    ''' </summary>
+    Private Sub Nuova_Parete(ByVal IZ As Integer, ByVal ID As Integer, ByVal Localizz As Integer, Optional ByVal ZonaB As Integer = -5)
+        NuovoDIVISORIO(IZ, ID, "Parete " & ID)
+        Dim Z As EZona = VettoreZone(IZ)
+        Dim D As EDivisorio = Z.VettoreDivisori(ID)
+        D.IDivisorio.tipo = 0
+        D.IDivisorio.localizz = Localizz
+        D.IDivisorio.Id_orientazione = 4
+        D.CoordinateDivisorioB.Indice_ZONA_Albero = ZonaB
+        Z.VettoreDivisori(ID) = D
+    End Sub
+
+    ''' <summary>
+    ''' Adds a component as the tree does, lets Imposta type in its data (as panel 3 would), and
+    ''' stores it back at its place.
+    ''' </summary>
+    Private Sub Nuovo_Comp(ByVal C As StrAlb_Gestore, ByVal Tipo As COMPONENTE_TIPO_DLL, ByVal Imposta As Func(Of EComponente, EComponente))
+        NuovoCOMPONENTE(C, "Comp", Tipo)
+        Dim Z As EZona = VettoreZone(C.Indice_ZONA_Albero)
+        Dim D As EDivisorio = Z.VettoreDivisori(C.Indice_DIVISORIO_Albero)
+        Dim Comp As EComponente = D.VettoreComponenti(C.Indice_COMPONENTE_Albero)
+        Comp.IComponente.ResistenzaSuperficialeA = RSI
+        Comp.IComponente.ResistenzaSuperficialeB = RSE
+        D.VettoreComponenti(C.Indice_COMPONENTE_Albero) = Imposta(Comp)
+    End Sub
+
+    Private Function Comp_Muro(ByVal Comp As EComponente, ByVal ParamArray Strati() As EElemento) As EComponente
+        Comp.IComponente.sup_totale = 10
+        Comp.VettoreElementi = New ArrayList(Strati)
+        Return Comp
+    End Function
+
+    Private Function Leggi_Comp(ByVal C As StrAlb_Gestore) As EComponente
+        Dim Z As EZona = VettoreZone(C.Indice_ZONA_Albero)
+        Dim D As EDivisorio = Z.VettoreDivisori(C.Indice_DIVISORIO_Albero)
+        Return D.VettoreComponenti(C.Indice_COMPONENTE_Albero)
+    End Function
+
+    <Fact>
+    Public Sub CalcoloComponente_U_Segue_Strati_O_ResistenzaArchivio()
+        Progetto_Di_Prova()
+        NuovaZONA(0, "Locale")
+        Nuova_Parete(0, 0, 0)
+        Dim C As StrAlb_Gestore = Coord(0, 0, 0)
+        Nuovo_Comp(C, COMPONENTE_TIPO_DLL.PARETE,
+                   Function(K) Comp_Muro(K, Strato(1.5, 0.7), Strato(30, 0.25), Strato(8, 0.04)))
+        Set_Up_Calcolo_ZonaE()
+
+        Assert.Equal(0, CalcoloCOMP_Progetto(C))
+        Dim U8 As Double = Leggi_Comp(C).IComponente.trasmittanza
+        Assert.Equal(1 / (RSI + 0.015 / 0.7 + 0.3 / 0.25 + 0.08 / 0.04 + RSE), U8, TOLL)
+
+        ' 12 cm of EPS instead of 8: the stored U must follow the new layer.
+        Nuovo_Comp(C, COMPONENTE_TIPO_DLL.PARETE,
+                   Function(K) Comp_Muro(K, Strato(1.5, 0.7), Strato(30, 0.25), Strato(12, 0.04)))
+        Assert.Equal(0, CalcoloCOMP_Progetto(C))
+        Dim U12 As Double = Leggi_Comp(C).IComponente.trasmittanza
+        Assert.Equal(1 / (RSI + 0.015 / 0.7 + 0.3 / 0.25 + 0.12 / 0.04 + RSE), U12, TOLL)
+        Assert.True(U12 < U8)
+
+        ' No layer list at all: the archive resistance of the structure is used (n_el = 0).
+        Nuovo_Comp(C, COMPONENTE_TIPO_DLL.PARETE,
+                   Function(K)
+                       K.IComponente.sup_totale = 10
+                       K.IComponente.Resistenza_Struttura = 1.5
+                       K.VettoreElementi = Nothing
+                       Return K
+                   End Function)
+        Assert.Equal(0, CalcoloCOMP_Progetto(C))
+        Assert.Equal(1 / (RSI + 1.5 + RSE), Leggi_Comp(C).IComponente.trasmittanza, TOLL)
+    End Sub
+
+    <Fact>
+    Public Sub Glaser_LanaInternaCondensa_Invertita_No_E_GrigliaMesi()
+        Progetto_Di_Prova()
+        NuovaZONA(0, "Locale")
+        Nuova_Parete(0, 0, 0)
+        Dim Lana As EElemento = Strato(10, 0.04, 150)
+        Dim Cls As EElemento = Strato(20, 2.0, 3)
+        Dim CIn As StrAlb_Gestore = Coord(0, 0, 0)
+        Dim CRev As StrAlb_Gestore = Coord(0, 0, 1)
+        Nuovo_Comp(CIn, COMPONENTE_TIPO_DLL.PARETE, Function(K) Comp_Muro(K, Lana, Cls))
+        Nuovo_Comp(CRev, COMPONENTE_TIPO_DLL.PARETE, Function(K) Comp_Muro(K, Cls, Lana))
+        Set_Up_Calcolo_ZonaE()
+        Assert.Equal(0, CalcoloCOMP_Progetto(CIn))
+        Assert.Equal(0, CalcoloCOMP_Progetto(CRev))
+
+        Dim Igro As Componente_Igrometria = Leggi_Comp(CIn).Igrometria
+        Assert.Equal(1, Igro.flagcondensa)
+        Assert.Contains(Igro.gtot_strato.Skip(12).Take(12), Function(g) g > 0)   ' interface 1, the 12 months
+        Dim IgroRev As Componente_Igrometria = Leggi_Comp(CRev).Igrometria
+        Assert.Equal(0, IgroRev.flagcondensa)
+        Assert.All(IgroRev.gtot_strato, Sub(g) Assert.Equal(0.0, g))
+
+        ' ComboBox49 item 1 (interface layer 1 / layer 2) and item 0 (pressures) of that component.
+        Using Frm As New Form
+            Dim Gri As New DataGridView
+            Frm.Controls.Add(Gri)
+            Dim Mesi() As Integer = DammiVettore_mesi(Igro.Indice_mese)
+            Assert.True(Set_Dati_GrigliaRisultati_Igro(Gri, 1, Leggi_Comp(CIn)))
+            Assert.Equal(12, Gri.Rows.Cast(Of DataGridViewRow).Count(Function(R) Not R.IsNewRow))
+            Assert.Equal(Mes(340 + Igro.Indice_mese - 1), Gri.Rows(0).Cells(0).Value)
+            Dim Tot As Double = 0
+            For X As Integer = 0 To 11
+                Assert.Equal(Mes(340 + Mesi(X)), Gri.Rows(X).Cells(0).Value)
+                Assert.Equal(Igro.g_strato(12 + Mesi(X)), CDbl(Gri.Rows(X).Cells(1).Value))
+                Assert.Equal(Igro.gtot_strato(12 + Mesi(X)), CDbl(Gri.Rows(X).Cells(2).Value))
+                Tot += CDbl(Gri.Rows(X).Cells(2).Value)
+            Next
+            Assert.True(Tot > 0)
+
+            Assert.True(Set_Dati_GrigliaRisultati_Igro(Gri, 0, Leggi_Comp(CIn)))
+            For X As Integer = 0 To 11
+                Assert.Equal(Igro.Pvap_strato(Mesi(X)), CDbl(Gri.Rows(X).Cells(1).Value))
+                Assert.Equal(Igro.Pvap_strato(2 * 12 + Mesi(X)), CDbl(Gri.Rows(X).Cells(2).Value))
+            Next
+            Assert.True(CDbl(Gri.Rows(0).Cells(1).Value) > CDbl(Gri.Rows(0).Cells(2).Value))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub CalcoloGenerale_Somme_Componenti_Pareti_Locali_Edificio()
+        Progetto_Di_Prova()
+        NuovaZONA(0, "Locale A")
+        NuovaZONA(1, "Locale B")
+        Dim ZB As EZona = VettoreZone(1)
+        ZB.IZona.temp_progettoI = 16
+        VettoreZone(1) = ZB
+
+        ' Zone A: outside wall with a wall, a window and a thermal bridge.
+        Nuova_Parete(0, 0, 0)
+        Nuovo_Comp(Coord(0, 0, 0), COMPONENTE_TIPO_DLL.PARETE,
+                   Function(K) Comp_Muro(K, Strato(1.5, 0.7), Strato(30, 0.25), Strato(8, 0.04)))
+        Nuovo_Comp(Coord(0, 0, 1), COMPONENTE_TIPO_DLL.FINESTRA,
+                   Function(K)
+                       K.IComponente.sup_totale = 2
+                       K.IComponente.sup_trasparente = 1.6
+                       K.IComponente.sup_telaio = 0.4
+                       K.IComponente.Trasmittanza_Vetro = 1.4
+                       K.IComponente.Trasmittanza_Telaio = 2
+                       K.IComponente.Fattore_Solare_G = 0.6
+                       Return K
+                   End Function)
+        Nuovo_Comp(Coord(0, 0, 2), COMPONENTE_TIPO_DLL.PONTE,
+                   Function(K)
+                       K.IComponente.sup_totale = 5
+                       K.IComponente.Trasm_ponte = 0.3
+                       Return K
+                   End Function)
+        ' Zone B: an outside wall, and a wall towards zone A (warmer, so it gains heat).
+        Nuova_Parete(1, 0, 0)
+        Nuovo_Comp(Coord(1, 0, 0), COMPONENTE_TIPO_DLL.PARETE, Function(K) Comp_Muro(K, Strato(30, 0.25)))
+        Nuova_Parete(1, 1, 2, 0)
+        Nuovo_Comp(Coord(1, 1, 0), COMPONENTE_TIPO_DLL.PARETE, Function(K) Comp_Muro(K, Strato(12, 0.5)))
+
+        Assert.Equal(0, Calcolo_Generale())
+
+        Dim SommaZone As Double = 0
+        For Each Z As EZona In VettoreZone
+            Dim SommaPareti As Double = 0
+            For Each D As EDivisorio In Z.VettoreDivisori
+                Dim Somma As Double = 0, Fin As Double = 0, Opa As Double = 0
+                For Each K As EComponente In D.VettoreComponenti
+                    Assert.NotEqual(0.0, K.IComponente.Q_trasmessoI)
+                    Somma += K.IComponente.Q_trasmessoI
+                    If K.IComponente.tipo = COMPONENTE_TIPO_DLL.FINESTRA Then Fin += K.IComponente.Q_SolareI Else Opa += K.IComponente.Q_SolareI
+                Next
+                Assert.Equal(Somma, D.IDivisorio.Q_trasmessoI, TOLL)
+                Assert.Equal(Fin, D.IDivisorio.Q_ApportiSolari_FinestraI, TOLL)
+                Assert.Equal(Opa, D.IDivisorio.Q_ApportiSolari_OpacoI, TOLL)
+                SommaPareti += D.IDivisorio.Q_trasmessoI
+            Next
+            Assert.Equal(SommaPareti, Z.IZona.Q_trasmessoI, TOLL)
+            SommaZone += Z.IZona.Q_trasmessoI
+        Next
+        Assert.True(SommaZone < 0)
+        Assert.Equal(SommaZone, ProgettoTemporaneo.IProgetto.Q_trasmesso_edificio(0), TOLL)
+        Dim Fin0 As EComponente = Leggi_Comp(Coord(0, 0, 1))
+        Assert.True(Fin0.IComponente.Q_SolareI > 0)
+        ' The partition towards zone A is computed against zone A (20 °C), not the outside.
+        Assert.True(Leggi_Comp(Coord(1, 1, 0)).IComponente.Q_trasmessoI > 0)
+    End Sub
+
+    <Fact>
+    Public Sub CalcoloGenerale_ProgettoVuoto_O_LocaleSenzaPareti()
+        Progetto_Di_Prova()
+        Assert.Equal(-1, Calcolo_Generale())
+
+        NuovaZONA(0, "Locale")
+        Dim Z As EZona = VettoreZone(0)
+        Z.VettoreDivisori = Nothing
+        VettoreZone(0) = Z
+        Assert.Equal(0, Calcolo_Generale())
+        Assert.Equal(0.0, ProgettoTemporaneo.IProgetto.Q_trasmesso_edificio(0))
+    End Sub
+
+End Class
