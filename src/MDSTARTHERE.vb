@@ -47,6 +47,9 @@ Module MDStartHere
 
     Public Sub Init_Bees()
         Command_Valore = Command()
+        Clear_ProgettoTemporaneo()
+        Clear_STR_DatiE()
+        Clear_STR_DatiO()
         Load_Tabelle()
         Load_Tabelle_report()
         StartDbComuni()
