@@ -111,6 +111,8 @@ Public Class Frm_Comuni
                 LoadDT.Rows.Add(row1)
             Loop
 
+            ' Mono's grid keeps the columns of the first binding: it is bound anew to the rebuilt table.
+            DataGridView1.DataSource = Nothing
             DataGridView1.DataSource = LoadDT
             DataGridView1.ReadOnly = True
             DataGridView1.SelectionMode = DataGridViewSelectionMode.FullRowSelect
@@ -215,6 +217,7 @@ NoC:
             TextBox1.Text = ""
         End If
 
+        DataGridView1.DataSource = Nothing
         DataGridView1.DataSource = LoadDT
         DataGridView1.ReadOnly = True
         DataGridView1.SelectionMode = DataGridViewSelectionMode.FullRowSelect

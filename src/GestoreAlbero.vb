@@ -198,6 +198,9 @@ Module LibraryAlbero
                         Elimia_Componente_da_strutture(AftarCanc.Indice_ZONA_Albero, AftarCanc.Indice_DIVISORIO_Albero, AftarCanc.Indice_COMPONENTE_Albero)
                         GSave.resetEventi()
                         TreeCl.Nodes(AftarComp.Indice_PROGETTO_Albero).Nodes(AftarComp.Indice_ZONA_Albero).Nodes(AftarComp.Indice_DIVISORIO_Albero).Nodes(AftarComp.Indice_COMPONENTE_Albero).Remove()
+                        ' The next sibling takes the removed one's place; after the last child the
+                        ' one before it is selected, or the parent when none is left.
+                        If AftarCanc.Indice_COMPONENTE_Albero = TreeCl.Nodes(AftarComp.Indice_PROGETTO_Albero).Nodes(AftarComp.Indice_ZONA_Albero).Nodes(AftarComp.Indice_DIVISORIO_Albero).GetNodeCount(False) Then AftarCanc.Indice_COMPONENTE_Albero -= 1
                         GSave.resetEventi()
                     Else
                         MsgBox(Mes(304), MsgBoxStyle.OkCancel, Mes(50))
@@ -221,6 +224,7 @@ Module LibraryAlbero
                         Elimia_Divisorio_da_strutture(AftarCanc.Indice_ZONA_Albero, AftarCanc.Indice_DIVISORIO_Albero)
                         GSave.resetEventi()
                         TreeCl.Nodes(AftarComp.Indice_PROGETTO_Albero).Nodes(AftarComp.Indice_ZONA_Albero).Nodes(AftarComp.Indice_DIVISORIO_Albero).Remove()
+                        If AftarCanc.Indice_DIVISORIO_Albero = TreeCl.Nodes(AftarComp.Indice_PROGETTO_Albero).Nodes(AftarComp.Indice_ZONA_Albero).GetNodeCount(False) Then AftarCanc.Indice_DIVISORIO_Albero -= 1
                     Else
                         MsgBox(Mes(300), MsgBoxStyle.OkCancel, Mes(50))
                         Exit Sub 'EXIT 3
@@ -239,6 +243,7 @@ Module LibraryAlbero
                         Elimia_Zona_da_strutture(AftarCanc.Indice_ZONA_Albero)
                         GSave.resetEventi()
                         TreeCl.Nodes(AftarComp.Indice_PROGETTO_Albero).Nodes(AftarComp.Indice_ZONA_Albero).Remove()
+                        If AftarCanc.Indice_ZONA_Albero = TreeCl.Nodes(AftarComp.Indice_PROGETTO_Albero).GetNodeCount(False) Then AftarCanc.Indice_ZONA_Albero -= 1
                     Else
                         MsgBox(Mes(301), MsgBoxStyle.OkCancel, Mes(50))
                         Exit Sub 'EXIT 4

@@ -267,7 +267,7 @@ Module LibraryDivisorio_Report
         Dammi_Nome_zona = ""
         ' With no zone list, the result is an empty string.
         If VettoreZone Is Nothing Then Exit Function
-        If i = 0 And i < VettoreZone.Count Then
+        If i >= 0 And i < VettoreZone.Count Then
             myZona = CType(VettoreZone(i), EZona)
             Return myZona.NomeZona
         End If

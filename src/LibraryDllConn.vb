@@ -288,6 +288,8 @@ Partial Module LibraryDllConn
             MD_GlobalVar.ComponenteTemporaneo.IComponente = OggC
             MD_GlobalVar.ComponenteTemporaneo.Igrometria = Igro
             Set_Output_Dati_Componente(FormMain, MD_GlobalVar.ComponenteTemporaneo)
+            ' Ug (TextBox6) is not among the outputs above; it is shown here.
+            FormMain.TextBox6.Text = String.Format(Mes(412), MD_GlobalVar.ComponenteTemporaneo.Trasmittanza_Globale)
             MD_GlobalVar.ProgettoTemporaneo.IProgetto = ParamG
             GSave.Componente_Modificato()
         End If

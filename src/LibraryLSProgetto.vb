@@ -110,13 +110,15 @@ Module LibraryLSProgetto
                 SalvaProgetto()
             End If
         End If
+        ' Cancelling the dialog leaves the open project with its tree and panel as they were.
+        If SelezionoChi(N) < 0 Then Exit Sub
         GTree.ClearAlbero()
         FormMain.Panel1.Visible = False
         FormMain.Panel2.Visible = False
         FormMain.Panel3.Visible = False
         FormMain.Panel4.Visible = False
         FormMain.Panel5.Visible = True
-        If SelezionoChi(N) > 0 Then
+        If N <> "" Then
             NomeFileProgetto = N
             Apri_Progetto(N)
         End If

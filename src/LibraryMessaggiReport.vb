@@ -84,7 +84,7 @@ Module LibraryMessaggiReport
         MsR(41) = "Generazione Rapporto <Allegato E D. Lgs 311/06> In Corso .... Attendere."
 
         ' ***********    report tabella riepilogo sistemi aereazione 
-        MsR(42) = "Tabella Ricambi Aria Naturale per Locale"")"
+        MsR(42) = "Tabella Ricambi Aria Naturale per Locale"
         MsR(43) = "Tabella Ricambi Aria Forzata per Locale"
         MsR(44) = ""
         MsR(45) = ""

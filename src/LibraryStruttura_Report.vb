@@ -122,7 +122,8 @@ Module LibraryStruttura_Report
         Dim myZona As EZona
         Dim Iz As Integer
 
-        If VettoreZone.Count < 1 Then Exit Sub
+        ' With no zones the list of names is empty, so the report writes no zone.
+        If VettoreZone.Count < 1 Then ReDim Vett(-1) : Exit Sub
 
 
         For Iz = 0 To VettoreZone.Count - 1
@@ -152,7 +153,7 @@ Module LibraryStruttura_Report
         Dim myDivisorio As EDivisorio
         Dim myZona As EZona
         Dim Id As Integer, Iz As Integer, zz1 As Integer
-        If VettoreZone.Count < 1 Then Exit Sub
+        If VettoreZone.Count < 1 Then ReDim Vett(-1) : Exit Sub
 
 
         For Iz = 0 To VettoreZone.Count - 1
@@ -189,7 +190,7 @@ Module LibraryStruttura_Report
         ' Numbering starts at 1 and is raised after use. It counts components of every zone,
         ' whatever the zone type.
         zz1 = 1
-        If VettoreZone.Count < 1 Then Exit Sub
+        If VettoreZone.Count < 1 Then ReDim Vett(-1) : Exit Sub
 
 
         For Iz = 0 To VettoreZone.Count - 1
@@ -245,9 +246,9 @@ Module LibraryStruttura_Report
         Tabella_Ricambi_Aria_Forzata.Columns.Add("VALORE_STRINGA", Type.GetType("System.String"))
         Tabella_Ricambi_Aria_Forzata.Columns.Add("UNITA_DI_MISURA", Type.GetType("System.String"))
 
-        ' With no zones the method returns before dti and Vett are assigned, so the caller's
-        ' arrays stay unchanged.
-        If VettoreZone.Count < 1 Then Exit Sub
+        ' With no zones the method returns two empty slots in dti and Vett, so the caller
+        ' writes neither table.
+        If VettoreZone.Count < 1 Then ReDim dti(1), Vett(1) : Exit Sub
 
 
         ' Every zone gets one row in each table, whatever its type, in VettoreZone order.
@@ -290,7 +291,8 @@ Module LibraryStruttura_Report
         Dim R As DataRow
 
         zz1 = 1
-        If VettoreZone.Count < 1 Then Exit Sub
+        ' With no zones the three slots stay empty, so the caller writes none of the tables.
+        If VettoreZone.Count < 1 Then ReDim dti(2), Vett(2) : Exit Sub
         ReDim Tabella(3)
 
         For Sc = 0 To 2

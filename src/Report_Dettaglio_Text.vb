@@ -6,7 +6,7 @@ Module Report_Dettaglio_Text
         Dim sw As IO.StreamWriter
 
         'Apro il file
-        Nome_File = Application.StartupPath & "\Report_Temp.txt"
+        Nome_File = IO.Path.Combine(Application.StartupPath, "Report_Temp.txt")
         sw = New IO.StreamWriter(Nome_File)
 
         'Inserisco l'intestazione
@@ -80,7 +80,12 @@ Module Report_Dettaglio_Text
         sw.Close()
 
         ' Opened only after Close, so all text is written to disk.
-        System.Diagnostics.Process.Start(Nome_File, "open")
+        Try
+            System.Diagnostics.Process.Start(Nome_File, "open")
+        Catch ex As System.ComponentModel.Win32Exception
+            'Mono non passa il file all'apertura del desktop: lo si passa a xdg-open
+            System.Diagnostics.Process.Start("xdg-open", Nome_File)
+        End Try
 
     End Sub
 

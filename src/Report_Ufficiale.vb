@@ -228,8 +228,9 @@ Module Report_Ufficiale
         gdatiReport.igConcessioneEdilizia = STR_DatiE.ConessioneDIA
         gdatiReport.igDataConcessioneEdilizia = STR_DatiE.Anno_di_Costruzione
         gdatiReport.igClassificazione = Dammi_Valore_Categoria(STR_DatiE.TipologiaEdilizia)
-        ' This uses the same format text, Mes(410), as the degree-days value below.
-        gdatiReport.igNumeroUnitaAbitative = String.Format(Mes(410), ProgettoTemporaneo.IProgetto.Nabitative)
+        ' This uses the same format text, Mes(410), as the degree-days value below. Nabitative is
+        ' the combo index, so 0 prints 1, as in the detailed report.
+        gdatiReport.igNumeroUnitaAbitative = String.Format(Mes(410), ProgettoTemporaneo.IProgetto.Nabitative + 1)
 
         gdatiReport.igComittente = STR_DatiE.nomeCommitente
         gdatiReport.igProgettista = STR_DatiE.nomeProgettista_Termico
@@ -572,7 +573,7 @@ Module Report_Ufficiale
         Inserisci_Riga1(oDoc, MsR(256) & gdatiReport.dtRapportoSV & MsR(257))
         Inserisci_Riga1(oDoc, MsR(258) & gdatiReport.dtSuperficieUtile & MsR(259))
         Inserisci_Riga1(oDoc, MsR(260) & gdatiReport.dtValProgettoTempInterna & MsR(261))
-        Inserisci_Riga1(oDoc, MsR(262))
+        Inserisci_Riga1(oDoc, MsR(262) & gdatiReport.dtValProgettoUmiditaInterna & MsR(263))
 
         '+++++++++++++++++++++++++++++++++++++++ 4. Scheda descrittiva ++++++++++++++++++++++++++++++++++++++++
         Inserisci_Titolo1(oDoc, MsR(271)) ' a-Architettura dell'impianto - Come lo schema funzionale generale
@@ -800,7 +801,7 @@ Module Report_Ufficiale
         i = 0
         ' ReDim resets both arrays to a single element before the helper fills them. The indices
         ' 0, 1 and 2 used below require the helper to leave at least three tables and three
-        ' titles, or the call throws.
+        ' titles; it does, with empty slots when there are no zones.
         ReDim ListaTabelle(0)
         ReDim TitoliTabelle(0)
         Dammi_Componenti_Verifica_Per_Report(ListaTabelle, TitoliTabelle)

@@ -18,7 +18,7 @@ Module Report_Ufficiale_Text
 
         Dim nomefile As String
         ' Fixed name in the program folder, so each run replaces the previous report.
-        nomefile = Application.StartupPath + "\temp.txt"
+        nomefile = IO.Path.Combine(Application.StartupPath, "temp.txt")
 
         ' New StreamWriter(path) truncates an existing file and writes UTF-8 without a byte order
         ' mark.
@@ -91,7 +91,8 @@ Module Report_Ufficiale_Text
         ' The MsR text after the value closes the line, so MsR(242) and MsR(243) frame the value
         ' on both sides.
         Inserisci_Riga1(fileWriter, MsR(242) & gdatiReport.pcGradiGiorno & MsR(243))
-        Inserisci_Riga1(fileWriter, MsR(244) & gdatiReport.pcTempMinimaProgetto & MsR(245))
+        Inserisci_Riga1(fileWriter, MsR(244))
+        Inserisci_Riga1(fileWriter, MsR(245) & gdatiReport.pcTempMinimaProgetto & MsR(246))
 
         'VOLUMI-SUPERFICIE-SUP TRASPARENTI 1.4
         Inserisci_Titolo1(fileWriter, MsR(251))
@@ -397,7 +398,12 @@ Module Report_Ufficiale_Text
 
         fileWriter.Close()
         'Libera l'oggetto
-        Process.Start(nomefile, "open")
+        Try
+            Process.Start(nomefile, "open")
+        Catch ex As System.ComponentModel.Win32Exception
+            'Mono non passa il file all'apertura del desktop: lo si passa a xdg-open
+            Process.Start("xdg-open", nomefile)
+        End Try
 
 
     End Sub

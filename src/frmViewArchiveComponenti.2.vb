@@ -7,7 +7,7 @@ Imports System.Math
 Partial Public Class frmViewArchiveComponenti
     Inherits System.Windows.Forms.Form
 
-    Private Sub frmViewArchiveComponenti_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub frmViewArchiveComponenti_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         '*** GESITIONE COMBOBOX *** OKKIO è previsto solo il salvataggio sulla riga 0
         archivioSalvaDefault()
     End Sub
@@ -17,7 +17,7 @@ Partial Public Class frmViewArchiveComponenti
     ''' Tables are filled and pending edits committed before archivioRendiCoerente runs. The panels,
     ''' the filter and the field names are set after it, so they work on the aligned archive.
     ''' </summary>
-    Private Sub frmViewArchiveComponenti_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub frmViewArchiveComponenti_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         '
         ' per ricostruire gli oggetti esposti in questo modulo c'è una variabile LibraryMessaggi.Mes visibile in tutti i form che agiscono sull'interfaccia del E.N.etc.
         ' reperisce tutti i parametri dall'interfaccia (file XML)

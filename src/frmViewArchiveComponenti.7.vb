@@ -59,7 +59,7 @@ Partial Public Class frmViewArchiveComponenti
 
         ' Validate pushes any value still being typed in a bound control into its source before
         ' the edits are committed.
-        Me.Validate()
+        ArchivioBindingSource.ValidaCampoAttivo(Me)
 
         TcParetiMaterialiBindingSource.EndEdit()
         TcPorteMaterialiBindingSource.EndEdit()

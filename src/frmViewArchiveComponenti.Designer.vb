@@ -108,7 +108,7 @@ Partial Class frmViewArchiveComponenti
         Me.lUnMisResistenzaPareti = New System.Windows.Forms.Label
         Me.lUnMinTrasmittanzaPareti = New System.Windows.Forms.Label
         Me.RESISTENZATextBox = New System.Windows.Forms.TextBox
-        Me.TbParetiBindingSource = New System.Windows.Forms.BindingSource(Me.components)
+        Me.TbParetiBindingSource = New ArchivioBindingSource(Me.components)
         Me.BdsPareti = New BEES.bdsPareti
         Me.TRASMITTANZATextBox = New System.Windows.Forms.TextBox
         Me.NUM_ELEMSTextBox = New System.Windows.Forms.TextBox
@@ -121,7 +121,7 @@ Partial Class frmViewArchiveComponenti
         Me.tpPorteFinestreGenerale = New System.Windows.Forms.TabPage
         Me.lUnMisTrasmittanzaTelaio1 = New System.Windows.Forms.Label
         Me.TRASM_TELAIOTextBox1 = New System.Windows.Forms.TextBox
-        Me.TbPorteFinestreBindingSource = New System.Windows.Forms.BindingSource(Me.components)
+        Me.TbPorteFinestreBindingSource = New ArchivioBindingSource(Me.components)
         Me.BdsPorteFinestre = New BEES.bdsPorteFinestre
         Me.lUnMisTrasmittanzaVetro_N1 = New System.Windows.Forms.Label
         Me.TRASM_VETROTextBox1 = New System.Windows.Forms.TextBox
@@ -151,7 +151,7 @@ Partial Class frmViewArchiveComponenti
         Me.lUnMisTrasmittanzaPonte = New System.Windows.Forms.Label
         Me.lbNomePontiTermici = New System.Windows.Forms.Label
         Me.RES_PONTETextBox = New System.Windows.Forms.TextBox
-        Me.TbPontiTermiciBindingSource = New System.Windows.Forms.BindingSource(Me.components)
+        Me.TbPontiTermiciBindingSource = New ArchivioBindingSource(Me.components)
         Me.BdsPontiTermici = New BEES.bdsPontiTermici
         Me.NOMETextBox = New System.Windows.Forms.TextBox
         Me.spContViewDettagli = New System.Windows.Forms.SplitContainer
@@ -175,7 +175,7 @@ Partial Class frmViewArchiveComponenti
         Me.DENSITADataGridViewTextBoxColumn1 = New System.Windows.Forms.DataGridViewTextBoxColumn
         Me.CALORESPECIFICODataGridViewTextBoxColumn1 = New System.Windows.Forms.DataGridViewTextBoxColumn
         Me.PERMEABILITADataGridViewTextBoxColumn1 = New System.Windows.Forms.DataGridViewTextBoxColumn
-        Me.TcParetiMaterialiBindingSource = New System.Windows.Forms.BindingSource(Me.components)
+        Me.TcParetiMaterialiBindingSource = New ArchivioBindingSource(Me.components)
         Me.BdsMateriali = New BEES.bdsMateriali
         Me.dgvPorteFinestre = New System.Windows.Forms.DataGridView
         Me.POSIZIONEDataGridViewTextBoxColumn = New System.Windows.Forms.DataGridViewTextBoxColumn
@@ -188,7 +188,7 @@ Partial Class frmViewArchiveComponenti
         Me.DENSITADataGridViewTextBoxColumn = New System.Windows.Forms.DataGridViewTextBoxColumn
         Me.CALORESPECIFICODataGridViewTextBoxColumn = New System.Windows.Forms.DataGridViewTextBoxColumn
         Me.PERMEABILITADataGridViewTextBoxColumn = New System.Windows.Forms.DataGridViewTextBoxColumn
-        Me.TcPorteMaterialiBindingSource = New System.Windows.Forms.BindingSource(Me.components)
+        Me.TcPorteMaterialiBindingSource = New ArchivioBindingSource(Me.components)
         Me.spcArchivioAndItem = New System.Windows.Forms.SplitContainer
         Me.spContCategorieItem = New System.Windows.Forms.SplitContainer
         Me.lbCategorie = New System.Windows.Forms.ListBox

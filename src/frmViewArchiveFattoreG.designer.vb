@@ -46,7 +46,7 @@ Partial Class frmViewArchiveFattoreG
         Me.TbFattoreGDataGridView = New System.Windows.Forms.DataGridView()
         Me.NOMEDataGridViewTextBoxColumn = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.FATTOREGDataGridViewTextBoxColumn = New System.Windows.Forms.DataGridViewTextBoxColumn()
-        Me.TbFattoreGBindingSource = New System.Windows.Forms.BindingSource(Me.components)
+        Me.TbFattoreGBindingSource = New ArchivioBindingSource(Me.components)
         Me.BdsFattoreG = New BEES.bdsFattoreG()
         Me.TbFattoreGTableAdapter = New BEES.bdsFattoreGTableAdapters.tbFattoreGTableAdapter()
         Me.ToolStrip1.SuspendLayout()

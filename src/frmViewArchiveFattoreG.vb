@@ -155,7 +155,7 @@ Public Class frmViewArchiveFattoreG
     ''' progress would be left out of Update.
     ''' </summary>
     Private Sub archivioSalvaDefault()
-        Me.Validate()
+        ArchivioBindingSource.ValidaCampoAttivo(Me)
         TbFattoreGBindingSource.EndEdit()
         ' ClearBeforeFill is True, so Fill empties the table and moves the position. The current
         ' index is kept here and restored after the refill.

@@ -67,7 +67,7 @@ Partial Class frmViewArchiveGeneratori
         Me.tsbModificaTrova = New System.Windows.Forms.ToolStripButton
         Me.ToolStripSeparator12 = New System.Windows.Forms.ToolStripSeparator
         Me.BdsGeneratori = New BEES.bdsGeneratori
-        Me.TbGeneratoriBindingSource = New System.Windows.Forms.BindingSource(Me.components)
+        Me.TbGeneratoriBindingSource = New ArchivioBindingSource(Me.components)
         Me.TbGeneratoriTableAdapter = New BEES.bdsGeneratoriTableAdapters.tbGeneratoriTableAdapter
         Me.TbGeneratoriComboBox = New System.Windows.Forms.ComboBox
         Me.NoteRichTextBox = New System.Windows.Forms.RichTextBox

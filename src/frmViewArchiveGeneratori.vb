@@ -673,7 +673,7 @@ Public Class frmViewArchiveGeneratori
     Private Sub archivioSalvaDefault()
 
         'fa in modo di aggiornare i dati dell'oggetto
-        Me.Validate()
+        ArchivioBindingSource.ValidaCampoAttivo(Me)
         ' Saving and refilling move the current row and change the bound ID text. Both flags stay
         ' raised until the end so the combo handlers and the ID handler neither write combo values
         ' back into rows nor resync the combos halfway through.

@@ -22,7 +22,7 @@ Partial Class frmViewArchiveLegni
         Me.components = New System.ComponentModel.Container
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmViewArchiveLegni))
         Me.BdsLegni = New BEES.bdsLegni
-        Me.TbLegniBindingSource = New System.Windows.Forms.BindingSource(Me.components)
+        Me.TbLegniBindingSource = New ArchivioBindingSource(Me.components)
         Me.TbLegniTableAdapter = New BEES.bdsLegniTableAdapters.tbLegniTableAdapter
         Me.spcLegniMenuDettagli = New System.Windows.Forms.SplitContainer
         Me.ToolStrip1 = New System.Windows.Forms.ToolStrip

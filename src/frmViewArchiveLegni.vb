@@ -145,7 +145,7 @@ Public Class frmViewArchiveLegni
         archivioSalvaDefault()
     End Sub
     Private Sub archivioSalvaDefault()
-        Me.Validate()
+        ArchivioBindingSource.ValidaCampoAttivo(Me)
         TbLegniBindingSource.EndEdit()
         With Me.TbLegniBindingSource
             Dim ind As Integer = .Position

@@ -86,7 +86,7 @@ Partial Public Class frmViewArchiveMateriali
         Dim indexTipoMateriali As Integer, indexMateriali As Integer, gRetMat As Integer, gRetTipoMat As Integer
         Dim noerror As Boolean
 
-        Me.Validate()
+        ArchivioBindingSource.ValidaCampoAttivo(Me)
         Me.TbTipoMaterialiBindingSource.EndEdit()
         Me.TbMaterialiBindingSource.EndEdit()
 

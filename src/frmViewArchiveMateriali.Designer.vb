@@ -84,10 +84,10 @@ Partial Class frmViewArchiveMateriali
         Me.spcArchivioAndDettagli = New System.Windows.Forms.SplitContainer
         Me.spcCategorieAndMateriali = New System.Windows.Forms.SplitContainer
         Me.lbViewArchivioCategorie = New System.Windows.Forms.ListBox
-        Me.TbTipoMaterialiBindingSource = New System.Windows.Forms.BindingSource(Me.components)
+        Me.TbTipoMaterialiBindingSource = New ArchivioBindingSource(Me.components)
         Me.BdsTipiMateriali = New bdsTipiMateriali
         Me.lbViewArchivioMateriali = New System.Windows.Forms.ListBox
-        Me.TbMaterialiBindingSource = New System.Windows.Forms.BindingSource(Me.components)
+        Me.TbMaterialiBindingSource = New ArchivioBindingSource(Me.components)
         Me.BdsMateriali = New bdsMateriali
         Me.panDettagliItem = New System.Windows.Forms.Panel
         Me.lUnMisDMaterialiPermeabilita = New System.Windows.Forms.Label

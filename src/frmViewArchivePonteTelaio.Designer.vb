@@ -46,7 +46,7 @@ Partial Class frmViewArchivePonteTelaio
         Me.TbPonteTelaioDataGridView = New System.Windows.Forms.DataGridView()
         Me.NOMEDataGridViewTextBoxColumn = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.TRASMITTANZADataGridViewTextBoxColumn = New System.Windows.Forms.DataGridViewTextBoxColumn()
-        Me.TbPonteVetroTelaioBindingSource = New System.Windows.Forms.BindingSource(Me.components)
+        Me.TbPonteVetroTelaioBindingSource = New ArchivioBindingSource(Me.components)
         Me.BdsPonteTelaio = New BEES.bdsPonteTelaio()
         Me.TbPonteVetroTelaioTableAdapter = New BEES.bdsPonteTelaioTableAdapters.tbPonteVetroTelaioTableAdapter()
         Me.ToolStrip1.SuspendLayout()

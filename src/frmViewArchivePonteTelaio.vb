@@ -198,7 +198,7 @@ Public Class frmViewArchivePonteTelaio
 
     Private Sub archivioSalvaDefault()
 
-        Me.Validate()
+        ArchivioBindingSource.ValidaCampoAttivo(Me)
         TbPonteVetroTelaioBindingSource.EndEdit()
 
         ' Fill clears the table first because ClearBeforeFill is True, which loses the position.

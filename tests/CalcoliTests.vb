@@ -1,4 +1,4 @@
-Imports System.Data
+﻿Imports System.Data
 Imports System.Linq
 Imports System.Windows.Forms
 Imports BEES.LibraryStrutture
@@ -259,6 +259,62 @@ Public Class CalcoliTests
         VettoreZone(0) = Z
         Assert.Equal(0, Calcolo_Generale())
         Assert.Equal(0.0, ProgettoTemporaneo.IProgetto.Q_trasmesso_edificio(0))
+    End Sub
+
+    ''' <summary>
+    ''' Generator (Button6/tab 6), climatic data after a town (Button5/Button13) and solar hot
+    ''' water (Button2) on the project the building run leaves.
+    ''' </summary>
+    <Fact>
+    Public Sub Generatore_DatiClimatici_SolareAcquaSanitaria()
+        Progetto_Di_Prova()
+        NuovaZONA(0, "Locale")
+        Nuova_Parete(0, 0, 0)
+        Nuovo_Comp(Coord(0, 0, 0), COMPONENTE_TIPO_DLL.PARETE, Function(K) Comp_Muro(K, Strato(30, 0.25)))
+        Assert.Equal(0, Calcolo_Generale())
+        Dim P As Parametri_Generali = ProgettoTemporaneo.IProgetto
+        Assert.Equal(90 * 95 * 95 * 95 / 1000000.0, P.Rend_Tot_Generatore(0), TOLL)
+        Assert.Equal(P.Fabbisogno_termico(0) * 100 / P.Rend_Tot_Generatore(0), P.Fabbisogno_Totale_Termico(0), TOLL)
+        ' A full-load efficiency typed for the generator is its generation efficiency.
+        P.Ren100Gen = 80
+        Assert.Equal(0, RendimentoGeneratore(P))
+        Assert.Equal(80.0, P.Rendimento_Generatore)
+        Assert.Equal(80 * 95 * 95 * 95 / 1000000.0, P.Rend_Tot_Generatore(0), TOLL)
+
+        ' Degree-days give the climatic zone (E) and heating days; the typed temperatures stay.
+        P.gradi_giorno = 2404
+        P.Durata_riscaldamento = 0
+        Assert.Equal(0, Dammi_DatiClimatici(P))
+        Assert.Equal(4, P.zona_clima)
+        Assert.Equal(183.0, P.Durata_riscaldamento)
+        Assert.Equal(11.0, P.T_media_mese(3))
+        P.gradi_giorno = 1500
+        Dammi_DatiClimatici(P)
+        Assert.Equal(3, P.zona_clima)
+        Assert.Equal(166.0, P.Durata_riscaldamento)
+
+        ' 70 l/day from 15 to 40 °C; more collector gives a larger share, never above 1.
+        P.lat_gradi = 45
+        P.Vol_H20Sani = 70
+        P.T_IN_H2OSani = 15
+        P.T_Out_H2OSani = 40
+        P.Inclin_collettore = 45
+        P.Tau_alfa = 0.82
+        P.Coeff_dispersione = 8
+        ProgettoTemporaneo.IProgetto = P
+        Dim Fraz(1) As Double
+        For Each Sup As Double In {2, 4}
+            P = ProgettoTemporaneo.IProgetto
+            P.Sup_collettore = Sup
+            ProgettoTemporaneo.IProgetto = P
+            Assert.Equal(0, Calcolo_Solare_AcquaSanitaria())
+            P = ProgettoTemporaneo.IProgetto
+            Assert.Equal(70 * 0.004186 * 25, P.Q_Giorno_H20Sani(0), TOLL)
+            Assert.Equal(P.Q_Giorno_H20Sani(0) * 28, P.Q_mensile_acqua(1), TOLL)
+            Assert.All(P.fraz_solare_acqua.Take(12), Sub(f) Assert.InRange(f, 0.0, 1.0))
+            Fraz(CInt(Sup / 2) - 1) = P.fraz_solare_acqua.Take(12).Sum()
+        Next
+        Assert.True(Fraz(1) > Fraz(0) AndAlso Fraz(0) > 0)
     End Sub
 
 End Class

@@ -14,6 +14,7 @@ Public Class ReportTests
 
     Private ReadOnly Cartella As String = Path.Combine(Path.GetTempPath(), "bees_treport_" & Guid.NewGuid().ToString("N"))
     Private ReadOnly CartellaWordPrima As String = Environment.GetEnvironmentVariable("BEES_WORD_DIR")
+    Private ReadOnly PathPrima As String = Environment.GetEnvironmentVariable("PATH")
 
     Public Sub New()
         Directory.CreateDirectory(Cartella)
@@ -24,7 +25,11 @@ Public Class ReportTests
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Environment.SetEnvironmentVariable("BEES_WORD_DIR", CartellaWordPrima)
+        Environment.SetEnvironmentVariable("PATH", PathPrima)
         Directory.Delete(Cartella, True)
+        ' The text reports write into the program folder (here the test host's).
+        File.Delete(Path.Combine(System.Windows.Forms.Application.StartupPath, "temp.txt"))
+        File.Delete(Path.Combine(System.Windows.Forms.Application.StartupPath, "Report_Temp.txt"))
     End Sub
 
     ' Shows the document (the report's last step) and returns the blocks of the written file.
@@ -206,6 +211,231 @@ Public Class ReportTests
         Finally
             VettoreZone = zonePrima
         End Try
+    End Sub
+
+    ' ---- The four reports of Calcolo e Stampe on a project typed in and calculated ----
+
+    ''' <summary>
+    ''' Villa Rossi with the rooms Soggiorno and Camera (or the first Locali of them), each with an
+    ''' outside wall "Parete room" holding one layered component "Muratura room" (insulation inside
+    ''' in the Soggiorno, so that vapour condenses), added as the tree adds them; then
+    ''' Calcolo e Stampe ▸ Calcolo. Returns the calculation's code.
+    ''' </summary>
+    Private Function Progetto_Calcolato(Optional ByVal Locali As Integer = 2) As Integer
+        Clear_ProgettoTemporaneo()
+        Clear_STR_DatiE()
+        VettoreZone.Clear()
+        ZOnaEsterna = New EZona
+        STR_DatiE.NomeEdificio = "Villa Rossi"
+        Dim P As Parametri_Generali = ProgettoTemporaneo.IProgetto
+        P.gradi_giorno = 2404
+        P.Durata_riscaldamento = 183
+        P.T_Max_Inv = -5
+        P.Umid_Esterna = 80
+        For m As Integer = 0 To 11
+            P.T_media_mese(m) = 12 - 10 * Math.Cos(m * Math.PI / 6)
+        Next
+        ProgettoTemporaneo.IProgetto = P
+        For iz As Integer = 0 To Locali - 1
+            Dim Nome As String = {"Soggiorno", "Camera"}(iz)
+            NuovaZONA(iz, Nome)
+            Dim Z As EZona = VettoreZone(iz)
+            Z.IZona.sup_calpestabile = 30 / (iz + 1)
+            Z.IZona.AltezzaMedia = 2.7
+            Z.IZona.Volume = 2.7 * Z.IZona.sup_calpestabile
+            Z.IZona.RicAriaN = 0.5 + iz / 10
+            VettoreZone(iz) = Z
+            NuovoDIVISORIO(iz, 0, "Parete " & Nome)
+            Dim D As EDivisorio = CType(VettoreZone(iz), EZona).VettoreDivisori(0)
+            D.CoordinateDivisorioB.Indice_ZONA_Albero = -5
+            CType(VettoreZone(iz), EZona).VettoreDivisori(0) = D
+            Dim C As StrAlb_Gestore
+            C.Indice_ZONA_Albero = iz
+            NuovoCOMPONENTE(C, "Muratura " & Nome, COMPONENTE_TIPO_DLL.PARETE)
+            Dim K As EComponente = D.VettoreComponenti(0)
+            K.IComponente.ResistenzaSuperficialeA = 0.13
+            K.IComponente.ResistenzaSuperficialeB = 0.04
+            K.IComponente.sup_totale = 13.5
+            K.VettoreElementi = New ArrayList
+            ' Layers: thickness [cm], lambda, vapour permeability.
+            For Each S() As Double In If(iz = 0, {({10, 0.04, 150}), ({20, 2.0, 3})}, {({30, 0.25, 10})})
+                Dim E As EElemento
+                E.IElemento.spessore = S(0)
+                E.IElemento.lambda = S(1)
+                E.IElemento.Fatt_Permab_Vap = S(2)
+                K.VettoreElementi.Add(E)
+            Next
+            D.VettoreComponenti(0) = K
+        Next
+        Return Calcolo_Generale()
+    End Function
+
+    Private Shared Function Zona(ByVal iz As Integer) As EZona
+        Return VettoreZone(iz)
+    End Function
+
+    Private Shared Function Muro(ByVal iz As Integer) As EComponente
+        Return CType(Zona(iz).VettoreDivisori(0), EDivisorio).VettoreComponenti(0)
+    End Function
+
+    Private Shared Function N2(ByVal Valore As Double) As String
+        Return String.Format(Mes(412), Valore)
+    End Function
+
+    ' The Word file as lines: a paragraph's text (empty ones left out), a table row's cells joined by
+    ' "|", "----" for a break.
+    Private Shared Function Righe_Word(ByVal NomeFile As String) As List(Of String)
+        Return File.ReadAllLines(NomeFile).SelectMany(
+            Function(l) As IEnumerable(Of String)
+                If l.StartsWith("<hr") Then Return {"----"}
+                If Not l.StartsWith("<table") Then Return {Net.WebUtility.HtmlDecode(If(Testo(l), ""))}
+                Return Regex.Matches(l, "<tr>(.*?)</tr>").Cast(Of Match)().Select(
+                    Function(r) Net.WebUtility.HtmlDecode(String.Join("|", Regex.Matches(r.Value, "<td>(.*?)</td>").Cast(Of Match)().Select(Function(c) c.Groups(1).Value))))
+            End Function).Where(Function(x) x.Trim() <> "").ToList()
+    End Function
+
+    ' Text as the text reports write it, without indents and with each run of blanks made one.
+    Private Shared Function Uno(ByVal Riga As String) As String
+        Return Regex.Replace(Riga.Trim(), "\s+", " ")
+    End Function
+
+    ' The text report's file in the program folder, as its non-empty lines made with Uno.
+    Private Shared Function Righe_Testo(ByVal Nome As String) As List(Of String)
+        Dim NomeFile As String = Path.Combine(System.Windows.Forms.Application.StartupPath, Nome)
+        Return File.ReadAllLines(NomeFile).Select(Function(l) Uno(l)).Where(Function(l) l <> "").ToList()
+    End Function
+
+    ''' <summary>
+    ''' Puts first on PATH a desktop opener that only notes the file it is given, so that no viewer
+    ''' starts and the text reports' hand-over (xdg-open where Mono has no shell opener) is seen.
+    ''' Returns a function giving what it was last handed (Nothing if nothing within 5 s).
+    ''' </summary>
+    Private Function Apritore() As Func(Of String)
+        Dim Nota As String = Path.Combine(Cartella, "aperto.txt")
+        Dim Script As String = Path.Combine(Cartella, "xdg-open")
+        File.WriteAllText(Script, "#!/bin/sh" & vbLf & "echo ""$1"" > """ & Nota & """.tmp && mv """ & Nota & """.tmp """ & Nota & """" & vbLf)
+        Process.Start("chmod", "+x " & Script).WaitForExit()
+        Environment.SetEnvironmentVariable("PATH", Cartella & Path.PathSeparator & PathPrima)
+        Return Function()
+                   For i As Integer = 1 To 50
+                       If File.Exists(Nota) Then
+                           Dim Dato As String = File.ReadAllText(Nota).Trim()
+                           File.Delete(Nota)
+                           Return Dato
+                       End If
+                       Threading.Thread.Sleep(100)
+                   Next
+                   Return Nothing
+               End Function
+    End Function
+
+    ' Runs a text report; its file's lines, once the file was handed to the desktop's opener.
+    Private Function Report_Testo(ByVal Genera As Action, ByVal Nome As String) As List(Of String)
+        Dim Aperto As Func(Of String) = Apritore()
+        Genera()
+        Assert.Equal(Path.Combine(System.Windows.Forms.Application.StartupPath, Nome), Aperto())
+        Return Righe_Testo(Nome)
+    End Function
+
+    <Fact>
+    Public Sub Allegato_E_Word_dati_verifiche_igrometria_e_ricambi_del_progetto()
+        Assert.Equal(0, Progetto_Calcolato())
+        Assert.Equal(1, Muro(0).Igrometria.flagcondensa)
+
+        ButtonReportUfficiale()
+        Dim r As List(Of String) = Righe_Word(Directory.GetFiles(Cartella, "*.html").Single())
+
+        Assert.Contains(MsR(205) & "Villa Rossi", r)
+        Assert.Contains(MsR(210) & "1", r)
+        Assert.Contains(MsR(252) & N2(ProgettoTemporaneo.IProgetto.Volume_Int_Edificio) & MsR(253), r)
+        Assert.Contains(MsR(262) & N2(65) & MsR(263), r)
+        For iz As Integer = 0 To 1
+            Dim K As EComponente = Muro(iz)
+            Assert.Contains(r, Function(x) x.StartsWith(K.NomeComponente & "|" & Mes(200) & "|" & N2(K.IComponente.trasmittanza) & "|"))
+            ' Hygrometric table under the component's name: header, 12 months, verdicts.
+            Dim t As Integer = r.IndexOf(K.NomeComponente)
+            Assert.Equal(Mes(1033) & "|" & Mes(1034) & " " & Mes(1010) & "|" & Mes(1035) & " " & Mes(1010), r(t + 1))
+            Assert.Equal(Mes(1025 + K.Igrometria.flagcondensa) & "||", r(t + 14))
+            Assert.Contains(Zona(iz).NomeZona & "|" & Mes(149) & "|" & N2(Zona(iz).IZona.RicAriaN) & "|" & Mes(105), r)
+        Next
+        Assert.Contains("Tabella Ricambi Aria Naturale per Locale", r)
+    End Sub
+
+    <Fact>
+    Public Sub Allegato_E_testo_nel_file_del_programma_e_passato_all_apertura()
+        Assert.Equal(0, Progetto_Calcolato())
+        Dim r As List(Of String) = Report_Testo(AddressOf ButtonReportUfficiale_Text, "temp.txt")
+
+        Assert.Contains(Uno(MsR(205) & "Villa Rossi"), r)
+        Assert.Contains(Uno(MsR(210) & "1"), r)
+        ' The minimum temperature after the sentence about the norm, as in the Word report.
+        Assert.Contains(Uno(MsR(245) & String.Format(Mes(411), -5.0) & MsR(246)), r)
+        For iz As Integer = 0 To 1
+            Dim K As EComponente = Muro(iz)
+            Assert.Contains(r, Function(x) x.StartsWith(Uno(K.NomeComponente & " " & Mes(200) & " " & N2(K.IComponente.trasmittanza) & " ")))
+            Assert.Contains(Uno(Mes(1025 + K.Igrometria.flagcondensa)), r)
+            Assert.Contains(Uno(Zona(iz).NomeZona & " " & Mes(149) & " " & N2(Zona(iz).IZona.RicAriaN) & " " & Mes(105)), r)
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub Dettaglio_Word_tabelle_per_locale_partizione_componente()
+        Assert.Equal(0, Progetto_Calcolato())
+
+        ButtonReport()
+        ' Word is not registered here, so the report is saved as C:\Report_Defualt.doc.
+        Dim r As List(Of String) = Righe_Word(Path.Combine(Cartella, "Report_Defualt.doc"))
+
+        Assert.Contains(Mes(74) & "||Villa Rossi|", r)
+        For iz As Integer = 0 To 1
+            Dim Z As EZona = Zona(iz)
+            Dim t As Integer = r.IndexOf("ID_Z" & (iz + 1) & " - " & Z.NomeZona)
+            Assert.Contains(r.Skip(t), Function(x) x.StartsWith(Mes(157) & "|" & N2(Z.IZona.Q_trasmessoI) & "|" & N2(Z.IZona.Q_trasmessoE) & "|"))
+            ' The partition's table names its own room.
+            t = r.IndexOf("ID_D" & (iz + 1) & " - Parete " & Z.NomeZona)
+            Assert.Equal(Mes(174) & "||" & Z.NomeZona & "|", r.Skip(t).First(Function(x) x.StartsWith(Mes(174) & "|")))
+            Assert.Contains(r, Function(x) x.StartsWith("ID_C") AndAlso x.EndsWith(" Muratura " & Z.NomeZona))
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub Dettaglio_testo_nel_file_del_programma_e_passato_all_apertura()
+        Assert.Equal(0, Progetto_Calcolato())
+        Dim r As List(Of String) = Report_Testo(AddressOf Genera_Report_Dettaglio_Text, "Report_Temp.txt")
+
+        Assert.Contains(Uno(Mes(74) & " Villa Rossi"), r)
+        For iz As Integer = 0 To 1
+            Dim Z As EZona = Zona(iz)
+            Dim t As Integer = r.IndexOf(("ID_Z" & (iz + 1) & " - " & Z.NomeZona).ToUpper)
+            Assert.Contains(r.Skip(t), Function(x) x.StartsWith(Uno(Mes(157) & " " & N2(Z.IZona.Q_trasmessoI) & " " & N2(Z.IZona.Q_trasmessoE) & " ")))
+            t = r.IndexOf(("ID_D" & (iz + 1) & " - Parete " & Z.NomeZona).ToUpper)
+            Assert.Equal(Uno(Mes(174) & " " & Z.NomeZona), r.Skip(t).First(Function(x) x.StartsWith(Mes(174))))
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub Senza_locali_i_quattro_report_escono_senza_tabelle_di_locali()
+        ' The calculation's own answer to a project without rooms.
+        Assert.Equal(-1, Progetto_Calcolato(0))
+
+        ButtonReportUfficiale()
+        Dim r As List(Of String) = Righe_Word(Directory.GetFiles(Cartella, "*.html").Single())
+        Assert.Contains(MsR(384), r)
+        Assert.Contains(MsR(399), r)
+        Assert.DoesNotContain(r, Function(x) x.Contains("|"))
+
+        r = Report_Testo(AddressOf ButtonReportUfficiale_Text, "temp.txt")
+        Assert.Contains(Uno(MsR(399)), r)
+        Assert.DoesNotContain(Uno(MsR(42)).ToUpper, r)
+
+        ButtonReport()
+        r = Righe_Word(Path.Combine(Cartella, "Report_Defualt.doc"))
+        Assert.Contains(Mes(74) & "||Villa Rossi|", r)
+        Assert.DoesNotContain(r, Function(x) x.StartsWith("ID_"))
+
+        r = Report_Testo(AddressOf Genera_Report_Dettaglio_Text, "Report_Temp.txt")
+        Assert.Contains(Uno(Mes(74) & " Villa Rossi"), r)
+        Assert.DoesNotContain(r, Function(x) x.StartsWith("ID_"))
     End Sub
 
 End Class

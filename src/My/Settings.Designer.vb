@@ -46,12 +46,12 @@ Namespace My
         
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=|DataDirectory|\GestoreArchivio\bees.m"& _ 
-            "db;Persist Security Info=True"),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Driver=SQLite3;Database=|DataDirectory|/GestoreArchivio/bees.mdb;NoCreat=1"),  _
          Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.ConnectionString)>  _
         Public ReadOnly Property beesConnectionString() As String
             Get
-                Return CType(Me("beesConnectionString"),String)
+                ' The SQLite ODBC driver expands no |DataDirectory|: it is the program's folder.
+                Return CType(Me("beesConnectionString"),String).Replace("|DataDirectory|", Global.System.Windows.Forms.Application.StartupPath)
             End Get
         End Property
         

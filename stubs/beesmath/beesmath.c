@@ -422,7 +422,9 @@ static void glaser(const PG *pg, const Zona *z, const Componente *c, const Eleme
             ig->T_strato[i * 12 + m] = ti - (ti - te) * r[i] / Rt;
             ig->Psat_strato[i * 12 + m] = ps[i] = psat(ig->T_strato[i * 12 + m]);
         }
-        p[n] = pg->Umid_Esterna / 100 * psat(te);
+        /* Umid_Esterna is not filled in (LibraryStrutture.vb:375: taken from the dew point): the
+           outside air is taken at its dew point, the monthly mean temperature */
+        p[n] = (pg->Umid_Esterna > 0 ? pg->Umid_Esterna / 100 : 1) * psat(te);
         p[0] = fmax(pg->Umid_Interna / 100 * psat(ti), p[n]);
         if (k < 12) {           /* first pass, dry wall: which months condense */
             profilo(n, Z, ps, Ma, p, g);
@@ -689,9 +691,12 @@ int fabbisogno_edificio(PG *pg, Zona *z)
     return 0;
 }
 
-/* Generation x regulation x distribution x emission efficiency (%), and the need it draws. */
+/* Generation x regulation x distribution x emission efficiency (%), and the need it draws. The
+ * generation efficiency is the full-load one typed for the generator, when there is one. */
 int rendimento_generatore(PG *pg)
 {
+    if (pg->Ren100Gen > 0)
+        pg->Rendimento_Generatore = pg->Ren100Gen;
     pg->Rend_Tot_Generatore[0] = pg->Rendimento_Generatore * pg->Rendimento_Regolazione *
                                  pg->Rendimento_Distribuzione * pg->Rendimento_Emissione / 1e6;
     pg->Fabbisogno_Totale_Termico[0] = pg->Rend_Tot_Generatore[0] > 0 ?

@@ -1,0 +1,136 @@
+Imports System.Data.Odbc
+Imports System.Reflection
+Imports System.Windows.Forms
+
+''' <summary>
+''' The archive windows (issue 6) over the archive database: each test builds its own copy of
+''' GestoreArchivio/bees.sql with sqlite3 in a temp folder and points My.Settings.beesConnectionString
+''' at it, so the database beside the program is never written. The windows are shown non-modal
+''' (Load runs) and their private commands are called by name, as their menus and buttons do.
+''' </summary>
+Public Class ArchiviTests
+    Implements IDisposable
+
+    Private ReadOnly Cartella As String = IO.Path.Combine(IO.Path.GetTempPath(), "archivi_" & Guid.NewGuid().ToString("N"))
+    Private ReadOnly Database As String = IO.Path.Combine(Cartella, "bees.mdb")
+    Private ReadOnly ConnessioneOriginale As Object = Global.BEES.My.MySettings.Default("beesConnectionString")
+    Private ReadOnly Finestre As New List(Of Form)
+
+    Public Sub New()
+        Dim Sql As String = IO.Path.GetDirectoryName(New Uri(GetType(ArchiviTests).Assembly.CodeBase).LocalPath)
+        Do Until IO.File.Exists(IO.Path.Combine(Sql, "src", "GestoreArchivio", "bees.sql"))
+            Sql = IO.Path.GetDirectoryName(Sql)
+        Loop
+        Sql = IO.Path.Combine(Sql, "src", "GestoreArchivio", "bees.sql")
+        IO.Directory.CreateDirectory(Cartella)
+        Dim Crea As New ProcessStartInfo("sh", "-c ""sqlite3 -bail '" & Database & "' < '" & Sql & "'""") With {.UseShellExecute = False}
+        Using P As Process = Process.Start(Crea)
+            P.WaitForExit()
+            Assert.Equal(0, P.ExitCode)
+        End Using
+        Global.BEES.My.MySettings.Default("beesConnectionString") = "Driver=SQLite3;Database=" & Database & ";NoCreat=1"
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        For Each F As Form In Finestre
+            F.Dispose()
+        Next
+        Global.BEES.My.MySettings.Default("beesConnectionString") = ConnessioneOriginale
+        IO.Directory.Delete(Cartella, True)
+    End Sub
+
+    Private Function Apri(Of T As {Form, New})(ByVal Prepara As Action(Of T)) As T
+        Dim F As New T
+        Finestre.Add(F)
+        Prepara(F)
+        F.Show()
+        Application.DoEvents()
+        Return F
+    End Function
+
+    Private Shared Sub Comando(ByVal F As Object, ByVal Nome As String)
+        F.GetType().GetMethod(Nome, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(F, Nothing)
+    End Sub
+
+    Private Function Leggi(ByVal Sql As String) As Object
+        Using Cn As New OdbcConnection(Global.BEES.My.MySettings.Default.beesConnectionString)
+            Cn.Open()
+            Return New OdbcCommand(Sql, Cn).ExecuteScalar()
+        End Using
+    End Function
+
+    ' ---- the jobs --------------------------------------------------------------------------------
+
+    <Fact>
+    Public Sub Impostazione_PuntaAlDatabaseAccantoAlProgramma()
+        Dim Predefinita As String = CStr(Global.BEES.My.MySettings.Default.Properties("beesConnectionString").DefaultValue)
+        Global.BEES.My.MySettings.Default("beesConnectionString") = Predefinita
+        Assert.Equal("Driver=SQLite3;Database=" & Application.StartupPath & "/GestoreArchivio/bees.mdb;NoCreat=1",
+                     Global.BEES.My.MySettings.Default.beesConnectionString)
+    End Sub
+
+    <Fact>
+    Public Sub Componenti_Load_RiempieLeTreCategorie_ChiusuraSalva()
+        Dim F As frmViewArchiveComponenti = Apri(Of frmViewArchiveComponenti)(Sub(X) X.connettiFormEsterni(Nothing, 3, "Nuovo componente", True))
+        Assert.Equal(3, F.BdsPareti.tbPareti.Rows.Count)
+        Assert.Equal(2, F.BdsPorteFinestre.tbPorteFinestre.Rows.Count)
+        Assert.Equal(5, F.BdsPontiTermici.tbPontiTermici.Count)
+
+        ' New wall, then the window is closed: FormClosed saves it.
+        Comando(F, "archivioNuovoItem")
+        F.Close()
+        Assert.Equal(4L, CLng(Leggi("SELECT COUNT(*) FROM tbPareti")))
+    End Sub
+
+    <Fact>
+    Public Sub Materiali_NuovoInCategoria_SalvaTutto_NuovaRiga_MaterialeScelto_Intatto()
+        Dim F As frmViewArchiveMateriali = Apri(Of frmViewArchiveMateriali)(Sub(X) X.connettiFormEsterni(Nothing, Nothing, True))
+        F.TbTipoMaterialiBindingSource.Position = F.TbTipoMaterialiBindingSource.Find("CATEGORIA", "Isolanti")
+        Comando(F, "filtraVisualizzazioneItem")
+        Comando(F, "archivioNuovoItem")
+        Comando(F, "archivioSalvaTutto")
+
+        Assert.Equal("Isolanti", Leggi("SELECT CATEGORIA FROM tbMateriali WHERE NOME = 'XX000 _0'"))
+        Assert.Equal(2, CInt(Leggi("SELECT SALVATAGGIO FROM tbMateriali WHERE NOME = 'XX000 _0'")))
+        ' The material that was selected before "new" keeps its values and its default state.
+        Assert.Equal(1, CInt(Leggi("SELECT SALVATAGGIO FROM tbMateriali WHERE NOME = 'Polistirene espanso EPS'")))
+        Assert.Equal(0.035, CDbl(Leggi("SELECT LAMBDA FROM tbMateriali WHERE NOME = 'Polistirene espanso EPS'")))
+    End Sub
+
+    <Fact>
+    Public Sub Generatori_Nuovo_SalvaSingolo_Utente_DefaultNonSiCancella()
+        Dim F As frmViewArchiveGeneratori = Apri(Of frmViewArchiveGeneratori)(Sub(X) X.initVis(False))
+        Comando(F, "archivioNuovoItem")
+        Comando(F, "archivioSalvaSingleItem")
+        Assert.Equal(2, CInt(Leggi("SELECT SALVATAGGIO FROM tbGeneratori WHERE Descrizione = 'Marca generatore Modello generatore'")))
+
+        ' A default generator stays, after delete and save.
+        F.TbGeneratoriBindingSource.Position = 0
+        Comando(F, "modificaEliminaItem")
+        Comando(F, "archivioSalvaTutto")
+        Assert.Equal(4L, CLng(Leggi("SELECT COUNT(*) FROM tbGeneratori")))
+    End Sub
+
+    ' ---- the rules they rest on ------------------------------------------------------------------
+
+    <Fact>
+    Public Sub Componenti_MaterialeInUso_SoloSeUnoStratoLoUsa()
+        Dim F As New frmViewArchiveComponenti
+        Finestre.Add(F)
+        F.loadArchiviComponenti()
+        Assert.True(F.presenzaMaterialeComponenti(1))   ' plaster, in the walls
+        Assert.True(F.presenzaMaterialeComponenti(9))   ' glass, only in the windows
+        Assert.False(F.presenzaMaterialeComponenti(7))  ' rock wool, in no layer
+    End Sub
+
+    <Fact>
+    Public Sub Componenti_Ricerca_FiltraPerNome_SuTutteLeCategorie()
+        Dim F As frmViewArchiveComponenti = Apri(Of frmViewArchiveComponenti)(Sub(X) X.connettiFormEsterni(Nothing, 3, "Nuovo componente", True))
+        F.GetType().GetField("gStringaRicercaFreeText", BindingFlags.NonPublic Or BindingFlags.Instance Or BindingFlags.Public).SetValue(F, "legno")
+        Comando(F, "filtraVisualizzazioneItem")
+        Assert.Equal(0, F.TbParetiBindingSource.Count)
+        Assert.Equal(2, F.TbPorteFinestreBindingSource.Count)
+        Assert.Equal(0, F.TbPontiTermiciBindingSource.Count)
+    End Sub
+
+End Class
