@@ -225,12 +225,7 @@ Partial Public Class FormMain
     End Sub
     'ISTRUZIONI-------------------------------------------------------------------------------------------------
     Private Sub PictureBox5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox5.Click
-        Try
-            Process.Start(Mes(1040), "open")
-        Catch ex As System.ComponentModel.Win32Exception
-            'Mono non passa l'indirizzo all'apertura del desktop: lo si passa a xdg-open
-            Process.Start("xdg-open", Mes(1040))
-        End Try
+        ApriConDesktop(Mes(1040))
     End Sub
 
 

@@ -11,4 +11,16 @@ Module LibraryPath
 
     End Sub
 
+    ''' <summary>
+    ''' Hands a file or an address to the desktop's opener. Mono has no shell opener here: there
+    ''' it goes to xdg-open.
+    ''' </summary>
+    Public Sub ApriConDesktop(ByVal Nome As String)
+        Try
+            Process.Start(Nome, "open")
+        Catch ex As System.ComponentModel.Win32Exception
+            Process.Start("xdg-open", Nome)
+        End Try
+    End Sub
+
 End Module

@@ -80,12 +80,7 @@ Module Report_Dettaglio_Text
         sw.Close()
 
         ' Opened only after Close, so all text is written to disk.
-        Try
-            System.Diagnostics.Process.Start(Nome_File, "open")
-        Catch ex As System.ComponentModel.Win32Exception
-            'Mono non passa il file all'apertura del desktop: lo si passa a xdg-open
-            System.Diagnostics.Process.Start("xdg-open", Nome_File)
-        End Try
+        ApriConDesktop(Nome_File)
 
     End Sub
 

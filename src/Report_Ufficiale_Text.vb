@@ -398,12 +398,7 @@ Module Report_Ufficiale_Text
 
         fileWriter.Close()
         'Libera l'oggetto
-        Try
-            Process.Start(nomefile, "open")
-        Catch ex As System.ComponentModel.Win32Exception
-            'Mono non passa il file all'apertura del desktop: lo si passa a xdg-open
-            Process.Start("xdg-open", nomefile)
-        End Try
+        ApriConDesktop(nomefile)
 
 
     End Sub
