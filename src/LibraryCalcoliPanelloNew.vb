@@ -508,10 +508,12 @@ Module LibraryCalcoliPanelloNew
     Private Sub Imposta_formato_Intero(ByVal tipoOB As TipoOggetto, ByRef sender As Object _
                                    , Optional ByVal Minimo As Double = Double.MinValue _
                                    , Optional ByVal Massimo As Double = Double.MaxValue)
+        ' An empty field counts as 0, as when the panels are read.
+        If sender.Text = "" Then sender.Text = "0"
         Select Case tipoOB
             Case TipoOggetto.COMBO
                 Dim COMBO1 As ComboBox = CType(sender, ComboBox)
-                ' Empty text, a lone sign or a lone separator cannot convert to Double and throws
+                ' A lone sign or a lone separator cannot convert to Double and throws
                 ' InvalidCastException, and nothing here catches it.
                 Dim NumeroControllo As Double = CType(COMBO1.Text, Double)
                 Controllo_Numerico_NP(NumeroControllo, Minimo, Massimo)
@@ -537,12 +539,13 @@ Module LibraryCalcoliPanelloNew
 
     ''' <summary>
     ''' On Enter, parses, clamps and rewrites a decimal value in Formato, falling back to N2. The
-    ''' same conversion exception as in Imposta_formato_Intero applies to empty or sign-only text.
+    ''' same conversion exception as in Imposta_formato_Intero applies to sign-only text.
     ''' </summary>
     Private Sub Imposta_formato_Single(ByVal tipoOB As TipoOggetto, ByRef sender As Object _
                                    , Optional ByVal Formato As String = Nothing _
                                    , Optional ByVal Minimo As Double = Double.MinValue _
                                    , Optional ByVal Massimo As Double = Double.MaxValue)
+        If sender.Text = "" Then sender.Text = "0"
         Select Case tipoOB
             Case TipoOggetto.COMBO
                 Dim COMBO1 As ComboBox = CType(sender, ComboBox)

@@ -430,8 +430,8 @@ Module LibraryPanel1
             myZona.IZona.Check_dettagli_App_Int = 0
         End If
 
-        MyFr.ComboBox7.Text = String.Format(Mes(412), myZona.IZona.Q_Occupanti)
-        MyFr.ComboBox43.Text = String.Format(Mes(412), myZona.IZona.Q_Apparati)
+        MyFr.ComboBox7.SelectedIndex = Array.IndexOf(Vett_Occupanti, myZona.IZona.Q_Occupanti)
+        MyFr.ComboBox43.SelectedIndex = Array.IndexOf(Vett_Apparati, myZona.IZona.Q_Apparati)
 
         MyFr.TextBox130.Text = String.Format(Mes(412), myZona.IZona.Q_Illuminazione)
         MyFr.TextBox69.Text = String.Format(Mes(412), myZona.IZona.Q_SistemiInterni)
@@ -468,9 +468,8 @@ Module LibraryPanel1
             MyFr.CheckBox9.CheckState = CheckState.Unchecked
         End If
 
-        ' Saving stores the table value for the selected item, not the combo text.
-        ' Set_Ventilazione_Dati_Zona writes that number back as combo text; it does not select an
-        ' item.
+        ' Saving stores the table value for the selected item, not the combo text;
+        ' Set_Ventilazione_Dati_Zona selects the item of the stored value.
         myZona.IZona.Q_Occupanti = Vett_Occupanti(MyFr.ComboBox7.SelectedIndex)
         myZona.IZona.Q_Apparati = Vett_Apparati(MyFr.ComboBox43.SelectedIndex)
         If MyFr.TextBox130.Text = "" Then MyFr.TextBox130.Text = String.Format(Mes(412), 0)

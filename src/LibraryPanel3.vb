@@ -1530,9 +1530,11 @@ Module LibraryPanel3
         '# ver 157bh
         ComponenteTemporaneo.ConnessoAdArchivio = 0
         ComponenteTemporaneo.TipoNomeComponente = ""
-        ' The list is emptied rather than set to Nothing. The refresh therefore rebuilds the
-        ' element combo with only its first entry, and n_el becomes 0.
-        If Not (ComponenteTemporaneo.VettoreElementi Is Nothing) Then ComponenteTemporaneo.VettoreElementi.Clear()
+        ' The list is replaced by an empty one rather than set to Nothing. The refresh therefore
+        ' rebuilds the element combo with only its first entry, and n_el becomes 0. A new list,
+        ' not Clear(): the stored component shares this list until the panel is saved, so a
+        ' disconnection answered No on leaving keeps the component's layers.
+        If Not (ComponenteTemporaneo.VettoreElementi Is Nothing) Then ComponenteTemporaneo.VettoreElementi = New ArrayList
 
 
         'sitemati i dati di input e i dati di inout

@@ -176,7 +176,10 @@ Partial Public Class frmViewArchiveComponenti
             End Try
 
             ' Arguments are the current material layer position, then the current wall position.
-            aggiornaSpessoreStratoPareti(TcParetiMaterialiBindingSource.Position, TbParetiBindingSource.Position, value)
+            ' The update refilters the layers the grid shows; run inside Enter, Mono's grid then
+            ' moves to a row it has dropped and the program ends. It runs once the key is handled.
+            Dim strato As Integer = TcParetiMaterialiBindingSource.Position, parete As Integer = TbParetiBindingSource.Position
+            Me.BeginInvoke(New MethodInvoker(Sub() aggiornaSpessoreStratoPareti(strato, parete, value)))
         End If
 
     End Sub
@@ -193,7 +196,9 @@ Partial Public Class frmViewArchiveComponenti
 
             End Try
 
-            aggiornaSpessoreStratoPorteFinestre(TcPorteMaterialiBindingSource.Position, TbPorteFinestreBindingSource.Position, value)
+            ' Deferred as for walls above.
+            Dim strato As Integer = TcPorteMaterialiBindingSource.Position, porta As Integer = TbPorteFinestreBindingSource.Position
+            Me.BeginInvoke(New MethodInvoker(Sub() aggiornaSpessoreStratoPorteFinestre(strato, porta, value)))
         End If
     End Sub
 

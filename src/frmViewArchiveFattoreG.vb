@@ -24,7 +24,7 @@ Public Class frmViewArchiveFattoreG
     ''' Closing the form writes any pending changes to the database, so edits that were never saved
     ''' explicitly are still stored.
     ''' </summary>
-    Private Sub frmViewArchiveFattoreG_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
+    Private Sub frmViewArchiveFattoreG_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.FormClosed
         archivioSalvaDefault()
     End Sub
 

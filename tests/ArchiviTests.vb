@@ -133,4 +133,50 @@ Public Class ArchiviTests
         Assert.Equal(0, F.TbPontiTermiciBindingSource.Count)
     End Sub
 
+    <Fact>
+    Public Sub Componenti_SpessoreStrato_RicalcolaStratoEParete()
+        Dim F As frmViewArchiveComponenti = Apri(Of frmViewArchiveComponenti)(Sub(X) X.connettiFormEsterni(Nothing, 3, "Nuovo componente", True))
+        ' The first wall's inner plaster (lambda 0.70) becomes 3 cm thick: R = 0.03 / 0.70.
+        F.GetType().GetMethod("aggiornaSpessoreStratoPareti", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(F, New Object() {0, 0, 3.0})
+        Dim Strato As DataRow = F.TcParetiMaterialiBindingSource.List(0).Row
+        Assert.Equal(0.043, CDbl(Strato("RESISTENZA")))
+        Assert.Equal(23.256, CDbl(Strato("TRASMITTANZA")))
+        ' The wall sums its three layers: 0.043 + 0.347 + 0.021.
+        Dim Parete As DataRow = F.TbParetiBindingSource.List(0).Row
+        Assert.Equal(3, CInt(Parete("NUM_ELEMS")))
+        Assert.Equal(0.411, CDbl(Parete("RESISTENZA")))
+        Assert.Equal(2.433, CDbl(Parete("TRASMITTANZA")))
+    End Sub
+
+    <Fact>
+    Public Sub FattoreG_EsportaNellaFinestra_ChiusuraDopoShowDialogSalva()
+        Dim C As frmViewArchiveComponenti = Apri(Of frmViewArchiveComponenti)(Sub(X) X.connettiFormEsterni(Nothing, 1, "Finestra legno vetro singolo", True))
+        Dim F As frmViewArchiveFattoreG = Apri(Of frmViewArchiveFattoreG)(Sub(X) X.connettiFormEsterni(C))
+        F.TbFattoreGBindingSource.Position = 1
+        Comando(F, "archivioEsportaItem")
+        Assert.Equal(0.75, CDbl(C.TbPorteFinestreBindingSource.List(C.TbPorteFinestreBindingSource.Position).Row("FATT_SOLARE_G")))
+
+        ' A window shown with ShowDialog raises FormClosed and is not disposed: closing saves.
+        Comando(F, "archivioNuovoItem")
+        F.GetType().GetMethod("OnFormClosed", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(F, New Object() {New FormClosedEventArgs(CloseReason.UserClosing)})
+        Assert.Equal(4, CInt(Leggi("SELECT SALVATAGGIO FROM tbFattoreG WHERE NOME = 'Nuovo Fattore G'")))
+    End Sub
+
+    <Fact>
+    Public Sub Comuni_OgniRicercaMostraIComuniTrovati()
+        Dim Cartella As String = IO.Path.GetDirectoryName(New Uri(GetType(ArchiviTests).Assembly.CodeBase).LocalPath)
+        Dim F As New Frm_Comuni
+        Finestre.Add(F)
+        Using Cn As New OdbcConnection(STRINGCONNECT_COMUNI & IO.Path.Combine(Cartella, "Archivi", "BeesComGen.mdb"))
+            Cn.Open()
+            F.GetType().GetField("Cn", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(F, Cn)
+            ' Each search rebuilds the grid's table; the second one must show its own town too.
+            For Each Nome As String In {"MIL", "TOR"}
+                F.TextBox1.Text = Nome
+                F.IsertComune(F.TextBox1, Keys.R)
+                Assert.Equal(If(Nome = "MIL", "MILANO", "TORINO"), CStr(F.DataGridView1.Rows(0).Cells(1).FormattedValue))
+            Next
+        End Using
+    End Sub
+
 End Class

@@ -6,8 +6,8 @@ Imports BEES.LibraryStrutture
 ''' <summary>
 ''' Calculation jobs through LibraryDllConn with the Beesmath stand-in: component U, Glaser check
 ''' and its results grid, the whole-building run and its sums.
-''' The panel routine CalcoloCOMP_Temporaneo reads panel 3 of FormMain, so the component is
-''' computed here by CalcoloCOMP_Progetto, the routine Calcolo_Generale runs for stored components.
+''' Stored components are computed by CalcoloCOMP_Progetto, the routine Calcolo_Generale runs; the
+''' panel jobs (Button14/8, Button3, Button4/7) run on the panels of the main window, at the end.
 ''' </summary>
 Public Class CalcoliTests
 
@@ -315,6 +315,261 @@ Public Class CalcoliTests
             Fraz(CInt(Sup / 2) - 1) = P.fraz_solare_acqua.Take(12).Sum()
         Next
         Assert.True(Fraz(1) > Fraz(0) AndAlso Fraz(0) > 0)
+    End Sub
+
+    ' ---------------------------------------------------------------------------------------------
+    ' Panel jobs: the buttons of the main window (default instance of FormMain), reading their input
+    ' from the panel boxes and writing the results back into them.
+    ' ---------------------------------------------------------------------------------------------
+
+    Private Shared Pronta As FormMain
+
+    ''' <summary>
+    ''' The main window as Form1_Load leaves panels 1-3, without showing it: once per instance (filled
+    ''' again, the bound combos lose their selection), the owner-drawn combos they read and their
+    ''' Load_In_Name_Panel steps. No handle is needed: the form gives the combos a BindingContext.
+    ''' GTree only fills the zone combos here.
+    ''' </summary>
+    Private Shared Function Finestra() As FormMain
+        Dim F As FormMain = Global.BEES.My.MyProject.Forms.FormMain
+        If F Is Pronta Then Return F
+        If GTree Is Nothing Then GTree = New LibraryAlbero.GestoreAlbero(New TreeView)
+        PrepraCoeffOccupanti(F.ComboBox7)
+        PrepraCoeffApparati(F.ComboBox43)
+        PrepraColore_Com(F.ComboBox47)
+        Load_In_Name_Panel1(F)
+        Load_In_Name_Panel2(F)
+        Load_In_Name_Panel3(F)
+        Pronta = F
+        Return F
+    End Function
+
+    ''' <summary>A click on the button as the window raises it, through its Handles clause.</summary>
+    Private Shared Sub Premi(ByVal B As Button)
+        GetType(Button).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(B, {EventArgs.Empty})
+    End Sub
+
+    Private Shared Function N2(ByVal V As Double) As String
+        Return String.Format(Mes(412), V)
+    End Function
+
+    Private Shared Function Cella(ByVal Gri As DataGridView, ByVal Riga As Integer, ByVal Col As Integer) As Double
+        Return CDbl(CType(Gri.DataSource, DataTable).Rows(Riga)(Col))
+    End Function
+
+    ''' <summary>
+    ''' Button14 (panel 3) on a wall typed as R struttura: U, R and the heat shown; a new R or area
+    ''' typed in the boxes changes them; the limit colours U. A thermal bridge takes its psi.
+    ''' </summary>
+    <Fact>
+    Public Sub Panel3_Button14_ComponenteDaiCampi()
+        Progetto_Di_Prova()
+        Dim F As FormMain = Finestra()
+        NuovaZONA(0, "Locale")
+        Nuova_Parete(0, 0, 0)
+        Dim C As StrAlb_Gestore = Coord(0, 0, 0)
+        Nuovo_Comp(C, COMPONENTE_TIPO_DLL.PARETE,
+                   Function(K)
+                       K.IComponente.sup_totale = 10
+                       K.IComponente.Resistenza_Struttura = 1.5
+                       K.IComponente.Limite_Trasm = 0.5
+                       K.VettoreElementi = Nothing
+                       Return K
+                   End Function)
+        ' What selecting the component in the tree does (Load_PerCorso, Set_Data_To_Panel3).
+        ComponenteTemporaneo = Leggi_Comp(C)
+        Set_Data_To_Panel3(F, ComponenteTemporaneo, 0)
+        Assert.Equal(N2(1.5), F.TextBox27.Text)
+
+        Premi(F.Button14)
+        Dim U1 As Double = 1 / (RSI + 1.5 + RSE)
+        Assert.Equal(N2(U1), F.TextBox45.Text)
+        Assert.Equal(N2(1 / U1), F.TextBox46.Text)
+        Assert.Equal(Drawing.Color.Tomato, F.TextBox45.BackColor)
+        Dim Q1 As Double = Cella(F.DataGridView6, 0, 1)
+        Assert.True(Q1 < 0)
+        Assert.Equal(ComponenteTemporaneo.IComponente.Q_trasmessoI, Q1)
+
+        ' R 3 and 20 m² typed in: lower U, under the limit, and the loss follows U x A.
+        F.TextBox27.Text = N2(3)
+        F.TextBox11.Text = N2(20)
+        Premi(F.Button14)
+        Dim U2 As Double = 1 / (RSI + 3 + RSE)
+        Assert.Equal(N2(U2), F.TextBox45.Text)
+        Assert.Equal(Drawing.Color.LightGreen, F.TextBox45.BackColor)
+        Assert.Equal(Q1 * U2 * 20 / (U1 * 10), Cella(F.DataGridView6, 0, 1), TOLL)
+
+        ' A thermal bridge: psi over the length typed in panel 3.
+        Nuovo_Comp(Coord(0, 0, 1), COMPONENTE_TIPO_DLL.PONTE, Function(K) K)
+        ComponenteTemporaneo = Leggi_Comp(Coord(0, 0, 1))
+        Set_Data_To_Panel3(F, ComponenteTemporaneo, 0)
+        F.TextBox116.Text = N2(5)
+        F.TextBox134.Text = N2(0.3)
+        Premi(F.Button14)
+        Assert.Equal(N2(0.3), F.TextBox45.Text)
+        Assert.Equal(5.0, ComponenteTemporaneo.IComponente.sup_totale)
+        Assert.Equal(Q1 * 0.3 * 5 / (U1 * 10), Cella(F.DataGridView6, 0, 1), TOLL)
+    End Sub
+
+    ''' <summary>
+    ''' Button8 (window detail, panel 3): frame and glass areas and frame perimeter from H x W,
+    ''' frame width and sashes, then U and Ug. A frame wider than half the height (bad input)
+    ''' leaves no glass: all frame, no perimeter, U of the frame.
+    ''' </summary>
+    <Fact>
+    Public Sub Panel3_Button8_FinestraDettaglio_TelaioTroppoLargo()
+        Progetto_Di_Prova()
+        Dim F As FormMain = Finestra()
+        NuovaZONA(0, "Locale")
+        Nuova_Parete(0, 0, 0)
+        Dim C As StrAlb_Gestore = Coord(0, 0, 0)
+        Nuovo_Comp(C, COMPONENTE_TIPO_DLL.FINESTRA,
+                   Function(K)
+                       K.FLag_Calcolo_Aree_finestra = 1
+                       K.Altezza = 1.5
+                       K.Larghezza = 1.2
+                       K.Larghezza_Legno = 10
+                       K.Numero_Ante = 2
+                       K.IComponente.Trasmittanza_Vetro = 1.4
+                       K.IComponente.Trasmittanza_Telaio = 2
+                       K.IComponente.Fattore_Solare_G = 0.6
+                       K.IComponente.Fattore_Tenda = 1
+                       Return K
+                   End Function)
+        ComponenteTemporaneo = Leggi_Comp(C)
+        Set_Data_To_Panel3(F, ComponenteTemporaneo, 0)
+        Assert.Equal(CheckState.Checked, F.CheckBox11.CheckState)
+
+        Premi(F.Button8)
+        ' Frame: 2 x 0.1 x 1.2 + 3 x 0.1 x (1.5 - 0.2); perimeter 2 x (1.2 - 0.3) + 2 x 2 x 1.3.
+        Assert.Equal(N2(1.8), F.TextBox11.Text)
+        Assert.Equal(N2(0.63), F.TextBox102.Text)
+        Assert.Equal(N2(1.17), F.TextBox122.Text)
+        Assert.Equal(N2(7), F.TextBox123.Text)
+        Dim Ug As Double = 1 / (1 / 1.4 + RSI + RSE)
+        Assert.Equal(N2(Ug), F.TextBox6.Text)
+        Assert.Equal(N2((1.17 * Ug + 0.63 * 2) / 1.8), F.TextBox45.Text)
+        Assert.Equal(COMPONENTE_TIPO_DLL.FINESTRA, CType(ComponenteTemporaneo.IComponente.tipo, COMPONENTE_TIPO_DLL))
+        Assert.True(Cella(F.DataGridView6, 1, 1) > 0)
+
+        ' 80 cm of frame on a 1.5 m window.
+        F.TextBox141.Text = N2(80)
+        Premi(F.Button8)
+        Assert.Equal(N2(1.8), F.TextBox102.Text)
+        Assert.Equal(N2(0), F.TextBox122.Text)
+        Assert.Equal(N2(0), F.TextBox123.Text)
+        Assert.Equal(N2(2), F.TextBox45.Text)
+        Assert.Equal(0.0, Cella(F.DataGridView6, 1, 1))
+    End Sub
+
+    ''' <summary>
+    ''' Button3 (panel 2): a partition without components from its U (or R) and area; one with
+    ''' components from theirs, the U/R boxes locked and H x W not matching their area flagged.
+    ''' </summary>
+    <Fact>
+    Public Sub Panel2_Button3_ParteDaiCampi_O_DaiComponenti()
+        Progetto_Di_Prova()
+        Dim F As FormMain = Finestra()
+        NuovaZONA(0, "Locale")
+        Nuova_Parete(0, 0, 0)
+        Nuova_Parete(0, 1, 0)
+        Nuovo_Comp(Coord(0, 1, 0), COMPONENTE_TIPO_DLL.PARETE, Function(K) Comp_Muro(K, Strato(30, 0.25)))
+        Nuovo_Comp(Coord(0, 1, 1), COMPONENTE_TIPO_DLL.PARETE,
+                   Function(K)
+                       K.IComponente.sup_totale = 2
+                       K.IComponente.Resistenza_Struttura = 0.5
+                       K.VettoreElementi = Nothing
+                       Return K
+                   End Function)
+        Assert.Equal(0, Calcolo_Generale())
+
+        Dim Z As EZona = VettoreZone(0)
+        DivisorioTemporaneo = Z.VettoreDivisori(0)
+        Set_Data_To_Panel2(F, DivisorioTemporaneo)
+        F.TextBox9.Text = N2(12)
+        F.TextBox33.Text = N2(0.5)
+        Premi(F.Button3)
+        Assert.Equal(N2(0.5), F.TextBox33.Text)
+        Assert.Equal(N2(2), F.TextBox43.Text)
+        Assert.False(F.TextBox33.ReadOnly)
+        ' Design power: U A (Ti - Te,design) = 0.5 x 12 x (20 - -5), a loss.
+        Assert.Equal(-150.0, Cella(F.DataGridView3, 0, 4), TOLL)
+        ' Twice the area, and U from R 4 with no U typed.
+        F.TextBox9.Text = N2(24)
+        F.TextBox33.Text = N2(0)
+        F.TextBox43.Text = N2(4)
+        Premi(F.Button3)
+        Assert.Equal(N2(0.25), F.TextBox33.Text)
+        Assert.Equal(-150.0, Cella(F.DataGridView3, 0, 4), TOLL)
+
+        ' With components: area and U are theirs, H x W (3 x 4) checked against their 12 m².
+        DivisorioTemporaneo = Z.VettoreDivisori(1)
+        Set_Data_To_Panel2(F, DivisorioTemporaneo)
+        F.TextBox8.Text = N2(3)
+        F.TextBox65.Text = N2(4)
+        Premi(F.Button3)
+        Dim U As Double = (10 / (RSI + 1.2 + RSE) + 2 / (RSI + 0.5 + RSE)) / 12
+        Assert.Equal(N2(12), F.TextBox9.Text)
+        Assert.Equal(N2(U), F.TextBox33.Text)
+        Assert.True(F.TextBox33.ReadOnly AndAlso F.TextBox43.ReadOnly)
+        Assert.Equal(Drawing.Color.LightGreen, F.TextBox8.BackColor)
+        F.TextBox65.Text = N2(5)
+        Premi(F.Button3)
+        Assert.Equal(Drawing.Color.Tomato, F.TextBox8.BackColor)
+        Assert.Equal(Drawing.Color.Tomato, F.TextBox65.BackColor)
+    End Sub
+
+    ''' <summary>
+    ''' Button4 and Button7 (panel 1): ventilation from the air changes and volume typed in, internal
+    ''' gains from the total per m², the partitions' transmission, and the need; more air changes,
+    ''' more need.
+    ''' </summary>
+    <Fact>
+    Public Sub Panel1_Button4_Button7_LocaleDaiCampi()
+        Progetto_Di_Prova()
+        Dim F As FormMain = Finestra()
+        NuovaZONA(0, "Locale")
+        Nuova_Parete(0, 0, 0)
+        Nuovo_Comp(Coord(0, 0, 0), COMPONENTE_TIPO_DLL.PARETE, Function(K) Comp_Muro(K, Strato(30, 0.25)))
+        Assert.Equal(0, Calcolo_Generale())
+        Dim Z As EZona = VettoreZone(0)
+        Dim Qtr As Double = Z.IZona.Q_trasmessoI
+
+        ZonaTemporanea = Z
+        Set_Data_To_Panel1(F, ZonaTemporanea)
+        F.TextBox3.Text = N2(20)
+        F.TextBox117.Text = N2(60)
+        F.TextBox55.Text = N2(0.5)
+        F.TextBox99.Text = N2(4)
+        Premi(F.Button4)
+        Dim Gri As DataGridView = F.DataGridView2
+        Assert.Equal(Qtr, Cella(Gri, 0, 1), TOLL)
+        Assert.Equal(-0.34 * 0.5 * 60 * (20 - -5), Cella(Gri, 1, 4), TOLL)
+        Assert.Equal(4.0 * 20, Cella(Gri, 4, 4), TOLL)
+        Dim Fabb As Double = -(Cella(Gri, 0, 1) + Cella(Gri, 1, 1)) - (Cella(Gri, 2, 1) + Cella(Gri, 3, 1) + Cella(Gri, 4, 1))
+        Assert.True(Fabb > 0)
+        Assert.Equal(Fabb, Cella(Gri, 5, 1), TOLL)
+        Assert.Equal(CDbl(N2(Fabb / (3.6 * 20))), Cella(Gri, 6, 1), TOLL)
+        Assert.Equal(60.0, ZonaTemporanea.IZona.Volume)
+
+        ' The same from Button7, with twice the air changes.
+        F.TextBox55.Text = N2(1)
+        Premi(F.Button7)
+        Assert.Equal(-0.34 * 1 * 60 * (20 - -5), Cella(Gri, 1, 4), TOLL)
+        Assert.True(Cella(Gri, 5, 1) > Fabb)
+
+        ' A zone with itemised gains (CheckBox9), occupants and apparatus of item 1: shown and
+        ' computed again, it keeps them (0.9 + 0.74 W/m² over 20 m²).
+        Dim Zd As EZona = ZonaTemporanea
+        Zd.IZona.Check_dettagli_App_Int = 1
+        Zd.IZona.Q_Occupanti = Vett_Occupanti(1)
+        Zd.IZona.Q_Apparati = Vett_Apparati(1)
+        ZonaTemporanea = Zd
+        Set_Data_To_Panel1(F, ZonaTemporanea)
+        Assert.Equal(CheckState.Checked, F.CheckBox9.CheckState)
+        Premi(F.Button4)
+        Assert.Equal((0.9 + 0.74) * 20, Cella(Gri, 4, 4), TOLL)
+        Assert.Equal({1, 1}, {F.ComboBox7.SelectedIndex, F.ComboBox43.SelectedIndex})
     End Sub
 
 End Class

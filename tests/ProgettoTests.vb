@@ -144,6 +144,28 @@ Public Class ProgettoTests
     End Sub
 
     ''' <summary>
+    ''' Panel 3, double-click on the archive reference (Disconetti_Componente_da_Archivio) of the
+    ''' component picked in the tree: the panel's copy loses its layers, the stored component keeps
+    ''' them until the panel is saved (a No on leaving must not lose them).
+    ''' </summary>
+    <Fact>
+    Public Sub Panel3_ScollegaDaArchivio_StratiDelComponenteRestano()
+        ProgettoAMano()
+        Dim F As FormMain = Global.BEES.My.MyProject.Forms.FormMain
+        Dim H As IntPtr = F.Handle
+        PrepraColore_Com(F.ComboBox47)
+        Load_In_Name_Panel3(F)
+        ' What selecting the component in the tree does (GestoreAlbero, Load_PerCorso).
+        ComponenteTemporaneo = Comp(0, 0, 0)
+        ComponenteTemporaneo.ConnessoAdArchivio = 1
+
+        Disconetti_Componente_da_Archivio(F, 0)
+        Assert.Equal(0, ComponenteTemporaneo.VettoreElementi.Count)
+        Assert.Equal("0", F.TextBox121.Text)
+        Assert.Equal(2, Comp(0, 0, 0).VettoreElementi.Count)
+    End Sub
+
+    ''' <summary>
     ''' BeesSet.bee is kept beside the program (here the test host's folder); whatever was there is
     ''' put back.
     ''' </summary>
