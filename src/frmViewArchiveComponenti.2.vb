@@ -23,6 +23,9 @@ Partial Public Class frmViewArchiveComponenti
         ' reperisce tutti i parametri dall'interfaccia (file XML)
         Label2.Text = LibraryMessaggi.Mes(972)
         Label3.Text = LibraryMessaggi.Mes(972)
+        ' Mono lays a ToolStripTextBox out 0 pixels wide (.NET keeps the designer's width): the
+        ' search box keeps the designer's 100 pixels through the minimum size of the box it hosts.
+        tsTextBoxModificaTrova.TextBox.MinimumSize = New Size(100, 0)
         '****************** parametri materiali isolanti
         Me.TcPorteMaterialiTableAdapter.Fill(Me.BdsMateriali.tcPorteMateriali)
         Me.TcParetiMaterialiTableAdapter.Fill(Me.BdsMateriali.tcParetiMateriali)

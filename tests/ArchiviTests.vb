@@ -111,7 +111,47 @@ Public Class ArchiviTests
         Assert.Equal(4L, CLng(Leggi("SELECT COUNT(*) FROM tbGeneratori")))
     End Sub
 
+    <Fact>
+    Public Sub Componenti_CopiaIncolla_SalvaTutto_Taglia()
+        Dim F As frmViewArchiveComponenti = Apri(Of frmViewArchiveComponenti)(Sub(X) X.connettiFormEsterni(Nothing, 3, "Nuovo componente", True))
+        F.TbParetiBindingSource.Position = 0
+        Comando(F, "modificaCopiaItem")
+        Comando(F, "modificaIncollaItem")
+        ' The second pasted wall is cut again before the save: one copy is saved, as a user wall.
+        Comando(F, "modificaIncollaItem")
+        Comando(F, "modificaTagliaItem")
+        Comando(F, "archivioSalvaTutto")
+        Assert.Equal(4L, CLng(Leggi("SELECT COUNT(*) FROM tbPareti")))
+        Assert.Equal(2, CInt(Leggi("SELECT SALVATAGGIO FROM tbPareti WHERE NOME = 'Muratura in mattoni pieni 28 cm' AND ID = 4")))
+    End Sub
+
+    <Fact>
+    Public Sub Materiali_EliminaNonUsato_DefaultResta()
+        Dim F As frmViewArchiveMateriali = Apri(Of frmViewArchiveMateriali)(Sub(X) X.connettiFormEsterni(Nothing, Nothing, True))
+        ' The pasted copy of the first plaster (a user material no layer uses) goes; the plaster
+        ' itself, a default, stays.
+        Comando(F, "modificaCopiaItem")
+        Comando(F, "modificaIncollaItem")
+        Comando(F, "modificaEliminaItem")
+        F.TbMaterialiBindingSource.Position = 0
+        Comando(F, "modificaEliminaItem")
+        Comando(F, "archivioSalvaTutto")
+        Assert.Equal(1L, CLng(Leggi("SELECT COUNT(*) FROM tbMateriali WHERE NOME = 'Intonaco di calce e gesso'")))
+        Assert.Equal(11L, CLng(Leggi("SELECT COUNT(*) FROM tbMateriali")))
+    End Sub
+
     ' ---- the rules they rest on ------------------------------------------------------------------
+
+    <Fact>
+    Public Sub Componenti_RicercaCheAccorciaLaLista_RiportaLaPosizioneNellaLista()
+        Dim F As frmViewArchiveComponenti = Apri(Of frmViewArchiveComponenti)(Sub(X) X.connettiFormEsterni(Nothing, 3, "Nuovo componente", True))
+        F.TbParetiBindingSource.Position = 2
+        F.GetType().GetField("gStringaRicercaFreeText", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(F, "cassa")
+        Comando(F, "filtraVisualizzazioneItem")
+        Assert.Equal(0, F.TbParetiBindingSource.Position)
+        Assert.Equal("Muratura a cassa vuota isolata", F.NOMETextBox1.Text)
+        F.TbParetiBindingSource.EndEdit()
+    End Sub
 
     <Fact>
     Public Sub Componenti_MaterialeInUso_SoloSeUnoStratoLoUsa()
@@ -155,6 +195,8 @@ Public Class ArchiviTests
         F.TbFattoreGBindingSource.Position = 1
         Comando(F, "archivioEsportaItem")
         Assert.Equal(0.75, CDbl(C.TbPorteFinestreBindingSource.List(C.TbPorteFinestreBindingSource.Position).Row("FATT_SOLARE_G")))
+        ' ... and shows in the window's field (Mono leaves a bound field as it was).
+        Assert.Equal(0.75, CDbl(C.FATT_SOLARE_GTextBox.Text))
 
         ' A window shown with ShowDialog raises FormClosed and is not disposed: closing saves.
         Comando(F, "archivioNuovoItem")
