@@ -476,11 +476,15 @@ Partial Public Class frmViewArchiveComponenti
                 newValue = 0
             End If
             ' chi ha cambiato? trasmittanza o resistenza?
+            ' The computed box is written into the row here: Mono's EndEdit leaves out a text set
+            ' by code (.NET's writes every bound box into the row), so the save kept R = 0.
             If txt.Name = "TRASMITTANZATextBox" Then
                 ' cambiata prima
                 RESISTENZATextBox.Text = newValue
+                RESISTENZATextBox.DataBindings("Text").WriteValue()
             Else
                 TRASMITTANZATextBox.Text = newValue
+                TRASMITTANZATextBox.DataBindings("Text").WriteValue()
             End If
             TbParetiBindingSource.EndEdit()
             setIncoerenzaPareti()
@@ -510,8 +514,10 @@ Partial Public Class frmViewArchiveComponenti
         If txt.Name = "TRASMITTANZATextBox" Then
             ' cambiata prima
             RESISTENZATextBox.Text = newValue
+            RESISTENZATextBox.DataBindings("Text").WriteValue()
         Else
             TRASMITTANZATextBox.Text = newValue
+            TRASMITTANZATextBox.DataBindings("Text").WriteValue()
         End If
         TbParetiBindingSource.EndEdit()
         setIncoerenzaPareti()

@@ -189,6 +189,17 @@ Public Class ArchiviTests
     End Sub
 
     <Fact>
+    Public Sub Componenti_TrasmittanzaSenzaStrati_ResistenzaSalvata()
+        Dim F As frmViewArchiveComponenti = Apri(Of frmViewArchiveComponenti)(Sub(X) X.connettiFormEsterni(Nothing, 3, "Nuovo componente", True))
+        Comando(F, "archivioNuovoItem")
+        ' U = 0.5 typed with Enter in a wall without layers: the box computes R = 2, and the save keeps it.
+        F.TRASMITTANZATextBox.Text = "0.5"
+        F.GetType().GetMethod("inputValidazioneNumeroPareti_KeyPress", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(F, New Object() {F.TRASMITTANZATextBox, New KeyPressEventArgs(vbCr)})
+        Comando(F, "archivioSalvaTutto")
+        Assert.Equal(2.0, CDbl(Leggi("SELECT RESISTENZA FROM tbPareti WHERE ID = 4")))
+    End Sub
+
+    <Fact>
     Public Sub FattoreG_EsportaNellaFinestra_ChiusuraDopoShowDialogSalva()
         Dim C As frmViewArchiveComponenti = Apri(Of frmViewArchiveComponenti)(Sub(X) X.connettiFormEsterni(Nothing, 1, "Finestra legno vetro singolo", True))
         Dim F As frmViewArchiveFattoreG = Apri(Of frmViewArchiveFattoreG)(Sub(X) X.connettiFormEsterni(C))
