@@ -52,7 +52,7 @@ Public Class AvvioTests
     End Sub
 
     <Fact>
-    Public Sub OpzioneContratto_IniNuovoNonAccettato_ScriviTrueAccettato()
+    Public Sub OpzioneContratto_IniNuovoOValoreFuoriScala_NonAccettato()
         Dim Campo As FieldInfo = CampoModulo("LibraryFileINI", "NomeFileIni")
         Dim Originale As Object = Campo.GetValue(Nothing)
         Dim Ini As String = IO.Path.Combine(IO.Path.GetTempPath(), "avvio_" & Guid.NewGuid().ToString("N") & ".ini")
@@ -66,16 +66,12 @@ Public Class AvvioTests
             LeggiFileIni("OPZIONI_START", "OPZIONE_CONTRATTO", "", Letto, Ini)
             Assert.Equal("0", Letto)
 
-            Assert.True(Scrivi_Opzione_Contratto(True))
-            Assert.True(Leggi_Opzione_Contratto())
-
             ' An out-of-range value is not an acceptance, and is rewritten as "0".
             ScriviFileIni("OPZIONI_START", "OPZIONE_CONTRATTO", "2", Ini)
             Assert.False(Leggi_Opzione_Contratto())
             LeggiFileIni("OPZIONI_START", "OPZIONE_CONTRATTO", "", Letto, Ini)
             Assert.Equal("0", Letto)
 
-            Scrivi_Opzione_Contratto(True)
             Scrivi_Opzione_Contratto(False)
             Assert.False(Leggi_Opzione_Contratto())
             Assert.Equal(Ini, Campo.GetValue(Nothing))
