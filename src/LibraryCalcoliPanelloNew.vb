@@ -509,7 +509,7 @@ Module LibraryCalcoliPanelloNew
                                    , Optional ByVal Minimo As Double = Double.MinValue _
                                    , Optional ByVal Massimo As Double = Double.MaxValue)
         ' An empty field counts as 0, as when the panels are read.
-        If sender.Text = "" Then sender.Text = "0"
+        If sender.Text = "" Then sender.Text = String.Format(Mes(412), 0)
         Select Case tipoOB
             Case TipoOggetto.COMBO
                 Dim COMBO1 As ComboBox = CType(sender, ComboBox)
@@ -545,7 +545,7 @@ Module LibraryCalcoliPanelloNew
                                    , Optional ByVal Formato As String = Nothing _
                                    , Optional ByVal Minimo As Double = Double.MinValue _
                                    , Optional ByVal Massimo As Double = Double.MaxValue)
-        If sender.Text = "" Then sender.Text = "0"
+        If sender.Text = "" Then sender.Text = String.Format(Mes(412), 0)
         Select Case tipoOB
             Case TipoOggetto.COMBO
                 Dim COMBO1 As ComboBox = CType(sender, ComboBox)

@@ -33,8 +33,13 @@ Module LibraryGestioneSalvataggio
         ''' modified, 2 modified, 3 new.
         ''' </summary>
         Public Function Stato(ByVal Livello As Integer) As Integer
-            If Nuovo(Livello) Then Return If(Modificato(Livello), 0, 3)
-            Return If(Modificato(Livello), 2, 1)
+            If Nuovo(Livello) Then
+                If Modificato(Livello) Then Return 0 Else Return 3
+            ElseIf Modificato(Livello) Then
+                Return 2
+            Else
+                Return 1
+            End If
         End Function
 
         ''' <summary>
@@ -143,7 +148,14 @@ Module LibraryGestioneSalvataggio
         ''' Prima picks the "Salvare Prima …" texts Mes(326..329) instead of Mes(318..325).
         ''' </summary>
         Private Function Chiedi(ByVal Stile As MsgBoxStyle, Optional ByVal Prima As Boolean = False) As Boolean
-            Dim Testo As String = If(Prima, Mes(326 + LivelloAperto), Mes(If(Nuovo(LivelloAperto), 318, 319) + 2 * LivelloAperto))
+            Dim Testo As String
+            If Prima Then
+                Testo = Mes(326 + LivelloAperto)
+            ElseIf Nuovo(LivelloAperto) Then
+                Testo = Mes(318 + 2 * LivelloAperto)
+            Else
+                Testo = Mes(319 + 2 * LivelloAperto)
+            End If
             Select Case MsgBox(Testo, Stile, Mes(50))
                 Case MsgBoxResult.Yes
                     GTree.SalvaElementoAlbero(LivelloAperto)

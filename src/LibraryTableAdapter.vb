@@ -9,7 +9,7 @@ Public MustInherit Class LibraryTableAdapter
 
     Private ReadOnly sqlSelect As String
 
-    Public Property ClearBeforeFill As Boolean
+    Public ClearBeforeFill As Boolean
 
     Protected Sub New(ByVal nomeTabella As String)
         sqlSelect = "SELECT * FROM " & nomeTabella
@@ -26,7 +26,8 @@ Public MustInherit Class LibraryTableAdapter
         Using Cn As New OdbcConnection(My.Settings.beesConnectionString)
             Dim da As New OdbcDataAdapter(sqlSelect, Cn)
             ' key only in the WHERE: doubles read back through the driver do not compare equal
-            Dim cb As New OdbcCommandBuilder(da) With {.ConflictOption = ConflictOption.OverwriteChanges}
+            Dim cb As New OdbcCommandBuilder(da)
+            cb.ConflictOption = ConflictOption.OverwriteChanges
             Return da.Update(dataTable)
         End Using
     End Function

@@ -2,21 +2,18 @@ Module LibraryZona
 
     ''' <summary>
     ''' Shows in Label136 the edit state of the element in the visible panel, from the blocks of
-    ''' four texts Mes(520..535). Runs on every timer tick, so any failure is ignored.
+    ''' four texts Mes(520..535). Runs on every timer tick.
     ''' </summary>
     Public Sub Aggiorna_TSS_EDIT()
-        Try
-            If FormMain.Panel1.Visible Then
-                FormMain.Label136.Text = Mes(520 + GSave.Stato(1))
-            ElseIf FormMain.Panel2.Visible Then
-                FormMain.Label136.Text = Mes(524 + GSave.Stato(2))
-            ElseIf FormMain.Panel3.Visible Then
-                FormMain.Label136.Text = Mes(528 + GSave.Stato(3))
-            ElseIf FormMain.Panel4.Visible Then
-                FormMain.Label136.Text = Mes(532 + GSave.Stato(0))
-            End If
-        Catch
-        End Try
+        If FormMain.Panel1.Visible Then
+            FormMain.Label136.Text = Mes(520 + GSave.Stato(1))
+        ElseIf FormMain.Panel2.Visible Then
+            FormMain.Label136.Text = Mes(524 + GSave.Stato(2))
+        ElseIf FormMain.Panel3.Visible Then
+            FormMain.Label136.Text = Mes(528 + GSave.Stato(3))
+        ElseIf FormMain.Panel4.Visible Then
+            FormMain.Label136.Text = Mes(532 + GSave.Stato(0))
+        End If
     End Sub
 
     ''' <summary>

@@ -16,7 +16,7 @@ Module LibrayRisultatiLibraryRisultatiIgro
 
     ''' <summary>
     ''' Pressione selects the alternate headers Mes(1038) and Mes(1039) with the suffix Mes(1013).
-    ''' INIT never passes it, so the default headers are always used.
+    ''' INIT never passes it; Set_Dati_GrigliaRisultati_Igro passes it for the vapour pressures.
     ''' </summary>
     Private Sub Compila_Grilgia_Risultati_Igro(ByRef gri As DataGridView, Optional ByVal Pressione As Boolean = False, Optional ByVal vect(,) As Double = Nothing)
         '12 mesi

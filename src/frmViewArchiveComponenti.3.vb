@@ -163,6 +163,8 @@ Partial Public Class frmViewArchiveComponenti
     ''' Read-only cells are skipped. A value that fails to parse leaves value at its default of 0,
     ''' and that 0 is still passed on as the layer thickness.
     ''' </summary>
+    Private Delegate Sub AggiornaSpessoreStrato(ByVal indStrato As Integer, ByVal indComponente As Integer, ByVal nuovoSpessore As Double)
+
     Private Sub dgvPareti_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvPareti.CellEndEdit
         Dim dataGrid As DataGridView
 
@@ -178,8 +180,7 @@ Partial Public Class frmViewArchiveComponenti
             ' Arguments are the current material layer position, then the current wall position.
             ' The update refilters the layers the grid shows; run inside Enter, Mono's grid then
             ' moves to a row it has dropped and the program ends. It runs once the key is handled.
-            Dim strato As Integer = TcParetiMaterialiBindingSource.Position, parete As Integer = TbParetiBindingSource.Position
-            Me.BeginInvoke(New MethodInvoker(Sub() aggiornaSpessoreStratoPareti(strato, parete, value)))
+            Me.BeginInvoke(New AggiornaSpessoreStrato(AddressOf aggiornaSpessoreStratoPareti), TcParetiMaterialiBindingSource.Position, TbParetiBindingSource.Position, value)
         End If
 
     End Sub
@@ -197,8 +198,7 @@ Partial Public Class frmViewArchiveComponenti
             End Try
 
             ' Deferred as for walls above.
-            Dim strato As Integer = TcPorteMaterialiBindingSource.Position, porta As Integer = TbPorteFinestreBindingSource.Position
-            Me.BeginInvoke(New MethodInvoker(Sub() aggiornaSpessoreStratoPorteFinestre(strato, porta, value)))
+            Me.BeginInvoke(New AggiornaSpessoreStrato(AddressOf aggiornaSpessoreStratoPorteFinestre), TcPorteMaterialiBindingSource.Position, TbPorteFinestreBindingSource.Position, value)
         End If
     End Sub
 

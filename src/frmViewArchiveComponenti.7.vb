@@ -57,8 +57,8 @@ Partial Public Class frmViewArchiveComponenti
 
     Private Sub archivioSalvaDefault()
 
-        ' Validate pushes any value still being typed in a bound control into its source before
-        ' the edits are committed.
+        ' ValidaCampoAttivo pushes any value still being typed in a bound control into its source
+        ' before the edits are committed.
         ArchivioBindingSource.ValidaCampoAttivo(Me)
 
         TcParetiMaterialiBindingSource.EndEdit()

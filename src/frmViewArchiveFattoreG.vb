@@ -24,7 +24,7 @@ Public Class frmViewArchiveFattoreG
     ''' Closing the form writes any pending changes to the database, so edits that were never saved
     ''' explicitly are still stored.
     ''' </summary>
-    Private Sub frmViewArchiveFattoreG_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.FormClosed
+    Private Sub frmViewArchiveFattoreG_FormClosed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.FormClosed
         archivioSalvaDefault()
     End Sub
 
@@ -151,7 +151,7 @@ Public Class frmViewArchiveFattoreG
     End Sub
 
     ''' <summary>
-    ''' Validate and EndEdit push any open cell edit into the row first. Without them, the edit in
+    ''' ValidaCampoAttivo and EndEdit push any open cell edit into the row first. Without them, the edit in
     ''' progress would be left out of Update.
     ''' </summary>
     Private Sub archivioSalvaDefault()

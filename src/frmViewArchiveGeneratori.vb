@@ -59,7 +59,7 @@ Public Class frmViewArchiveGeneratori
     ''' Closing the form writes every pending change, including rows removed with Cancella or
     ''' Taglia, through archivioSalvaDefault.
     ''' </summary>
-    Private Sub frmViewArchiveGeneratori_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.FormClosed
+    Private Sub frmViewArchiveGeneratori_FormClosed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.FormClosed
         archivioSalvaDefault()  'salva tutto
     End Sub
 #End Region

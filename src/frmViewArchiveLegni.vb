@@ -20,7 +20,7 @@ Public Class frmViewArchiveLegni
     ''' Closing the form writes all pending row changes to the database, including rows removed with
     ''' delete or cut.
     ''' </summary>
-    Private Sub frmViewArchiveLegni_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.FormClosed
+    Private Sub frmViewArchiveLegni_FormClosed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.FormClosed
         Call archivioSalvaDefault()
     End Sub
 

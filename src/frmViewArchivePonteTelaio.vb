@@ -38,7 +38,7 @@ Public Class frmViewArchivePonteTelaio
 #Region "-------------------------- FORM --------------------------------------"
 
     'Gestione eventi di Form
-    Private Sub frmViewArchiveLegni_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.FormClosed
+    Private Sub frmViewArchivePonteTelaio_FormClosed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.FormClosed
         ' Closing the form writes any pending grid changes to the database, so an unsaved edit is
         ' not lost when the window is closed (a window shown with ShowDialog is not disposed then).
         archivioSalvaDefault()

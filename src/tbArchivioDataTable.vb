@@ -16,14 +16,20 @@ Public MustInherit Class tbArchivioDataTable
     '''ID (AutoIncrement key), NOME, the other given columns and the Double column colonnaValore.
     '''</summary>
     Protected Shared Function ColonneItem(ByVal colonnaValore As String, ByVal ParamArray altre() As DataColumn) As DataColumn()
-        Dim colonne As New List(Of DataColumn) From {New DataColumn("ID", GetType(Integer)) With {.AutoIncrement = True}, Colonna("NOME", 50)}
+        Dim colonne As New List(Of DataColumn)
+        Dim id As New DataColumn("ID", GetType(Integer))
+        id.AutoIncrement = True
+        colonne.Add(id)
+        colonne.Add(Colonna("NOME", 50))
         colonne.AddRange(altre)
         colonne.Add(New DataColumn(colonnaValore, GetType(Double)))
         Return colonne.ToArray()
     End Function
 
     Protected Shared Function Colonna(ByVal nome As String, Optional ByVal lunghezza As Integer = -1) As DataColumn
-        Return New DataColumn(nome, GetType(String)) With {.MaxLength = lunghezza}
+        Dim c As New DataColumn(nome, GetType(String))
+        c.MaxLength = lunghezza
+        Return c
     End Function
 
     Public ReadOnly Property Count() As Integer

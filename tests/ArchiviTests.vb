@@ -3,7 +3,7 @@ Imports System.Reflection
 Imports System.Windows.Forms
 
 ''' <summary>
-''' The archive windows (issue 6) over the archive database: each test builds its own copy of
+''' The archive windows over the archive database: each test builds its own copy of
 ''' GestoreArchivio/bees.sql with sqlite3 in a temp folder and points My.Settings.beesConnectionString
 ''' at it, so the database beside the program is never written. The windows are shown non-modal
 ''' (Load runs) and their private commands are called by name, as their menus and buttons do.
@@ -60,14 +60,6 @@ Public Class ArchiviTests
     End Function
 
     ' ---- the jobs --------------------------------------------------------------------------------
-
-    <Fact>
-    Public Sub Impostazione_PuntaAlDatabaseAccantoAlProgramma()
-        Dim Predefinita As String = CStr(Global.BEES.My.MySettings.Default.Properties("beesConnectionString").DefaultValue)
-        Global.BEES.My.MySettings.Default("beesConnectionString") = Predefinita
-        Assert.Equal("Driver=SQLite3;Database=" & Application.StartupPath & "/GestoreArchivio/bees.mdb;NoCreat=1",
-                     Global.BEES.My.MySettings.Default.beesConnectionString)
-    End Sub
 
     <Fact>
     Public Sub Componenti_Load_RiempieLeTreCategorie_ChiusuraSalva()

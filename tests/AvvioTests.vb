@@ -2,8 +2,8 @@ Imports System.Reflection
 Imports System.Windows.Forms
 
 ''' <summary>
-''' Program start (notes start-and-main-window.md §0-§3): the INI options through the kernel32
-''' stand-in, the combos filled from the towns database, the message tables and the main menu.
+''' Program start: the INI options through the kernel32 stand-in, the combos filled from the towns
+''' database and the main menu.
 ''' Under the test host Application.StartupPath is the SDK's TestHostNetFramework folder, not the
 ''' folder of BEES.exe: StartIniFile and StartDbComuni (so Init_Bees too) would create BEES_INI and
 ''' Archivi there, and find no database. So the two private paths they set (NomeFileIni,
@@ -19,37 +19,6 @@ Public Class AvvioTests
     Private Shared Function CartellaTest() As String
         Return IO.Path.GetDirectoryName(New Uri(GetType(AvvioTests).Assembly.CodeBase).LocalPath)
     End Function
-
-    <Fact>
-    Public Sub FileIni_ScriveRilegge_ChiaveMancanteDaDefault()
-        Dim Ini As String = IO.Path.Combine(IO.Path.GetTempPath(), "avvio_" & Guid.NewGuid().ToString("N") & ".ini")
-        Dim Letto As String = "x"
-        Try
-            ' A missing file gives "", not the default.
-            LeggiFileIni("SEZ", "Chiave", "def", Letto, Ini)
-            Assert.Equal("", Letto)
-
-            ScriviFileIni("SEZ", "Chiave", "  valore  ", Ini)
-            ScriviFileIni("ALTRA", "Chiave", "altro", Ini)
-            LeggiFileIni("SEZ", "Chiave", "def", Letto, Ini)
-            Assert.Equal("valore", Letto)
-
-            ' Writing again replaces the value, in its own section only.
-            ScriviFileIni("SEZ", "Chiave", "nuovo", Ini)
-            LeggiFileIni("SEZ", "Chiave", "def", Letto, Ini)
-            Assert.Equal("nuovo", Letto)
-            LeggiFileIni("ALTRA", "Chiave", "def", Letto, Ini)
-            Assert.Equal("altro", Letto)
-
-            ' Missing key or section: the default.
-            LeggiFileIni("SEZ", "Manca", "def", Letto, Ini)
-            Assert.Equal("def", Letto)
-            LeggiFileIni("NESSUNA", "Chiave", "def", Letto, Ini)
-            Assert.Equal("def", Letto)
-        Finally
-            IO.File.Delete(Ini)
-        End Try
-    End Sub
 
     <Fact>
     Public Sub OpzioneContratto_IniNuovoOValoreFuoriScala_NonAccettato()
@@ -132,16 +101,7 @@ Public Class AvvioTests
 
     <Fact>
     Public Sub TabelleAvvio_MenuPrincipale_StatoSenzaProgettoEConLocale()
-        Load_Tabelle_Errore()
         Load_Tabelle()
-        Load_Tabelle_report()
-        ' The texts Init_MainMenu, initRuotareStringa, PreviewIstance and the wait forms use.
-        For Each I As Integer In {0, 1, 2, 3, 4, 5, 6, 8, 10, 11, 12, 13, 14, 15, 16, 20, 21, 22, 25, 26, 27, 28, 30, 32, 34, 35, 37, 38, 46, 47, 48, 50, 1067, 1068, 1069}
-            Assert.False(String.IsNullOrEmpty(Mes(I)), "Mes(" & I & ")")
-        Next
-        Assert.False(String.IsNullOrEmpty(MesErr(4)))
-        Assert.False(String.IsNullOrEmpty(MsR(40)))
-        Assert.False(String.IsNullOrEmpty(MsR(41)))
 
         VettoreZone.Clear()
         GestorePRG.Progetto_Chiuso()

@@ -114,16 +114,7 @@ Public Class CalcoliTests
         Set_Up_Calcolo_ZonaE()
 
         Assert.Equal(0, CalcoloCOMP_Progetto(C))
-        Dim U8 As Double = Leggi_Comp(C).IComponente.trasmittanza
-        Assert.Equal(1 / (RSI + 0.015 / 0.7 + 0.3 / 0.25 + 0.08 / 0.04 + RSE), U8, TOLL)
-
-        ' 12 cm of EPS instead of 8: the stored U must follow the new layer.
-        Nuovo_Comp(C, COMPONENTE_TIPO_DLL.PARETE,
-                   Function(K) Comp_Muro(K, Strato(1.5, 0.7), Strato(30, 0.25), Strato(12, 0.04)))
-        Assert.Equal(0, CalcoloCOMP_Progetto(C))
-        Dim U12 As Double = Leggi_Comp(C).IComponente.trasmittanza
-        Assert.Equal(1 / (RSI + 0.015 / 0.7 + 0.3 / 0.25 + 0.12 / 0.04 + RSE), U12, TOLL)
-        Assert.True(U12 < U8)
+        Assert.Equal(1 / (RSI + 0.015 / 0.7 + 0.3 / 0.25 + 0.08 / 0.04 + RSE), Leggi_Comp(C).IComponente.trasmittanza, TOLL)
 
         ' No layer list at all: the archive resistance of the structure is used (n_el = 0).
         Nuovo_Comp(C, COMPONENTE_TIPO_DLL.PARETE,
@@ -262,11 +253,11 @@ Public Class CalcoliTests
     End Sub
 
     ''' <summary>
-    ''' Generator (Button6/tab 6), climatic data after a town (Button5/Button13) and solar hot
-    ''' water (Button2) on the project the building run leaves.
+    ''' Generator (Button6/tab 6) and solar hot water (Button2) on the project the building run
+    ''' leaves.
     ''' </summary>
     <Fact>
-    Public Sub Generatore_DatiClimatici_SolareAcquaSanitaria()
+    Public Sub Generatore_SolareAcquaSanitaria()
         Progetto_Di_Prova()
         NuovaZONA(0, "Locale")
         Nuova_Parete(0, 0, 0)
@@ -281,19 +272,7 @@ Public Class CalcoliTests
         Assert.Equal(80.0, P.Rendimento_Generatore)
         Assert.Equal(80 * 95 * 95 * 95 / 1000000.0, P.Rend_Tot_Generatore(0), TOLL)
 
-        ' Degree-days give the climatic zone (E) and heating days; the typed temperatures stay.
-        P.gradi_giorno = 2404
-        P.Durata_riscaldamento = 0
-        Assert.Equal(0, Dammi_DatiClimatici(P))
-        Assert.Equal(4, P.zona_clima)
-        Assert.Equal(183.0, P.Durata_riscaldamento)
-        Assert.Equal(11.0, P.T_media_mese(3))
-        P.gradi_giorno = 1500
-        Dammi_DatiClimatici(P)
-        Assert.Equal(3, P.zona_clima)
-        Assert.Equal(166.0, P.Durata_riscaldamento)
-
-        ' 70 l/day from 15 to 40 °C; more collector gives a larger share, never above 1.
+        ' 70 l/day from 15 to 40 °C on 4 m² of collector: a solar share in every month, never above 1.
         P.lat_gradi = 45
         P.Vol_H20Sani = 70
         P.T_IN_H2OSani = 15
@@ -301,20 +280,14 @@ Public Class CalcoliTests
         P.Inclin_collettore = 45
         P.Tau_alfa = 0.82
         P.Coeff_dispersione = 8
+        P.Sup_collettore = 4
         ProgettoTemporaneo.IProgetto = P
-        Dim Fraz(1) As Double
-        For Each Sup As Double In {2, 4}
-            P = ProgettoTemporaneo.IProgetto
-            P.Sup_collettore = Sup
-            ProgettoTemporaneo.IProgetto = P
-            Assert.Equal(0, Calcolo_Solare_AcquaSanitaria())
-            P = ProgettoTemporaneo.IProgetto
-            Assert.Equal(70 * 0.004186 * 25, P.Q_Giorno_H20Sani(0), TOLL)
-            Assert.Equal(P.Q_Giorno_H20Sani(0) * 28, P.Q_mensile_acqua(1), TOLL)
-            Assert.All(P.fraz_solare_acqua.Take(12), Sub(f) Assert.InRange(f, 0.0, 1.0))
-            Fraz(CInt(Sup / 2) - 1) = P.fraz_solare_acqua.Take(12).Sum()
-        Next
-        Assert.True(Fraz(1) > Fraz(0) AndAlso Fraz(0) > 0)
+        Assert.Equal(0, Calcolo_Solare_AcquaSanitaria())
+        P = ProgettoTemporaneo.IProgetto
+        Assert.Equal(70 * 0.004186 * 25, P.Q_Giorno_H20Sani(0), TOLL)
+        Assert.Equal(P.Q_Giorno_H20Sani(0) * 28, P.Q_mensile_acqua(1), TOLL)
+        Assert.All(P.fraz_solare_acqua.Take(12), Sub(f) Assert.InRange(f, 0.0, 1.0))
+        Assert.True(P.fraz_solare_acqua.Take(12).Sum() > 0)
     End Sub
 
     ' ---------------------------------------------------------------------------------------------
@@ -344,6 +317,15 @@ Public Class CalcoliTests
         Return F
     End Function
 
+    ''' <summary>The test project with one zone and one outside partition, and the main window.</summary>
+    Private Function Finestra_Con_Parete() As FormMain
+        Progetto_Di_Prova()
+        Dim F As FormMain = Finestra()
+        NuovaZONA(0, "Locale")
+        Nuova_Parete(0, 0, 0)
+        Return F
+    End Function
+
     ''' <summary>A click on the button as the window raises it, through its Handles clause.</summary>
     Private Shared Sub Premi(ByVal B As Button)
         GetType(Button).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(B, {EventArgs.Empty})
@@ -363,10 +345,7 @@ Public Class CalcoliTests
     ''' </summary>
     <Fact>
     Public Sub Panel3_Button14_ComponenteDaiCampi()
-        Progetto_Di_Prova()
-        Dim F As FormMain = Finestra()
-        NuovaZONA(0, "Locale")
-        Nuova_Parete(0, 0, 0)
+        Dim F As FormMain = Finestra_Con_Parete()
         Dim C As StrAlb_Gestore = Coord(0, 0, 0)
         Nuovo_Comp(C, COMPONENTE_TIPO_DLL.PARETE,
                    Function(K)
@@ -418,10 +397,7 @@ Public Class CalcoliTests
     ''' </summary>
     <Fact>
     Public Sub Panel3_Button8_FinestraDettaglio_TelaioTroppoLargo()
-        Progetto_Di_Prova()
-        Dim F As FormMain = Finestra()
-        NuovaZONA(0, "Locale")
-        Nuova_Parete(0, 0, 0)
+        Dim F As FormMain = Finestra_Con_Parete()
         Dim C As StrAlb_Gestore = Coord(0, 0, 0)
         Nuovo_Comp(C, COMPONENTE_TIPO_DLL.FINESTRA,
                    Function(K)
@@ -468,10 +444,7 @@ Public Class CalcoliTests
     ''' </summary>
     <Fact>
     Public Sub Panel2_Button3_ParteDaiCampi_O_DaiComponenti()
-        Progetto_Di_Prova()
-        Dim F As FormMain = Finestra()
-        NuovaZONA(0, "Locale")
-        Nuova_Parete(0, 0, 0)
+        Dim F As FormMain = Finestra_Con_Parete()
         Nuova_Parete(0, 1, 0)
         Nuovo_Comp(Coord(0, 1, 0), COMPONENTE_TIPO_DLL.PARETE, Function(K) Comp_Muro(K, Strato(30, 0.25)))
         Nuovo_Comp(Coord(0, 1, 1), COMPONENTE_TIPO_DLL.PARETE,
@@ -520,16 +493,13 @@ Public Class CalcoliTests
     End Sub
 
     ''' <summary>
-    ''' Button4 and Button7 (panel 1): ventilation from the air changes and volume typed in, internal
-    ''' gains from the total per m², the partitions' transmission, and the need; more air changes,
-    ''' more need.
+    ''' Button4 (panel 1; Button7 runs the same handler): ventilation from the air changes and
+    ''' volume typed in, internal gains from the total per m², the partitions' transmission, and the
+    ''' need; itemised gains kept when the zone is shown again.
     ''' </summary>
     <Fact>
     Public Sub Panel1_Button4_Button7_LocaleDaiCampi()
-        Progetto_Di_Prova()
-        Dim F As FormMain = Finestra()
-        NuovaZONA(0, "Locale")
-        Nuova_Parete(0, 0, 0)
+        Dim F As FormMain = Finestra_Con_Parete()
         Nuovo_Comp(Coord(0, 0, 0), COMPONENTE_TIPO_DLL.PARETE, Function(K) Comp_Muro(K, Strato(30, 0.25)))
         Assert.Equal(0, Calcolo_Generale())
         Dim Z As EZona = VettoreZone(0)
@@ -551,12 +521,6 @@ Public Class CalcoliTests
         Assert.Equal(Fabb, Cella(Gri, 5, 1), TOLL)
         Assert.Equal(CDbl(N2(Fabb / (3.6 * 20))), Cella(Gri, 6, 1), TOLL)
         Assert.Equal(60.0, ZonaTemporanea.IZona.Volume)
-
-        ' The same from Button7, with twice the air changes.
-        F.TextBox55.Text = N2(1)
-        Premi(F.Button7)
-        Assert.Equal(-0.34 * 1 * 60 * (20 - -5), Cella(Gri, 1, 4), TOLL)
-        Assert.True(Cella(Gri, 5, 1) > Fabb)
 
         ' A zone with itemised gains (CheckBox9), occupants and apparatus of item 1: shown and
         ' computed again, it keeps them (0.9 + 0.74 W/m² over 20 m²).

@@ -7,43 +7,26 @@ Imports BEES.LibraryGestioneFileProgetto
 
 ''' <summary>
 ''' Project file (.bes) and company data file, through LibraryLSProgetto and Library_FileDitta.
-''' The tree is a TreeView of our own with no AfterSelect handler. Saving goes to a temp file named
-''' in the module's private NomeFileProgetto, as after an Open, so no Save dialog is shown.
+''' Saving goes to a temp file named in the module's private NomeFileProgetto, as after an Open,
+''' so no Save dialog is shown.
 ''' </summary>
 Public Class ProgettoTests
-    Implements IDisposable
+    Inherits GlobaliDiProva
 
     Private Shared ReadOnly CampoNomeFile As FieldInfo = GetType(FormMain).Assembly.GetType("BEES.LibraryLSProgetto").GetField("NomeFileProgetto", BindingFlags.NonPublic Or BindingFlags.Static)
-    Private ReadOnly OldTree As LibraryAlbero.GestoreAlbero = GTree
-    Private ReadOnly OldSave As GestoreSalvataggio = GSave
-    Private ReadOnly OldPRG As GestoreSalvataggioFileprogetto = GestorePRG
-    Private ReadOnly OldZone As ArrayList = VettoreZone
-    Private ReadOnly OldProgetto As Eprogetto = ProgettoTemporaneo
-    Private ReadOnly OldDatiE As STR_Dati_Edificio = STR_DatiE
-    Private ReadOnly OldDatiO As STR_Dati_Operatore = STR_DatiO
-    Private ReadOnly OldCommand As String = Command_Valore
     Private ReadOnly OldNomeFile As Object = CampoNomeFile.GetValue(Nothing)
-    Private ReadOnly Albero As New TreeView
     Private ReadOnly FileBes As String = IO.Path.Combine(IO.Path.GetTempPath(), "progetto_" & Guid.NewGuid().ToString("N") & ".bes")
 
     Public Sub New()
-        Load_Tabelle()
-        GTree = New LibraryAlbero.GestoreAlbero(Albero)
-        GSave = New GestoreSalvataggio
-        GestorePRG = New GestoreSalvataggioFileprogetto
-        VettoreZone = New ArrayList
         Clear_ProgettoTemporaneo()
         Clear_STR_DatiE()
         Clear_STR_DatiO()
     End Sub
 
-    Public Sub Dispose() Implements IDisposable.Dispose
-        GTree = OldTree : GSave = OldSave : GestorePRG = OldPRG : VettoreZone = OldZone
-        ProgettoTemporaneo = OldProgetto : STR_DatiE = OldDatiE : STR_DatiO = OldDatiO
-        Command_Valore = OldCommand
+    Public Overrides Sub Dispose()
         CampoNomeFile.SetValue(Nothing, OldNomeFile)
         IO.File.Delete(FileBes)
-        Albero.Dispose()
+        MyBase.Dispose()
     End Sub
 
     Private Shared Function Comp(ByVal z As Integer, ByVal d As Integer, ByVal c As Integer) As EComponente

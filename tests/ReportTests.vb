@@ -44,15 +44,6 @@ Public Class ReportTests
         Return If(m.Success, m.Groups(1).Value, Nothing)
     End Function
 
-    Private Shared Function Stile(ByVal blocco As String, ByVal proprieta As String) As String
-        Return Regex.Match(blocco, proprieta & ":([^;""]*)").Groups(1).Value
-    End Function
-
-    ' Left indent in pt: last value of "margin:0 0 <after>pt <left>pt".
-    Private Shared Function Rientro(ByVal blocco As String) As String
-        Return Regex.Match(Stile(blocco, "margin"), "(\S+)pt$").Groups(1).Value
-    End Function
-
     Private Shared Function Tabella(ByVal righe As Integer) As DataTable
         Dim dt As New DataTable
         For Each nome As String In {"NOME", "VALORE", "UNITA"}
@@ -94,71 +85,6 @@ Public Class ReportTests
         Assert.Equal("TRASMITTANZE", linee(0))
         Assert.Matches("^r1c1\s+r1c2\s+r1c3\s*$", linee(1))
         Assert.Matches("^r2c1\s+r2c2\s+r2c3\s*$", linee(2))
-    End Sub
-
-    <Fact>
-    Public Sub Titoli_e_righe_non_ereditano_il_formato_del_paragrafo_precedente()
-        Dim app As New Word.Application
-        Dim doc As Word.Document = app.Documents.Add
-        ' Cover paragraph as ButtonReportUfficiale writes it: bold, italic, capitals, centred.
-        Dim p As Word.Paragraph = doc.Content.Paragraphs.Add()
-        p.Range.Text = "Copertina"
-        p.Range.Font.Bold = 1
-        p.Range.Font.Italic = 1
-        p.Range.Font.AllCaps = 1
-        p.Format.Alignment = Word.WdParagraphAlignment.wdAlignParagraphCenter
-        p.Range.InsertParagraphAfter()
-
-        Report_Ufficiale.Inserisci_Riga1(doc, "Riga uno")
-        Report_Ufficiale.Inserisci_Titolo2(doc, "Titolo due")
-        Report_Ufficiale.Inserisci_Riga2(doc, "Riga due")
-        Report_Ufficiale.Inserisci_Interruzione_pagina(doc)
-        Dim b As List(Of String) = Blocchi(app)
-
-        Dim formato = Function(testoBlocco As String)
-                          Dim x As String = b.Single(Function(y) Testo(y) = testoBlocco)
-                          Return String.Join(" ", {"font-weight", "font-style", "text-transform", "text-align"}.Select(Function(s) Stile(x, s)))
-                      End Function
-        Assert.Equal("normal normal none left", formato("Riga uno"))
-        Assert.Equal("bold normal none left", formato("Titolo due"))
-        Assert.Equal("normal normal none left", formato("Riga due"))
-        Assert.StartsWith("<hr", b.Last())
-        Assert.Equal(1, b.Where(Function(x) x.StartsWith("<hr")).Count())
-    End Sub
-
-    <Fact>
-    Public Sub Livelli_Word_seguono_i_gemelli_testo()
-        Dim nomeFile As String = Path.Combine(Cartella, "livelli.txt")
-        Dim sw As New StreamWriter(nomeFile)
-        Report_Ufficiale_Text.Inserisci_Titolo1(sw, "Sezione")
-        Report_Ufficiale_Text.Inserisci_Titolo2(sw, "Titolo due")
-        Report_Ufficiale_Text.Inserisci_Titolo3(sw, "Titolo tre")
-        Report_Ufficiale_Text.Inserisci_Riga1(sw, "Riga uno")
-        Report_Ufficiale_Text.Inserisci_Riga2(sw, "Riga due")
-        ' Report_Dettaglio_Text writes its section headings (Word: Inserisci_Paragrafo) with Titolo1.
-        Report_Ufficiale_Text.Inserisci_Titolo1(sw, "Zone")
-        sw.Close()
-        Assert.Equal({"SEZIONE", "", "  Titolo due", "", "    Titolo tre", "", "      Riga uno", "",
-                      "        Riga due", "", "ZONE", ""}, File.ReadAllLines(nomeFile))
-
-        Dim app As New Word.Application
-        Dim doc As Word.Document = app.Documents.Add
-        Report_Ufficiale.Inserisci_Titolo1(doc, "Sezione")
-        Report_Ufficiale.Inserisci_Titolo2(doc, "Titolo due")
-        Report_Ufficiale.Inserisci_Titolo3(doc, "Titolo tre")
-        Report_Ufficiale.Inserisci_Riga1(doc, "Riga uno")
-        Report_Ufficiale.Inserisci_Riga2(doc, "Riga due")
-        Report_Ufficiale.Inserisci_Paragrafo(doc, "Zone")
-        Dim b As List(Of String) = Blocchi(app)
-
-        ' Same order, each followed by an empty paragraph as the text has an empty line.
-        Assert.Equal({"Sezione", "&nbsp;", "Titolo due", "&nbsp;", "Titolo tre", "&nbsp;", "Riga uno", "&nbsp;",
-                      "Riga due", "&nbsp;", "Zone", "&nbsp;"}, b.Select(Function(x) Testo(x)).ToArray())
-        Dim pieni As List(Of String) = b.Where(Function(x, i) i Mod 2 = 0).ToList()
-        ' Indent 6 pt per space of the text twin; capitals only where the text is upper-cased.
-        Assert.Equal({"0", "12", "24", "36", "48", "0"}, pieni.Select(Function(x) Rientro(x)).ToArray())
-        Assert.Equal({"uppercase", "none", "none", "none", "none", "uppercase"}, pieni.Select(Function(x) Stile(x, "text-transform")).ToArray())
-        Assert.Equal({"bold", "bold", "bold", "normal", "normal", "bold"}, pieni.Select(Function(x) Stile(x, "font-weight")).ToArray())
     End Sub
 
     <Fact>

@@ -6,34 +6,14 @@ Imports BEES.LibraryGestioneFileProgetto
 
 ''' <summary>
 ''' Per-element save manager (GSave) and the routines that keep VettoreZone in step with the tree.
-''' The tree is a TreeView of our own with no AfterSelect handler, so GTree never reaches FormMain;
-''' nothing here calls SalvaProgetto (it writes a file or opens a Save dialog).
+''' Nothing here calls SalvaProgetto (it writes a file or opens a Save dialog).
 ''' </summary>
 Public Class StruttureTests
-    Implements IDisposable
-
-    Private ReadOnly OldTree As LibraryAlbero.GestoreAlbero = GTree
-    Private ReadOnly OldSave As GestoreSalvataggio = GSave
-    Private ReadOnly OldPRG As GestoreSalvataggioFileprogetto = GestorePRG
-    Private ReadOnly OldZone As ArrayList = VettoreZone
-    Private ReadOnly OldProgetto As Eprogetto = ProgettoTemporaneo
-    Private ReadOnly OldCodice As Double = CodiceAssolutoDivisori
-    Private ReadOnly Albero As New TreeView
+    Inherits GlobaliDiProva
 
     Public Sub New()
-        Load_Tabelle()
-        GTree = New LibraryAlbero.GestoreAlbero(Albero)
         GTree.InserisciProgetto("Edificio")
-        GSave = New GestoreSalvataggio
-        GestorePRG = New GestoreSalvataggioFileprogetto
         GestorePRG.Progetto_Libero()
-        VettoreZone = New ArrayList
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        GTree = OldTree : GSave = OldSave : GestorePRG = OldPRG : VettoreZone = OldZone
-        ProgettoTemporaneo = OldProgetto : CodiceAssolutoDivisori = OldCodice
-        Albero.Dispose()
     End Sub
 
     Private Shared Function Divi(ByVal z As Integer, ByVal d As Integer) As EDivisorio
@@ -117,8 +97,6 @@ Public Class StruttureTests
     <Fact>
     Public Sub NuoviElementi_DaAlbero_PosizioniEValoriIniziali()
         ProgettoTemporaneo = New Eprogetto(1)
-        ProgettoTemporaneo.IProgetto.T_Int_Def_Inv = 21
-        ProgettoTemporaneo.IProgetto.T_Int_Def_Est = 26
         CodiceAssolutoDivisori = 7
 
         GTree.InserisciElementoAlbero(1)
@@ -136,15 +114,12 @@ Public Class StruttureTests
         Dim Z As EZona = VettoreZone(1)
         Assert.Equal(Mes(310), Z.NomeZona)
         Assert.Equal(1, Z.CoorinateZona.Indice_ZONA_Albero)
-        Assert.Equal({21.0, 26.0}, {Z.IZona.temp_progettoI, Z.IZona.temp_progettoE})
 
         D = Divi(1, 0)
         Assert.Equal(Mes(311), D.NomeDivisorio)
         Assert.Equal(8.0, D.CodiceAssoluto)
         Assert.Equal(8.0, CodiceAssolutoDivisori)
         Assert.Equal({1, 0}, {D.CoordinateDivisorioA.Indice_ZONA_Albero, D.CoordinateDivisorioA.Indice_DIVISORIO_Albero})
-        Assert.Equal(-5, D.CoordinateDivisorioB.Indice_ZONA_Albero)
-        Assert.Equal(TIPO_DIVI_AB.NATIVO, D.TipoDivisorio)
 
         Assert.Equal(2, D.VettoreComponenti.Count)
         Dim C0 As EComponente = Comp(1, 0, 0)

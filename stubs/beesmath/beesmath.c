@@ -66,7 +66,7 @@ typedef struct Componente {
 /* Componente_Igrometria */
 typedef struct Componente_Igrometria {
     double T_strato[132];  /* LibraryStrutture.vb:162 */   /* Private in VB */
-    double Pvap_strato[132];  /* LibraryStrutture.vb:163 */   /* Private in VB */
+    double Pvap_strato[132];  /* LibraryStrutture.vb:163 */
     double Psat_strato[132];  /* LibraryStrutture.vb:164 */   /* Private in VB */
     double g_strato[132];  /* LibraryStrutture.vb:165 */
     double gtot_strato[132];  /* LibraryStrutture.vb:166 */

@@ -1,7 +1,6 @@
-/* Stand-in for the kernel32 functions that BEES declares (LibraryIni.vb, api.vb), for running
- * under Mono on Linux. BEES.exe.config maps "kernel32" to the shared library built from this file.
- * The INI functions really read and write INI files, as the Win32 API does for a named key;
- * the locale functions answer without changing this machine's settings. */
+/* Stand-in for the kernel32 functions that BEES calls (LibraryIni.vb), for running under Mono on
+ * Linux. BEES.exe.config maps "kernel32" to the shared library built from this file.
+ * The INI functions really read and write INI files, as the Win32 API does for a named key. */
 #include <ctype.h>
 #include <stdio.h>
 #include <stdlib.h>
@@ -142,17 +141,4 @@ int WritePrivateProfileStringA(const char *app, const char *key, const char *val
     if (f && fclose(f) != 0) ok = 0;
     free(text);
     return ok;
-}
-
-/* LOCALE_SYSTEM_DEFAULT */
-unsigned GetSystemDefaultLCID(void)
-{
-    return 0x0800;
-}
-
-/* Accepted and ignored: this machine's locale settings stay as they are. */
-int SetLocaleInfoA(unsigned locale, unsigned lctype, const char *data)
-{
-    (void)locale; (void)lctype; (void)data;
-    return 1;
 }
