@@ -64,7 +64,7 @@ Partial Public Class frmViewArchiveComponenti
                     Idx = TbPorteFinestreBindingSource.List(TbPorteFinestreBindingSource.Position).Row.Item("ID")
 
                     ' The material filter is cleared so Find sees every door/window material row.
-                    ' The filter stays off here until filtraVisualizzaMateriali sets it again.
+                    ' filtraVisualizzaMateriali sets it again at the end.
                     TcPorteMaterialiBindingSource.RemoveFilter()
                     Idy = TcPorteMaterialiBindingSource.Find("ID_COMPONENTI", Idx)
                     Do While Idy >= 0
@@ -94,8 +94,11 @@ Partial Public Class frmViewArchiveComponenti
 
         End Select
 
-        ' Reapplies the name filter to all three lists after the removal.
+        ' Reapplies the name filter to all three lists after the removal, and the layer grid's
+        ' filter on the component now current.
         filtraVisualizzazioneItem()
+        filtraVisualizzaMateriali()
+        gestioneVisualizzaPannelliItem()
 
     End Sub
 

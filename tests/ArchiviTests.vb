@@ -232,4 +232,23 @@ Public Class ArchiviTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub Componenti_EliminaComponente_GrigliaStratiDelComponenteCorrente()
+        Dim F As New frmViewArchiveComponenti
+        Finestre.Add(F)
+        F.connettiFormEsterni(Nothing, 3, "Nuovo componente", True)
+        F.Show()
+        Application.DoEvents()
+        ' A pasted copy of the last wall is deleted: the grid lists the layers of the wall now current.
+        F.TbParetiBindingSource.Position = 2
+        Comando(F, "modificaCopiaItem")
+        Comando(F, "modificaIncollaItem")
+        Comando(F, "modificaEliminaItem")
+        Dim Parete As DataRow = F.TbParetiBindingSource.List(F.TbParetiBindingSource.Position).Row
+        Assert.Equal(CInt(Parete("NUM_ELEMS")), F.TcParetiMaterialiBindingSource.Count)
+        For Each Strato As DataRowView In F.TcParetiMaterialiBindingSource.List
+            Assert.Equal(Parete("ID"), Strato("ID_COMPONENTI"))
+        Next
+    End Sub
+
 End Class
