@@ -74,7 +74,7 @@ Partial Public Class frmViewArchiveMateriali
             TbMaterialiBindingSource.EndEdit()
         End If
     End Sub
-    Private Sub inputValidazioneEnum_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles STATO_AGGREGAZIONETextBox.LostFocus
+    Private Sub inputValidazioneEnum_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles STATO_AGGREGAZIONETextBox.LostFocus, STATO_AGGREGAZIONETextBox.Validating
         'ATTENZIONE : durante l'esecuzione della procedura sender.text cambia valore
         Try
             Dim dummy As Integer = sender.text
@@ -96,7 +96,7 @@ Partial Public Class frmViewArchiveMateriali
             TbMaterialiBindingSource.EndEdit()
         End If
     End Sub
-    Private Sub inputValidazioneDouble_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles PERMEABILITATextBox.LostFocus, CALORE_SPECIFICOTextBox.LostFocus, DENSITATextBox.LostFocus, LAMBDATextBox.LostFocus
+    Private Sub inputValidazioneDouble_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles PERMEABILITATextBox.LostFocus, CALORE_SPECIFICOTextBox.LostFocus, DENSITATextBox.LostFocus, LAMBDATextBox.LostFocus, PERMEABILITATextBox.Validating, CALORE_SPECIFICOTextBox.Validating, DENSITATextBox.Validating, LAMBDATextBox.Validating
         'ATTENZIONE : durante l'esecuzione della procedura sender.text cambia valore
         Try
             Dim dummy As Double = sender.text

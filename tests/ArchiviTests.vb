@@ -232,6 +232,16 @@ Public Class ArchiviTests
         End Using
     End Sub
 
+    ' Leaves a box as the focus change does: Validating, then LostFocus unless the focus is kept.
+    Private Shared Function Lascia(ByVal Casella As Control) As Boolean
+        Dim Args As New System.ComponentModel.CancelEventArgs
+        GetType(Control).GetMethod("OnValidating", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Casella, New Object() {Args})
+        If Not Args.Cancel Then
+            GetType(Control).GetMethod("OnLostFocus", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Casella, New Object() {EventArgs.Empty})
+        End If
+        Return Args.Cancel
+    End Function
+
     <Fact>
     Public Sub Componenti_EliminaComponente_GrigliaStratiDelComponenteCorrente()
         Dim F As New frmViewArchiveComponenti
@@ -249,6 +259,19 @@ Public Class ArchiviTests
         For Each Strato As DataRowView In F.TcParetiMaterialiBindingSource.List
             Assert.Equal(Parete("ID"), Strato("ID_COMPONENTI"))
         Next
+    End Sub
+
+    <Fact>
+    Public Sub Materiali_LambdaNonNumerico_DiventaZero_FuocoNonTrattenuto()
+        Dim F As New frmViewArchiveMateriali
+        Finestre.Add(F)
+        F.connettiFormEsterni(Nothing, Nothing, True)
+        F.Show()
+        Application.DoEvents()
+        Comando(F, "archivioNuovoItem")
+        F.LAMBDATextBox.Text = "abc"
+        Assert.False(Lascia(F.LAMBDATextBox))
+        Assert.Equal("0", F.LAMBDATextBox.Text)
     End Sub
 
 End Class
