@@ -265,7 +265,7 @@ Public Class frmViewArchiveGeneratori
         End If
     End Sub
 
-    Private Sub inputValidazioneNumero_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles PdTextBox.LostFocus, PfTextBox.LostFocus, PfbsTextBox.LostFocus
+    Private Sub inputValidazioneNumero_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles PdTextBox.LostFocus, PfTextBox.LostFocus, PfbsTextBox.LostFocus, PdTextBox.Validating, PfTextBox.Validating, PfbsTextBox.Validating
         Dim pTextBox As TextBox
         Dim tscurentval As Double
 
@@ -311,7 +311,7 @@ Public Class frmViewArchiveGeneratori
 
     End Sub
 
-    Private Sub inputValidazioneRTU100_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles RTU100TextBox.LostFocus, RTU30TextBox.LostFocus
+    Private Sub inputValidazioneRTU100_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles RTU100TextBox.LostFocus, RTU30TextBox.LostFocus, RTU100TextBox.Validating, RTU30TextBox.Validating
         Dim pTextBox As TextBox
         Dim tscurentval As Double
 
@@ -363,7 +363,7 @@ Public Class frmViewArchiveGeneratori
     End Sub
 
 
-    Private Sub inputValidazionePotenza_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles PotenzaTextBox.LostFocus, PBrucTextBox.LostFocus
+    Private Sub inputValidazionePotenza_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles PotenzaTextBox.LostFocus, PBrucTextBox.LostFocus, PotenzaTextBox.Validating, PBrucTextBox.Validating
         Dim pTextBox As TextBox
         Dim tscurentval As Double
 
@@ -417,7 +417,7 @@ Public Class frmViewArchiveGeneratori
 
     End Sub
 
-    Private Sub inputValidazioneTfluido_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TFluidoTextBox.LostFocus
+    Private Sub inputValidazioneTfluido_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TFluidoTextBox.LostFocus, TFluidoTextBox.Validating
 
         Dim pTextBox As TextBox
         Dim tscurentval As Double

@@ -274,4 +274,19 @@ Public Class ArchiviTests
         Assert.Equal("0", F.LAMBDATextBox.Text)
     End Sub
 
+    <Fact>
+    Public Sub Generatori_RTU30OltreCento_SalvatoCento()
+        Dim F As New frmViewArchiveGeneratori
+        Finestre.Add(F)
+        F.initVis(False)
+        F.Show()
+        Application.DoEvents()
+        Comando(F, "archivioNuovoItem")
+        F.RTU30TextBox.Text = "150"
+        Lascia(F.RTU30TextBox)
+        Assert.Equal("100", F.RTU30TextBox.Text)
+        Comando(F, "archivioSalvaSingleItem")
+        Assert.Equal(100.0, CDbl(Leggi("SELECT RTU30 FROM tbGeneratori WHERE Descrizione = 'Marca generatore Modello generatore'")))
+    End Sub
+
 End Class
