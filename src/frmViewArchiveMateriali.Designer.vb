@@ -881,6 +881,7 @@ Partial Class frmViewArchiveMateriali
         '
         'PERMEABILITALabel2
         '
+        Me.PERMEABILITALabel2.AutoSize = True
         Me.PERMEABILITALabel2.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.TbMaterialiBindingSource, "PERMEABILITA", True))
         Me.PERMEABILITALabel2.Location = New System.Drawing.Point(95, 66)
         Me.PERMEABILITALabel2.Name = "PERMEABILITALabel2"
@@ -889,6 +890,7 @@ Partial Class frmViewArchiveMateriali
         '
         'CALORE_SPECIFICOLabel2
         '
+        Me.CALORE_SPECIFICOLabel2.AutoSize = True
         Me.CALORE_SPECIFICOLabel2.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.TbMaterialiBindingSource, "CALORE_SPECIFICO", True))
         Me.CALORE_SPECIFICOLabel2.Location = New System.Drawing.Point(95, 52)
         Me.CALORE_SPECIFICOLabel2.Name = "CALORE_SPECIFICOLabel2"
@@ -897,6 +899,7 @@ Partial Class frmViewArchiveMateriali
         '
         'DENSITALabel2
         '
+        Me.DENSITALabel2.AutoSize = True
         Me.DENSITALabel2.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.TbMaterialiBindingSource, "DENSITA", True))
         Me.DENSITALabel2.Location = New System.Drawing.Point(95, 38)
         Me.DENSITALabel2.Name = "DENSITALabel2"
@@ -905,6 +908,7 @@ Partial Class frmViewArchiveMateriali
         '
         'LAMBDALabel2
         '
+        Me.LAMBDALabel2.AutoSize = True
         Me.LAMBDALabel2.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.TbMaterialiBindingSource, "LAMBDA", True))
         Me.LAMBDALabel2.Location = New System.Drawing.Point(95, 25)
         Me.LAMBDALabel2.Name = "LAMBDALabel2"
@@ -915,6 +919,7 @@ Partial Class frmViewArchiveMateriali
         '
         Me.NOMELabel2.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
                         Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.NOMELabel2.AutoSize = True
         Me.NOMELabel2.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.TbMaterialiBindingSource, "DESCR", True))
         Me.NOMELabel2.Location = New System.Drawing.Point(0, 0)
         Me.NOMELabel2.Name = "NOMELabel2"
@@ -935,6 +940,7 @@ Partial Class frmViewArchiveMateriali
         '
         Me.CATEGORIALabel2.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
                         Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.CATEGORIALabel2.AutoSize = True
         Me.CATEGORIALabel2.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.TbTipoMaterialiBindingSource, "CATEGORIA", True))
         Me.CATEGORIALabel2.Location = New System.Drawing.Point(0, 0)
         Me.CATEGORIALabel2.Name = "CATEGORIALabel2"
