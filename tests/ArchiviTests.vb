@@ -224,4 +224,61 @@ Public Class ArchiviTests
         End Using
     End Sub
 
+    ' Leaves a box as the focus change does: Validating, then LostFocus unless the focus is kept.
+    Private Shared Function Lascia(ByVal Casella As Control) As Boolean
+        Dim Args As New System.ComponentModel.CancelEventArgs
+        GetType(Control).GetMethod("OnValidating", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Casella, New Object() {Args})
+        If Not Args.Cancel Then
+            GetType(Control).GetMethod("OnLostFocus", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Casella, New Object() {EventArgs.Empty})
+        End If
+        Return Args.Cancel
+    End Function
+
+    <Fact>
+    Public Sub Componenti_EliminaComponente_GrigliaStratiDelComponenteCorrente()
+        Dim F As New frmViewArchiveComponenti
+        Finestre.Add(F)
+        F.connettiFormEsterni(Nothing, 3, "Nuovo componente", True)
+        F.Show()
+        Application.DoEvents()
+        ' A pasted copy of the last wall is deleted: the grid lists the layers of the wall now current.
+        F.TbParetiBindingSource.Position = 2
+        Comando(F, "modificaCopiaItem")
+        Comando(F, "modificaIncollaItem")
+        Comando(F, "modificaEliminaItem")
+        Dim Parete As DataRow = F.TbParetiBindingSource.List(F.TbParetiBindingSource.Position).Row
+        Assert.Equal(CInt(Parete("NUM_ELEMS")), F.TcParetiMaterialiBindingSource.Count)
+        For Each Strato As DataRowView In F.TcParetiMaterialiBindingSource.List
+            Assert.Equal(Parete("ID"), Strato("ID_COMPONENTI"))
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub Materiali_LambdaNonNumerico_DiventaZero_FuocoNonTrattenuto()
+        Dim F As New frmViewArchiveMateriali
+        Finestre.Add(F)
+        F.connettiFormEsterni(Nothing, Nothing, True)
+        F.Show()
+        Application.DoEvents()
+        Comando(F, "archivioNuovoItem")
+        F.LAMBDATextBox.Text = "abc"
+        Assert.False(Lascia(F.LAMBDATextBox))
+        Assert.Equal("0", F.LAMBDATextBox.Text)
+    End Sub
+
+    <Fact>
+    Public Sub Generatori_RTU30OltreCento_SalvatoCento()
+        Dim F As New frmViewArchiveGeneratori
+        Finestre.Add(F)
+        F.initVis(False)
+        F.Show()
+        Application.DoEvents()
+        Comando(F, "archivioNuovoItem")
+        F.RTU30TextBox.Text = "150"
+        Lascia(F.RTU30TextBox)
+        Assert.Equal("100", F.RTU30TextBox.Text)
+        Comando(F, "archivioSalvaSingleItem")
+        Assert.Equal(100.0, CDbl(Leggi("SELECT RTU30 FROM tbGeneratori WHERE Descrizione = 'Marca generatore Modello generatore'")))
+    End Sub
+
 End Class
