@@ -236,11 +236,7 @@ Public Class ArchiviTests
 
     <Fact>
     Public Sub Componenti_EliminaComponente_GrigliaStratiDelComponenteCorrente()
-        Dim F As New frmViewArchiveComponenti
-        Finestre.Add(F)
-        F.connettiFormEsterni(Nothing, 3, "Nuovo componente", True)
-        F.Show()
-        Application.DoEvents()
+        Dim F As frmViewArchiveComponenti = Apri(Of frmViewArchiveComponenti)(Sub(X) X.connettiFormEsterni(Nothing, 3, "Nuovo componente", True))
         ' A pasted copy of the last wall is deleted: the grid lists the layers of the wall now current.
         F.TbParetiBindingSource.Position = 2
         Comando(F, "modificaCopiaItem")
@@ -255,11 +251,7 @@ Public Class ArchiviTests
 
     <Fact>
     Public Sub Materiali_LambdaNonNumerico_DiventaZero_FuocoNonTrattenuto()
-        Dim F As New frmViewArchiveMateriali
-        Finestre.Add(F)
-        F.connettiFormEsterni(Nothing, Nothing, True)
-        F.Show()
-        Application.DoEvents()
+        Dim F As frmViewArchiveMateriali = Apri(Of frmViewArchiveMateriali)(Sub(X) X.connettiFormEsterni(Nothing, Nothing, True))
         Comando(F, "archivioNuovoItem")
         F.LAMBDATextBox.Text = "abc"
         Assert.False(Lascia(F.LAMBDATextBox))
@@ -268,11 +260,7 @@ Public Class ArchiviTests
 
     <Fact>
     Public Sub Generatori_RTU30OltreCento_SalvatoCento()
-        Dim F As New frmViewArchiveGeneratori
-        Finestre.Add(F)
-        F.initVis(False)
-        F.Show()
-        Application.DoEvents()
+        Dim F As frmViewArchiveGeneratori = Apri(Of frmViewArchiveGeneratori)(Sub(X) X.initVis(False))
         Comando(F, "archivioNuovoItem")
         F.RTU30TextBox.Text = "150"
         Lascia(F.RTU30TextBox)
