@@ -225,7 +225,7 @@ Partial Public Class FormMain
     End Sub
     'ISTRUZIONI-------------------------------------------------------------------------------------------------
     Private Sub PictureBox5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox5.Click
-        ApriConDesktop(Mes(1040))
+        ApriConDesktop("http://" & Mes(1040))
     End Sub
 
 
