@@ -193,7 +193,7 @@ Module LibraryLSProgetto
     'Apre il file bes passato dalla riga di comando.
     Public Function ApriProgetto_da_Command() As Integer
         'Controllo che il file esista sennò esco
-        If Not IO.File.Exists(Trim(Command_Valore)) Then
+        If Not IO.File.Exists(Trim(Command_Valore).Trim(Chr(34))) Then
             ApriProgetto_da_Command = 0
             Exit Function
         End If
@@ -204,7 +204,7 @@ Module LibraryLSProgetto
         End If
         GTree.ClearAlbero()
         Try
-            NomeFileProgetto = Trim(Command_Valore)
+            NomeFileProgetto = Trim(Command_Valore).Trim(Chr(34))
             Apri_Progetto(NomeFileProgetto)
             ApriProgetto_da_Command = 1
         Catch ex As Exception

@@ -207,4 +207,47 @@ Public Class AvvioTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' A project path with spaces given on the command line: under Mono Command() keeps the quotes
+    ''' around it, and Form1_Load opens what ApriProgetto_da_Command finds there.
+    ''' </summary>
+    <Fact>
+    Public Sub ProgettoDaRigaDiComando_PercorsoConSpaziTraVirgolette_SiApre()
+        Dim Campo As FieldInfo = CampoModulo("LibraryLSProgetto", "NomeFileProgetto")
+        Dim Cartella As String = IO.Path.Combine(IO.Path.GetTempPath(), "avvio " & Guid.NewGuid().ToString("N"))
+        Dim FileBes As String = IO.Path.Combine(Cartella, "casa prova.bes")
+        Dim Albero As LibraryAlbero.GestoreAlbero = GTree
+        IO.Directory.CreateDirectory(Cartella)
+        Load_Tabelle()
+        GTree = New LibraryAlbero.GestoreAlbero(New TreeView)
+        Try
+            ' A project of one room saved there, then emptied.
+            VettoreZone.Clear()
+            Clear_STR_DatiE()
+            STR_DatiE.NomeEdificio = "Casa Prova"
+            GestorePRG.Progetto_Nuovo()
+            NuovaZONA(0, Mes(34))
+            Campo.SetValue(Nothing, FileBes)
+            SalvaProgetto()
+            GSave.resetEventi()
+            Campo.SetValue(Nothing, "")
+            VettoreZone.Clear()
+            Clear_STR_DatiE()
+
+            Command_Valore = """" & FileBes & """"
+            Assert.Equal(1, ApriProgetto_da_Command())
+            Assert.Equal(FileBes, Get_NomeFileProgetto())
+            Assert.Equal("Casa Prova", STR_DatiE.NomeEdificio)
+            Assert.Equal(1, VettoreZone.Count)
+        Finally
+            GTree = Albero
+            Command_Valore = Nothing
+            Campo.SetValue(Nothing, "")
+            VettoreZone.Clear()
+            GestorePRG.Progetto_Chiuso()
+            GSave.resetEventi()
+            IO.Directory.Delete(Cartella, True)
+        End Try
+    End Sub
+
 End Class
