@@ -43,6 +43,8 @@ Partial Public Class frmViewArchiveComponenti
         For idxBsource = 0 To TcParetiMaterialiBindingSource.List.Count - 1
           Dim elemento As New EElemento
           With elemento
+            .NomeElemento = TcParetiMaterialiBindingSource.List(idxBsource).Row.Item("NOME")
+            .NumeroElemento = idxBsource + 1
             .IElemento.lambda = TcParetiMaterialiBindingSource.List(idxBsource).Row.Item("LAMBDA")
             .IElemento.tipo = TcParetiMaterialiBindingSource.List(idxBsource).Row.Item("STATO_AGGREGAZIONE")
             .IElemento.spessore = TcParetiMaterialiBindingSource.List(idxBsource).Row.Item("SPESSORE")
@@ -85,6 +87,8 @@ Partial Public Class frmViewArchiveComponenti
           Try
             Dim elem_Terreno As New EElemento
             With elem_Terreno
+              .NomeElemento = TcPorteMaterialiBindingSource.List(idxBsource).Row.Item("NOME")
+              .NumeroElemento = idxBsource + 1
               .IElemento.lambda = TcPorteMaterialiBindingSource.List(idxBsource).Row.Item("LAMBDA")
               .IElemento.tipo = TcPorteMaterialiBindingSource.List(idxBsource).Row.Item("STATO_AGGREGAZIONE")
               .IElemento.spessore = TcPorteMaterialiBindingSource.List(idxBsource).Row.Item("SPESSORE")

@@ -438,4 +438,47 @@ Public Class ReportTests
         Assert.DoesNotContain(r, Function(x) x.StartsWith("ID_"))
     End Sub
 
+    ''' <summary>
+    ''' The Soggiorno's wall replaced from the components archive (panel 3 ▸ archive ▸ Esporta):
+    ''' the detailed report names and numbers its layers, in the structure table and in the
+    ''' component's table. Exporting writes to the archive, so it is a copy of the one beside the
+    ''' tests.
+    ''' </summary>
+    <Fact>
+    Public Sub Dettaglio_strati_di_una_parete_presa_dall_archivio_con_nome_e_numero()
+        Dim Db As String = Path.Combine(Cartella, "bees.mdb")
+        Dim Connessione As Object = Global.BEES.My.MySettings.Default("beesConnectionString")
+        File.Copy(Path.Combine(Path.GetDirectoryName(New Uri(GetType(ReportTests).Assembly.CodeBase).LocalPath), "GestoreArchivio", "bees.mdb"), Db)
+        Global.BEES.My.MySettings.Default("beesConnectionString") = "Driver=SQLite3;Database=" & Db & ";NoCreat=1"
+        Dim F As FormMain = Global.BEES.My.MyProject.Forms.FormMain
+        Dim Archivio As New frmViewArchiveComponenti
+        Try
+            Progetto_Calcolato()
+            ' What selecting the component in the tree does, then the archive opened from panel 3.
+            PrepraColore_Com(F.ComboBox47)
+            Load_In_Name_Panel3(F)
+            ComponenteTemporaneo = Muro(0)
+            Set_Data_To_Panel3(F, ComponenteTemporaneo, 0)
+            Archivio.connettiFormEsterni(F, 0, "Muratura a cassa vuota isolata", False)
+            Archivio.Show()
+            System.Windows.Forms.Application.DoEvents()
+            Archivio.GetType().GetMethod("archivioEsportaItem", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Archivio, Nothing)
+            ' Componente ▸ Salva puts the panel's component back in its place.
+            CType(Zona(0).VettoreDivisori(0), EDivisorio).VettoreComponenti(0) = ComponenteTemporaneo
+            Assert.Equal(0, Calcolo_Generale())
+
+            ButtonReport()
+            Dim r As List(Of String) = Righe_Word(Path.Combine(Cartella, "Report_Defualt.doc"))
+            Dim Nomi() As String = {"Intonaco di calce e gesso", "Mattone forato", "Polistirene espanso EPS", "Mattone forato", "Intonaco di calce e cemento"}
+            For i As Integer = 1 To 5
+                Assert.Contains(r, Function(x) x.EndsWith("|ID_E" & N2(i) & "|" & Nomi(i - 1)))
+                Dim t As Integer = r.IndexOf(i & " " & Mes(970) & "|||")
+                Assert.Equal({Mes(960) & "||" & Nomi(i - 1) & "|", Mes(961) & "|" & i & "||"}, {r(t + 1), r(t + 2)})
+            Next
+        Finally
+            Archivio.Dispose()
+            Global.BEES.My.MySettings.Default("beesConnectionString") = Connessione
+        End Try
+    End Sub
+
 End Class
