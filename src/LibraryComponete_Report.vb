@@ -162,7 +162,7 @@ Module LibraryComponete_Report
         add_riga4(Mes(960), Double.NaN, myE.NomeElemento, "")
         add_riga4(Mes(961), Double.NaN, "", "", myE.NumeroElemento)
         add_riga4(Mes(963), myE.IElemento.lambda, "", Mes(1005))
-        add_riga4(Mes(964), myE.IElemento.spessore, "", Mes(1004))
+        add_riga4(Mes(964), myE.IElemento.spessore, "", Mes(1003))
         add_riga4(Mes(965), myE.IElemento.densita, "", Mes(1000))
         add_riga4(Mes(966), myE.IElemento.Cal_specifico, "", Mes(1002))
         add_riga4(Mes(967), myE.IElemento.Fatt_Permab_Vap, "", Mes(1001))

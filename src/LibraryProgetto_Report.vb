@@ -141,10 +141,10 @@ Module LibraryProgetto_Report
 
         add_riga(IndiceRec, Mes(74), Double.NaN, STR_DatiE.NomeEdificio, "")
         add_riga(IndiceRec, Mes(75), Double.NaN, STR_DatiE.ViaPiazza, "")
-        add_riga(IndiceRec, Mes(71), Double.NaN, STR_DatiE.Numero_Civico, "")
+        add_riga(IndiceRec, Mes(76), Double.NaN, STR_DatiE.Numero_Civico, "")
         add_riga(IndiceRec, Mes(77), Double.NaN, STR_DatiE.Cap, "")
         add_riga(IndiceRec, Mes(78), Double.NaN, STR_DatiE.Localita, "")
-        add_riga(IndiceRec, Mes(69), Double.NaN, STR_DatiE.Comune, "")
+        add_riga(IndiceRec, Mes(79), Double.NaN, STR_DatiE.Comune, "")
         add_riga(IndiceRec, Mes(80), Double.NaN, STR_DatiE.Provincia, "")
         add_riga(IndiceRec, Mes(86), Double.NaN, STR_DatiE.ConessioneDIA, "")
 

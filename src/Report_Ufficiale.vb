@@ -335,7 +335,7 @@ Module Report_Ufficiale
         gdatiReport.diiPrevalenza = ""
         gdatiReport.diiVelocita = ""
         gdatiReport.diiPressione = ""
-        gdatiReport.diiAssorbimento = String.Format(Mes(412), ProgettoTemporaneo.IProgetto.PotPompeImpanto)
+        gdatiReport.diiAssorbimento = String.Format(Mes(412), ProgettoTemporaneo.IProgetto.PotPompeImpanto / 1000)
 
         ' h-Accessori
         gdatiReport.dijGenerale = ""
