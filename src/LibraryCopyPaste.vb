@@ -1,23 +1,26 @@
 Module LibraryCopyPaste
 
     ''' <summary>
-    ''' Each copy slot keeps only the source's tree position and name. The pasted item is read back
-    ''' from that position at paste time.
+    ''' Each copy slot keeps the source's tree position, its name and a copy of it taken when it is
+    ''' copied, so a paste still has it after the source is deleted or moved.
     ''' </summary>
     Structure CP_Zona
         Dim ZonaOccupata As Boolean
         Dim CoordSource As StrAlb_Gestore
         Dim NomeZona As String
+        Dim Copia As EZona
     End Structure
     Structure CP_Divisorio
         Dim DivisorioOccupato As Boolean
         Dim CoordSource As StrAlb_Gestore
         Dim NomeDivi As String
+        Dim Copia As EDivisorio
     End Structure
     Structure CP_Componente
         Dim ComponenteOccupato As Boolean
         Dim CoordSource As StrAlb_Gestore
         Dim NomeComp As String
+        Dim Copia As EComponente
     End Structure
     Structure CP_Elemento
         Dim ElementoOccupato As Boolean
@@ -51,6 +54,7 @@ Module LibraryCopyPaste
                 CopyPaste_Z.CoordSource.Indice_COMPONENTE_Albero = 0
                 Dim Zona As EZona = VettoreZone.Item(Coor.Indice_ZONA_Albero)
                 CopyPaste_Z.NomeZona = Zona.NomeZona
+                CopyPaste_Z.Copia = CopiaProfonda(Zona)
                 CopyPaste_Z.ZonaOccupata = True
                 Zona = Nothing
             Case 2
@@ -61,6 +65,7 @@ Module LibraryCopyPaste
                 Dim TempZona As EZona = VettoreZone.Item(Coor.Indice_ZONA_Albero)
                 Dim VecDivisori As EDivisorio = TempZona.VettoreDivisori.Item(Coor.Indice_DIVISORIO_Albero)
                 CopyPaste_D.NomeDivi = VecDivisori.NomeDivisorio
+                CopyPaste_D.Copia = CopiaProfonda(VecDivisori)
                 CopyPaste_D.DivisorioOccupato = True
                 TempZona = Nothing
                 VecDivisori = Nothing
@@ -73,6 +78,7 @@ Module LibraryCopyPaste
                 Dim VecDivisori As EDivisorio = TempZona.VettoreDivisori.Item(Coor.Indice_DIVISORIO_Albero)
                 Dim VecComponente As EComponente = VecDivisori.VettoreComponenti.Item(Coor.Indice_COMPONENTE_Albero)
                 CopyPaste_C.NomeComp = VecComponente.NomeComponente
+                CopyPaste_C.Copia = CopiaProfonda(VecComponente)
                 TempZona = Nothing
                 VecDivisori = Nothing
                 VecComponente = Nothing
@@ -117,9 +123,9 @@ Module LibraryCopyPaste
             Return -1
         End If
         Dim VecComponente As New EComponente(1)
-        Dim TempZona As EZona = VettoreZone.Item(CopyPaste_C.CoordSource.Indice_ZONA_Albero)
-        Dim VecDivisori As EDivisorio = TempZona.VettoreDivisori.Item(CopyPaste_C.CoordSource.Indice_DIVISORIO_Albero)
-        VecComponente = CopiaProfonda(VecDivisori.VettoreComponenti.Item(CopyPaste_C.CoordSource.Indice_COMPONENTE_Albero))
+        Dim TempZona As EZona
+        Dim VecDivisori As EDivisorio
+        VecComponente = CopiaProfonda(CopyPaste_C.Copia)
         ' The source coordinates are reset before the target zone and partition indices are
         ' written.
         VecComponente.CoordinateComponente.Indice_COMPONENTE_Albero = -1
@@ -175,8 +181,8 @@ Module LibraryCopyPaste
         End If
         Dim VecComponente As EComponente
         Dim VecDivisori As New EDivisorio(1)
-        Dim TempZona As EZona = VettoreZone.Item(CopyPaste_D.CoordSource.Indice_ZONA_Albero)
-        VecDivisori = CopiaProfonda(TempZona.VettoreDivisori.Item(CopyPaste_D.CoordSource.Indice_DIVISORIO_Albero))
+        Dim TempZona As EZona
+        VecDivisori = CopiaProfonda(CopyPaste_D.Copia)
         With VecDivisori
             Dim Sorgente As ArrayList = .VettoreComponenti
             VecDivisori.VettoreComponenti = New ArrayList
@@ -234,7 +240,7 @@ Module LibraryCopyPaste
             Return -1
         End If
         Dim NewZona As New EZona(ProgettoTemporaneo.IProgetto.T_Int_Def_Inv, ProgettoTemporaneo.IProgetto.T_Int_Def_Est)
-        NewZona = CopiaProfonda(VettoreZone.Item(CopyPaste_Z.CoordSource.Indice_ZONA_Albero))
+        NewZona = CopiaProfonda(CopyPaste_Z.Copia)
         NewZona.NomeZona = Mes(49) & CopyPaste_Z.NomeZona
         NewZona.CoorinateZona.Indice_ZONA_Albero = Indice_ZONA_Albero
         Nome = Mes(49) & CopyPaste_Z.NomeZona

@@ -217,4 +217,38 @@ Public Class StruttureTests
         CoordinateUgualiPosizioni()
     End Sub
 
+    ''' <summary>
+    ''' Copy, delete the copied element, paste (CopiaElementoAlbero, EliminaElementoAlbero,
+    ''' IncollaElementoAlbero): the paste holds what was copied, not what took its place.
+    ''' </summary>
+    <Fact>
+    Public Sub Incolla_DopoEliminazioneDellaSorgente_IncollaCioCheFuCopiato()
+        CreaZone(-5, -5)
+        Dim Lista As ArrayList = Divi(0, 0).VettoreComponenti
+        Lista.Add(NuovoComp("A")) : Lista.Add(NuovoComp("B"))
+        Dim A As EComponente = Lista(0)
+        A.IComponente.sup_totale = 7
+        Lista(0) = A
+        Adegua_Indici()
+        Dim Nome As String = ""
+
+        Dim Sorgente As New StrAlb_Gestore
+        Sorgente.Indice_ZONA_Albero = 0 : Sorgente.Indice_DIVISORIO_Albero = 0
+        Sorgente.Indice_COMPONENTE_Albero = 0 : Sorgente.LivelloAzione = 3
+        CreaCopia(Sorgente)
+        Elimia_Componente_da_strutture(0, 0, 0)
+        Assert.Equal(0, InsertCOMPONENTE(1, 0, 0, Nome))
+        Assert.Equal(Mes(49) & "A", Comp(1, 0, 0).NomeComponente)
+        Assert.Equal(7.0, Comp(1, 0, 0).IComponente.sup_totale)
+
+        Sorgente.Indice_ZONA_Albero = 1 : Sorgente.Indice_DIVISORIO_Albero = -1
+        Sorgente.Indice_COMPONENTE_Albero = -1 : Sorgente.LivelloAzione = 1
+        CreaCopia(Sorgente)
+        Elimia_Zona_da_strutture(1)
+        Assert.Equal(0, InsertZONA(1, Nome))
+        Assert.Equal({"Z0", Mes(49) & "Z1"}, (From Z As EZona In VettoreZone Select Z.NomeZona).ToArray())
+        Assert.Equal(Mes(49) & "A", Comp(1, 0, 0).NomeComponente)
+        CoordinateUgualiPosizioni()
+    End Sub
+
 End Class
