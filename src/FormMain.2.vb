@@ -116,9 +116,9 @@ Partial Public Class FormMain
         risp = MsgBox(Mes(16), MsgBoxStyle.YesNo, Mes(50))
         If risp = MsgBoxResult.Yes Then
 
-            ' The project is closed before the form, so Close always runs after ChiudiProgetto.
-            ' Answering No leaves both the project and the window open.
-            Call ChiudiProgetto()
+            ' The form is closed only after ChiudiProgetto has closed the project. Answering No
+            ' here, or Cancel to its save question, leaves both the project and the window open.
+            If Not ChiudiProgetto() Then Exit Sub
 
             'ESCE dall'applicazione
             Close()

@@ -11,7 +11,7 @@ Module LibraryLSProgetto
 
     Public Sub NuovoProgetto()
         If Not VettoreZone Is Nothing And VettoreZone.Count > 0 Then
-            GSave.PossoAgire(-1)
+            If Not GSave.PossoAgire(-1) Then Exit Sub
             If Not GestorePRG.PossoAgire Then
                 SalvaProgetto()
             End If
@@ -32,8 +32,9 @@ Module LibraryLSProgetto
         FormMain.Panel5.Visible = False
     End Sub
 
-    Public Sub ChiudiProgetto()
-        GSave.PossoAgire(0)
+    'False se l'utente annulla: il progetto resta aperto.
+    Public Function ChiudiProgetto() As Boolean
+        If Not GSave.PossoAgire(0) Then Return False
         If Not GestorePRG.PossoAgire Then
             SalvaProgetto()
         End If
@@ -51,7 +52,8 @@ Module LibraryLSProgetto
         GSave.resetEventi()
         GTree.ClearAlbero()
         NomeFileProgetto = ""
-    End Sub
+        Return True
+    End Function
 
     Private Sub Salva_Progetto(ByVal NomeFilePRG As String)
         Dim GESTIONE_STRUTTURA As New BinaryFormatter
