@@ -88,6 +88,7 @@ Module LibraryLSProgetto
         Try
             STR_Ritorno = GESTIONE_STRUTTURA.Deserialize(Memstrem)
             STRUTTURA = STR_Ritorno
+            NomeFileProgetto = NomeFilePRG
             VettoreZone.Clear()
             VettoreZone = STRUTTURA.CloneVettoreZone
             STR_DatiO = STRUTTURA.CloneDatiOperatore
@@ -97,6 +98,9 @@ Module LibraryLSProgetto
             GestorePRG.Progetto_Libero()
             GSave.resetEventi()
             GTree.CaricaAlbero()
+            FormMain.Panel1.Visible = False
+            FormMain.Panel2.Visible = False
+            FormMain.Panel3.Visible = False
             FormMain.Panel4.Visible = True
             FormMain.Panel5.Visible = False
         Catch ex As Exception
@@ -112,16 +116,10 @@ Module LibraryLSProgetto
                 SalvaProgetto()
             End If
         End If
-        ' Cancelling the dialog leaves the open project with its tree and panel as they were.
+        ' Cancelling the dialog, or a file that Apri_Progetto cannot load, leaves the open project
+        ' with its tree, panel and file name as they were.
         If SelezionoChi(N) < 0 Then Exit Sub
-        GTree.ClearAlbero()
-        FormMain.Panel1.Visible = False
-        FormMain.Panel2.Visible = False
-        FormMain.Panel3.Visible = False
-        FormMain.Panel4.Visible = False
-        FormMain.Panel5.Visible = True
         If N <> "" Then
-            NomeFileProgetto = N
             Apri_Progetto(N)
         End If
     End Sub
@@ -204,10 +202,8 @@ Module LibraryLSProgetto
                 SalvaProgetto()
             End If
         End If
-        GTree.ClearAlbero()
         Try
-            NomeFileProgetto = Trim(Command_Valore)
-            Apri_Progetto(NomeFileProgetto)
+            Apri_Progetto(Trim(Command_Valore))
             ApriProgetto_da_Command = 1
         Catch ex As Exception
             GTree.ClearAlbero()

@@ -199,4 +199,41 @@ Public Class ProgettoTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' A file that is not a project, given on the command line: after the ME13 message (closed here
+    ''' by a timer, as the user's OK) the open project stays with its tree and its file name.
+    ''' </summary>
+    <Fact>
+    Public Sub ApriDaComando_FileRotto_ProgettoApertoResta()
+        ProgettoAMano()
+        CampoNomeFile.SetValue(Nothing, FileBes)
+        SalvaProgetto()
+        Dim Rotto As String = FileBes & ".bes"
+        Try
+            IO.File.WriteAllText(Rotto, "non è un progetto")
+            Command_Valore = Rotto
+            Using T As New Timer
+                AddHandler T.Tick, AddressOf ChiudiMessaggio
+                T.Interval = 300
+                T.Start()
+                ApriProgetto_da_Command()
+            End Using
+        Finally
+            IO.File.Delete(Rotto)
+        End Try
+        Assert.Equal(FileBes, Get_NomeFileProgetto())
+        Assert.Equal(1, VettoreZone.Count)
+        Assert.Equal("Casa Rossi", Albero.Nodes(0).Text)
+        Assert.Equal(Mes(310), Albero.Nodes(0).Nodes(0).Text)
+    End Sub
+
+    Private Shared Sub ChiudiMessaggio(ByVal sender As Object, ByVal e As EventArgs)
+        For Each F As Form In Application.OpenForms
+            If F.Modal Then
+                F.Close()
+                Exit For
+            End If
+        Next
+    End Sub
+
 End Class
