@@ -1680,11 +1680,10 @@ Module LibraryPanel4
             MyFr.CheckBox4.CheckState = CheckState.Unchecked
             STR_DatiE.OpzioniTipologia(0) = False
         End If
-        ' CheckBox5-7 are always cleared here. OpzioniTipologia(1)-(3) are rebuilt from these
-        ' boxes only in Get_Opzioni_Report.
-        MyFr.CheckBox5.CheckState = CheckState.Unchecked
-        MyFr.CheckBox6.CheckState = CheckState.Unchecked
-        MyFr.CheckBox7.CheckState = CheckState.Unchecked
+        ' CheckBox5-7 show OpzioniTipologia(1)-(3); Get_Opzioni_Report reads them back.
+        MyFr.CheckBox5.Checked = STR_DatiE.OpzioniTipologia(1)
+        MyFr.CheckBox6.Checked = STR_DatiE.OpzioniTipologia(2)
+        MyFr.CheckBox7.Checked = STR_DatiE.OpzioniTipologia(3)
         ' OpzioniIntervento is rebuilt from the radio buttons, so the three flags always match the
         ' checked button.
         STR_DatiE.OpzioniIntervento(0) = MyFr.RadioButton1.Checked

@@ -236,4 +236,34 @@ Public Class ProgettoTests
         Next
     End Sub
 
+    ''' <summary>
+    ''' Panel 4, "Opzioni Report": Piante and Elaborati grafici ticked, the page shown again (a tab
+    ''' change runs Get_Tutti_Dati_Edificio then Set_Tutti_Dati_Edificio, which call these two), the
+    ''' file written, closed and opened: still ticked.
+    ''' </summary>
+    <Fact>
+    Public Sub Panel4_SpuntePianteProspettiElaborati_SalvaRiapri()
+        Dim Modulo As Type = GetType(FormMain).Assembly.GetType("BEES.LibraryPanel4")
+        Dim SetOpz As MethodInfo = Modulo.GetMethod("Set_Opzioni_Report", BindingFlags.NonPublic Or BindingFlags.Static)
+        Dim GetOpz As MethodInfo = Modulo.GetMethod("Get_Opzioni_Report", BindingFlags.NonPublic Or BindingFlags.Static)
+        Dim Fm As FormMain = Global.BEES.My.MyProject.Forms.FormMain
+        Dim F() As Object = {Fm}
+        ProgettoAMano()
+        SetOpz.Invoke(Nothing, F)
+        Fm.CheckBox5.Checked = True
+        Fm.CheckBox7.Checked = True
+        GetOpz.Invoke(Nothing, F)
+        SetOpz.Invoke(Nothing, F)
+        GetOpz.Invoke(Nothing, F)
+        CampoNomeFile.SetValue(Nothing, FileBes)
+        SalvaProgetto()
+        ChiudiProgetto()
+
+        Command_Valore = FileBes
+        Assert.Equal(1, ApriProgetto_da_Command())
+        Assert.Equal({True, False, True}, {STR_DatiE.OpzioniTipologia(1), STR_DatiE.OpzioniTipologia(2), STR_DatiE.OpzioniTipologia(3)})
+        SetOpz.Invoke(Nothing, F)
+        Assert.Equal({True, False, True}, {Fm.CheckBox5.Checked, Fm.CheckBox6.Checked, Fm.CheckBox7.Checked})
+    End Sub
+
 End Class
