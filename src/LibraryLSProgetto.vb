@@ -11,7 +11,7 @@ Module LibraryLSProgetto
 
     Public Sub NuovoProgetto()
         If Not VettoreZone Is Nothing And VettoreZone.Count > 0 Then
-            GSave.PossoAgire(-1)
+            If Not GSave.PossoAgire(-1) Then Exit Sub
             If Not GestorePRG.PossoAgire Then
                 SalvaProgetto()
             End If
@@ -32,8 +32,9 @@ Module LibraryLSProgetto
         FormMain.Panel5.Visible = False
     End Sub
 
-    Public Sub ChiudiProgetto()
-        GSave.PossoAgire(0)
+    'False se l'utente annulla: il progetto resta aperto.
+    Public Function ChiudiProgetto() As Boolean
+        If Not GSave.PossoAgire(0) Then Return False
         If Not GestorePRG.PossoAgire Then
             SalvaProgetto()
         End If
@@ -51,7 +52,8 @@ Module LibraryLSProgetto
         GSave.resetEventi()
         GTree.ClearAlbero()
         NomeFileProgetto = ""
-    End Sub
+        Return True
+    End Function
 
     Private Sub Salva_Progetto(ByVal NomeFilePRG As String)
         Dim GESTIONE_STRUTTURA As New BinaryFormatter
@@ -86,6 +88,7 @@ Module LibraryLSProgetto
         Try
             STR_Ritorno = GESTIONE_STRUTTURA.Deserialize(Memstrem)
             STRUTTURA = STR_Ritorno
+            NomeFileProgetto = NomeFilePRG
             VettoreZone.Clear()
             VettoreZone = STRUTTURA.CloneVettoreZone
             STR_DatiO = STRUTTURA.CloneDatiOperatore
@@ -95,6 +98,9 @@ Module LibraryLSProgetto
             GestorePRG.Progetto_Libero()
             GSave.resetEventi()
             GTree.CaricaAlbero()
+            FormMain.Panel1.Visible = False
+            FormMain.Panel2.Visible = False
+            FormMain.Panel3.Visible = False
             FormMain.Panel4.Visible = True
             FormMain.Panel5.Visible = False
         Catch ex As Exception
@@ -110,18 +116,10 @@ Module LibraryLSProgetto
                 SalvaProgetto()
             End If
         End If
-        ' Cancelling the dialog leaves the open project with its tree and panel as they were.
+        ' Cancelling the dialog, or a file that Apri_Progetto cannot load, leaves the open project
+        ' with its tree, panel and file name as they were.
         If SelezionoChi(N) < 0 Then Exit Sub
-        GTree.ClearAlbero()
-        FormMain.Panel1.Visible = False
-        FormMain.Panel2.Visible = False
-        FormMain.Panel3.Visible = False
-        FormMain.Panel4.Visible = False
-        FormMain.Panel5.Visible = True
-        If N <> "" Then
-            NomeFileProgetto = N
-            Apri_Progetto(N)
-        End If
+        Apri_Progetto(N)
     End Sub
 
     Public Sub SalvaProgetto()
@@ -202,10 +200,8 @@ Module LibraryLSProgetto
                 SalvaProgetto()
             End If
         End If
-        GTree.ClearAlbero()
         Try
-            NomeFileProgetto = Trim(Command_Valore).Trim(Chr(34))
-            Apri_Progetto(NomeFileProgetto)
+            Apri_Progetto(Trim(Command_Valore).Trim(Chr(34)))
             ApriProgetto_da_Command = 1
         Catch ex As Exception
             GTree.ClearAlbero()

@@ -182,4 +182,71 @@ Public Class ProgettoTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' A file that is not a project, given on the command line: after the ME13 message (closed here
+    ''' by a timer, as the user's OK) the open project stays with its tree and its file name.
+    ''' </summary>
+    <Fact>
+    Public Sub ApriDaComando_FileRotto_ProgettoApertoResta()
+        ProgettoAMano()
+        CampoNomeFile.SetValue(Nothing, FileBes)
+        SalvaProgetto()
+        Dim Rotto As String = FileBes & ".bes"
+        Try
+            IO.File.WriteAllText(Rotto, "non è un progetto")
+            Command_Valore = Rotto
+            Using T As New Timer
+                AddHandler T.Tick, AddressOf ChiudiMessaggio
+                T.Interval = 300
+                T.Start()
+                ApriProgetto_da_Command()
+            End Using
+        Finally
+            IO.File.Delete(Rotto)
+        End Try
+        Assert.Equal(FileBes, Get_NomeFileProgetto())
+        Assert.Equal(1, VettoreZone.Count)
+        Assert.Equal("Casa Rossi", Albero.Nodes(0).Text)
+        Assert.Equal(Mes(310), Albero.Nodes(0).Nodes(0).Text)
+    End Sub
+
+    Private Shared Sub ChiudiMessaggio(ByVal sender As Object, ByVal e As EventArgs)
+        For Each F As Form In Application.OpenForms
+            If F.Modal Then
+                F.Close()
+                Exit For
+            End If
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Panel 4, "Opzioni Report": Piante and Elaborati grafici ticked, the page shown again (a tab
+    ''' change runs Get_Tutti_Dati_Edificio then Set_Tutti_Dati_Edificio, which call these two), the
+    ''' file written, closed and opened: still ticked.
+    ''' </summary>
+    <Fact>
+    Public Sub Panel4_SpuntePianteProspettiElaborati_SalvaRiapri()
+        Dim Modulo As Type = GetType(FormMain).Assembly.GetType("BEES.LibraryPanel4")
+        Dim SetOpz As MethodInfo = Modulo.GetMethod("Set_Opzioni_Report", BindingFlags.NonPublic Or BindingFlags.Static)
+        Dim GetOpz As MethodInfo = Modulo.GetMethod("Get_Opzioni_Report", BindingFlags.NonPublic Or BindingFlags.Static)
+        Dim Fm As FormMain = Global.BEES.My.MyProject.Forms.FormMain
+        Dim F() As Object = {Fm}
+        ProgettoAMano()
+        SetOpz.Invoke(Nothing, F)
+        Fm.CheckBox5.Checked = True
+        Fm.CheckBox7.Checked = True
+        GetOpz.Invoke(Nothing, F)
+        SetOpz.Invoke(Nothing, F)
+        GetOpz.Invoke(Nothing, F)
+        CampoNomeFile.SetValue(Nothing, FileBes)
+        SalvaProgetto()
+        ChiudiProgetto()
+
+        Command_Valore = FileBes
+        Assert.Equal(1, ApriProgetto_da_Command())
+        Assert.Equal({True, False, True}, {STR_DatiE.OpzioniTipologia(1), STR_DatiE.OpzioniTipologia(2), STR_DatiE.OpzioniTipologia(3)})
+        SetOpz.Invoke(Nothing, F)
+        Assert.Equal({True, False, True}, {Fm.CheckBox5.Checked, Fm.CheckBox6.Checked, Fm.CheckBox7.Checked})
+    End Sub
+
 End Class
