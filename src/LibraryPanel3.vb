@@ -1119,9 +1119,10 @@ Module LibraryPanel3
 
 
         'IMPOSTE IN LEGNO ')'panello imposte	
-        MyFr.TextBox135.Text = (String.Format(Mes(414), MyComp.IComponente.Res_Addizionale_Imposte))
+        ' The item first: its handler shows that item's resistance, then the stored one is shown.
+        MyFr.ComboBox30.SelectedIndex = (MyComp.Indice_Fattore_Imposte)
         'IMPOSTE IN LEGNO ')'panello imposte	
-        MyFr.ComboBox30.SelectedItem = (MyComp.Indice_Fattore_Imposte)
+        MyFr.TextBox135.Text = (String.Format(Mes(414), MyComp.IComponente.Res_Addizionale_Imposte))
 
         'fratazione temporale imposte()	  
         MyFr.TextBox70.Text = (String.Format(Mes(412), MyComp.IComponente.Frazione_Tempo_Imposte))
