@@ -288,8 +288,11 @@ Partial Module LibraryDllConn
             MD_GlobalVar.ComponenteTemporaneo.IComponente = OggC
             MD_GlobalVar.ComponenteTemporaneo.Igrometria = Igro
             Set_Output_Dati_Componente(FormMain, MD_GlobalVar.ComponenteTemporaneo)
-            ' Ug (TextBox6) is not among the outputs above; it is shown here.
+            ' Ug (TextBox6) and its limit (TextBox146) are not among the outputs above; they are
+            ' shown here, Ug coloured by the limit.
             FormMain.TextBox6.Text = String.Format(Mes(412), MD_GlobalVar.ComponenteTemporaneo.Trasmittanza_Globale)
+            FormMain.TextBox146.Text = String.Format(Mes(412), MD_GlobalVar.ComponenteTemporaneo.IComponente.Limite_Trasm_Trasparente)
+            Mostra_Verifica(FormMain)
             MD_GlobalVar.ProgettoTemporaneo.IProgetto = ParamG
             GSave.Componente_Modificato()
         End If

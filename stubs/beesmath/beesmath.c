@@ -1,8 +1,14 @@
 /* STAND-IN for Beesmath.dll, the native calculation library BEES declares in LibraryDllConn.vb,
  * which is not available here. It is NOT that library: it computes the results BEES reads back
  * with plain textbook formulas (UNI EN ISO 6946, 10077-1, 13788 Glaser, 0.34 n V ventilation,
- * f-chart) from the data it is handed, and holds no legal or climatic tables (only the
- * degree-day bounds of the climatic zones and their heating days).
+ * f-chart) from the data it is handed. It holds the degree-day bounds of the climatic zones and
+ * their heating days.
+ * It holds the transmittance limits of D.Lgs 311/06 Allegato C (tables 2.1, 3.1, 3.2, 4.a, 4.b)
+ * and the shading factors of UNI EN ISO 13790 Annex G (tables G.2-G.4); it derives the monthly
+ * climatic data from latitude, altitude and degree-days (a sinusoidal year of temperatures,
+ * extraterrestrial radiation, FAO-56 clear sky, Erbs diffuse fraction, isotropic sky), and takes
+ * the zone's heat capacity into the gains' utilisation factor of UNI EN 832 and the intermittent
+ * heating factor of UNI EN ISO 13790.
  * Built with gcc -shared -fPIC as libBeesmath.so beside BEES.exe; BEES.exe.config maps
  * Beesmath.dll and its decorated entry names (_energia_solare@4 ...) to the plain names below.
  * The structs match the VB Structures of LibraryStrutture.vb as Mono marshals them. Units: energy
@@ -373,7 +379,7 @@ static double psat(double t)
  * wet interface (Ma > 0) at saturation. */
 static void profilo(int n, const double *Z, const double *ps, const double *Ma, double *p, double *g)
 {
-    int h[11], nh = 0, i, k, a;
+    int h[n + 1], nh = 0, i, k, a;
 
     for (i = 1; i < n; i++)
         p[i] = ps[i];
@@ -397,15 +403,18 @@ static void profilo(int n, const double *Z, const double *ps, const double *Ma, 
 }
 
 /* Monthly Glaser check (UNI EN ISO 13788) of an opaque wall of n layers, inner first. Interface i
- * (0 inner surface, n outer surface) of month m sits at index i*12 + m. Starts from the first
- * month that condenses after one that does not; Ma is the condensate built up (g/m2). */
+ * (0 inner surface, n outer surface) of month m sits at index i*12 + m; the arrays hold the
+ * first 11 interfaces (10 layers), so of a wall of more layers the outer ones are checked but
+ * not stored. Starts from the first month that condenses after one that does not; Ma is the
+ * condensate built up (g/m2). */
 static void glaser(const PG *pg, const Zona *z, const Componente *c, const Elemento *e,
                    Componente_Igrometria *ig)
 {
-    int n = c->n_el, i, j, k, m, primo = 0, bagnato[12];
-    double r[11], Z[11], ps[11], p[11], g[11], Ma[11] = {0}, max = 0, te, ti, Rt;
+    int n = c->n_el, i, j, k, m, primo = 0, bagnato[12], ni = sizeof ig->T_strato / sizeof ig->T_strato[0] / 12;
+    double r[n + 1], Z[n + 1], ps[n + 1], p[n + 1], g[n + 1], Ma[n + 1], max = 0, te, ti, Rt, t;
 
     memset(ig, 0, sizeof *ig);
+    memset(Ma, 0, sizeof Ma);
     r[0] = c->ResistenzaSuperficialeA;
     Z[0] = 0;
     for (j = 0; j < n; j++) {
@@ -419,8 +428,12 @@ static void glaser(const PG *pg, const Zona *z, const Componente *c, const Eleme
         te = pg->T_media_mese[m];
         ti = fmax(z[0].temp_progettoI, te);
         for (i = 0; i <= n; i++) {
-            ig->T_strato[i * 12 + m] = ti - (ti - te) * r[i] / Rt;
-            ig->Psat_strato[i * 12 + m] = ps[i] = psat(ig->T_strato[i * 12 + m]);
+            t = ti - (ti - te) * r[i] / Rt;
+            ps[i] = psat(t);
+            if (i < ni) {
+                ig->T_strato[i * 12 + m] = t;
+                ig->Psat_strato[i * 12 + m] = ps[i];
+            }
         }
         /* Umid_Esterna is not filled in (LibraryStrutture.vb:375: taken from the dew point): the
            outside air is taken at its dew point, the monthly mean temperature */
@@ -441,7 +454,11 @@ static void glaser(const PG *pg, const Zona *z, const Componente *c, const Eleme
             g[i] *= giorni_mese[m] * 86400.0 * 1000;
             Ma[i] = fmax(0, Ma[i] + g[i]);
             if (g[i] > 0) ig->flagcondensa = 1;
-            if (Ma[i] > max) { max = Ma[i]; ig->IndiceStratoNF = i; }
+            if (Ma[i] > max) {
+                max = Ma[i];
+                if (i < ni) ig->IndiceStratoNF = i;
+            }
+            if (i >= ni) continue;
             ig->Pvap_strato[i * 12 + m] = p[i];
             ig->g_strato[i * 12 + m] = g[i];
             ig->gtot_strato[i * 12 + m] = Ma[i];
@@ -450,6 +467,25 @@ static void glaser(const PG *pg, const Zona *z, const Componente *c, const Eleme
     for (i = 0; i <= n; i++)
         if (Ma[i] > 0 || max > 500) ig->flagverifica = 1;
     ig->Indice_mese = primo + 1;
+}
+
+/* D.Lgs 311/06 Allegato C: limit transmittance (W/m2K) from 1 January 2006, 2008 and 2010
+ * (IdDataLimiti 0..2) in the climatic zones A..F (zona_clima 0..5), of table 2.1 (opaque vertical
+ * structures), 3.1 (roofs), 3.2 (floors), 4.a (windows with their frame) and 4.b (glass). */
+static const double limiti_311[5][3][6] = {
+    {{0.85, 0.64, 0.57, 0.50, 0.46, 0.44}, {0.72, 0.54, 0.46, 0.40, 0.37, 0.35}, {0.62, 0.48, 0.40, 0.36, 0.34, 0.33}},
+    {{0.80, 0.60, 0.55, 0.46, 0.43, 0.41}, {0.42, 0.42, 0.42, 0.35, 0.32, 0.31}, {0.38, 0.38, 0.38, 0.32, 0.30, 0.29}},
+    {{0.80, 0.60, 0.55, 0.46, 0.43, 0.41}, {0.74, 0.55, 0.49, 0.41, 0.38, 0.36}, {0.65, 0.49, 0.42, 0.36, 0.33, 0.32}},
+    {{5.5, 4.0, 3.3, 3.1, 2.8, 2.4}, {5.0, 3.6, 3.0, 2.8, 2.4, 2.2}, {4.6, 3.0, 2.6, 2.4, 2.2, 2.0}},
+    {{5.0, 4.0, 3.0, 2.6, 2.4, 2.3}, {4.5, 3.4, 2.3, 2.1, 1.9, 1.7}, {3.7, 2.7, 2.1, 1.9, 1.7, 1.3}}};
+
+/* Limit of table t (0 walls, 1 roofs, 2 floors, 3 windows, 4 glass) for the project's zone and
+ * date; 0 (none) while either is not chosen. */
+static double limite(const PG *pg, int t)
+{
+    if (pg->zona_clima < 0 || pg->zona_clima > 5 || pg->IdDataLimiti < 0 || pg->IdDataLimiti > 2)
+        return 0;
+    return limiti_311[t][pg->IdDataLimiti][pg->zona_clima];
 }
 
 int setup_calcolo(int id, PG *pg, Zona *est)
@@ -475,30 +511,147 @@ int setup_calcolo(int id, PG *pg, Zona *est)
     est->n_div = 0;
     est->temp_progettoI = pg->T_Max_Inv;
     est->temp_progettoE = pg->T_Max_Est;
+    pg->max_trasm_parete = limite(pg, 0);
+    pg->max_trasm_finestra = limite(pg, 3);
+    pg->max_trasm_vetro = limite(pg, 4);
     return 0;
 }
 
-/* Climatic zone A..F (0..5) and heating days from the degree-days; the rest is the user's. */
+/* Solar declination (rad, Cooper) on day n of the year. */
+static double declinazione_giorno(int n)
+{
+    return 23.45 * M_PI / 180 * sin(2 * M_PI * (284 + n) / 365);
+}
+
+/* Daily extraterrestrial irradiation on the horizontal (MJ/m2) on day n at latitude fi (rad),
+ * solar constant 1367 W/m2. */
+static double extraterrestre(double fi, int n)
+{
+    double dec = declinazione_giorno(n), ws = acos(fmax(-1, fmin(1, -tan(fi) * tan(dec))));
+
+    return 24 * 3600 * 1367e-6 / M_PI * (1 + 0.033 * cos(2 * M_PI * n / 365)) *
+           (cos(fi) * cos(dec) * sin(ws) + ws * sin(fi) * sin(dec));
+}
+
+/* Rb: the day's beam irradiation on a plane of tilt beta and azimuth gam (rad, 0 south) over
+ * that on the horizontal, at latitude fi and declination dec: the incidence cosines of the sun
+ * (Duffie-Beckman 1.6.2), where the sun is above the horizon and in front of the plane, summed
+ * over the day in 1000 steps of the hour angle. */
+static double rapporto_diretta(double fi, double dec, double beta, double gam)
+{
+    double ws = acos(fmax(-1, fmin(1, -tan(fi) * tan(dec)))), w, piano = 0, oriz = 0;
+    int i;
+
+    for (i = 0; i < 1000; i++) {
+        w = ws * ((i + 0.5) / 500 - 1);
+        oriz += fmax(0, cos(fi) * cos(dec) * cos(w) + sin(fi) * sin(dec));
+        piano += fmax(0, sin(dec) * (sin(fi) * cos(beta) - cos(fi) * sin(beta) * cos(gam)) +
+                         cos(dec) * cos(w) * (cos(fi) * cos(beta) + sin(fi) * sin(beta) * cos(gam)) +
+                         cos(dec) * sin(beta) * sin(gam) * sin(w));
+    }
+    return oriz > 0 ? piano / oriz : 0;
+}
+
+/* Climatic zone A..F (0..5) and heating days from the degree-days. With the town's latitude
+ * and degree-days, also the monthly means of panel 4 (on day n = 15, 46, ... of mid-month):
+ * - temperature T = Ta - A cos(2 pi (n - 15) / 365), coldest in mid-January, the amplitude A =
+ *   0.65 C per MJ/m2 of half the yearly swing of H0, and Ta such that the mean over the D heating
+ *   days centred on mid-January gives the degree-days: Ta = 20 - GG/D + A sin(x)/x, x = pi D/365;
+ * - daily irradiation (MJ/m2): global H = Kt H0, H0 extraterrestrial by latitude, Kt two thirds
+ *   of the FAO-56 clear-sky fraction 0.75 + 2e-5 z (z altitude, m: Angstrom-Prescott 0.25 +
+ *   0.50 n/N with sun half the day); diffuse Hdh by the Erbs monthly correlation, beam Hbh =
+ *   H - Hdh; vertical planes Hbh Rb + Hdh / 2 + 0.2 H / 2 (isotropic sky, ground reflectance
+ *   0.2) facing S, SE-SW, E-W, NE-NW, N.
+ * Values typed in afterwards stay: nothing else writes them. */
 int dati_climatici(PG *pg)
 {
     static const double soglia[5] = {600, 900, 1400, 2100, 3000};
     static const int giorni[6] = {105, 121, 137, 166, 183, 200};
-    int z = 0;
+    double *hv[5] = {pg->Irr_Hv_S, pg->Irr_Hv_SoSe, pg->Irr_Hv_OE, pg->Irr_Hv_NoNe, pg->Irr_Hv_N};
+    double fi = (pg->lat_gradi + pg->lat_primi / 60.0) * M_PI / 180, kt = (0.75 + 2e-5 * pg->altezza_slm) * 2 / 3;
+    double H0[12], min = 1e9, max = 0, A, x, H, kd, dec;
+    int z = 0, m, o, n;
 
     while (z < 5 && pg->gradi_giorno > soglia[z])
         z++;
     pg->zona_clima = z;
     pg->Durata_riscaldamento = giorni[z];
+    if (fi <= 0 || pg->gradi_giorno <= 0)
+        return 0;
+    for (m = 0, n = 15; m < 12; n += giorni_mese[m++]) {
+        H0[m] = extraterrestre(fi, n);
+        min = fmin(min, H0[m]);
+        max = fmax(max, H0[m]);
+    }
+    A = 0.65 * (max - min) / 2;
+    x = M_PI * pg->Durata_riscaldamento / 365;
+    for (m = 0, n = 15; m < 12; n += giorni_mese[m++]) {
+        pg->T_media_mese[m] = 20 - pg->gradi_giorno / pg->Durata_riscaldamento + A * sin(x) / x -
+                              A * cos(2 * M_PI * (n - 15) / 365);
+        dec = declinazione_giorno(n);
+        H = kt * H0[m];
+        kd = acos(-tan(fi) * tan(dec)) <= 81.4 * M_PI / 180 ?
+             1.391 - 3.560 * kt + 4.189 * kt * kt - 2.137 * kt * kt * kt :
+             1.311 - 3.022 * kt + 3.427 * kt * kt - 1.821 * kt * kt * kt;
+        pg->Irr_Hdh[m] = kd * H;
+        pg->Irr_Hbh[m] = H - pg->Irr_Hdh[m];
+        for (o = 0; o < 5; o++)
+            hv[o][m] = pg->Irr_Hbh[m] * rapporto_diretta(fi, dec, M_PI / 2, o * M_PI / 4) +
+                       pg->Irr_Hdh[m] / 2 + 0.1 * H;
+    }
     return 0;
 }
 
-/* tipo 0 opaque wall, 10 (11, 12) window, 20 thermal bridge. */
+/* Shading factors of UNI EN ISO 13790:2008 Annex G (heating season) at 45, 55 and 65 degrees of
+ * latitude for planes facing S, E-W and N: Fhor (table G.2) by the horizon angle 0, 10, 20, 30,
+ * 40 degrees, Fov (G.3) by the overhang angle and Ffin (G.4) by the side fins angle 0, 30, 45, 60
+ * degrees. */
+static const double ang_orizzonte[5] = {0, 10, 20, 30, 40}, ang_aggetti[4] = {0, 30, 45, 60};
+static const double f_orizzonte[3][5][3] = {
+    {{1, 1, 1}, {0.97, 0.95, 1.00}, {0.85, 0.82, 0.98}, {0.62, 0.70, 0.94}, {0.46, 0.61, 0.90}},
+    {{1, 1, 1}, {0.94, 0.92, 0.99}, {0.68, 0.75, 0.95}, {0.49, 0.62, 0.92}, {0.40, 0.56, 0.89}},
+    {{1, 1, 1}, {0.86, 0.89, 0.97}, {0.58, 0.68, 0.93}, {0.41, 0.54, 0.89}, {0.29, 0.49, 0.85}}};
+static const double f_aggetto[3][4][3] = {
+    {{1, 1, 1}, {0.90, 0.89, 0.91}, {0.74, 0.76, 0.80}, {0.50, 0.58, 0.66}},
+    {{1, 1, 1}, {0.93, 0.91, 0.91}, {0.80, 0.79, 0.80}, {0.60, 0.61, 0.65}},
+    {{1, 1, 1}, {0.95, 0.92, 0.90}, {0.85, 0.81, 0.80}, {0.66, 0.65, 0.66}}};
+static const double f_alette[3][4][3] = {
+    {{1, 1, 1}, {0.94, 0.92, 1.00}, {0.84, 0.84, 1.00}, {0.72, 0.75, 1.00}},
+    {{1, 1, 1}, {0.94, 0.91, 0.99}, {0.86, 0.83, 0.99}, {0.74, 0.75, 0.99}},
+    {{1, 1, 1}, {0.94, 0.90, 0.98}, {0.85, 0.82, 0.98}, {0.73, 0.73, 0.98}}};
+
+/* Factor of table t [latitude][angle][S, E-W, N] at angle a (degrees) for a plane facing o (0..7
+ * = N, NE, E, SE, S, SW, W, NW; SE-SW and NE-NW halfway between their neighbours) at latitude
+ * fi (degrees): linear in the angle and in the latitude, each held within the table. */
+static double ombreggiamento(const double *t, const double *ang, int na, int o, double fi, double a)
+{
+    static const double peso[8][3] = {{0, 0, 1}, {0, .5, .5}, {0, 1, 0}, {.5, .5, 0},
+                                      {1, 0, 0}, {.5, .5, 0}, {0, 1, 0}, {0, .5, .5}};
+    double x = fmin(fmax((fi - 45) / 10, 0), 2), v[2] = {0, 0}, u;
+    int i = 0, j, l, k = x < 1 ? 0 : 1;
+
+    a = fmin(fmax(a, 0), ang[na - 1]);
+    while (i < na - 2 && a > ang[i + 1])
+        i++;
+    u = (a - ang[i]) / (ang[i + 1] - ang[i]);
+    for (l = 0; l < 2; l++)
+        for (j = 0; j < 3; j++)
+            v[l] += peso[o & 7][j] * (t[((k + l) * na + i) * 3 + j] * (1 - u) + t[((k + l) * na + i + 1) * 3 + j] * u);
+    return v[0] + (v[1] - v[0]) * (x - k);
+}
+
+/* tipo 0 opaque wall, 10 (11, 12) window, 20 thermal bridge. The limits of D.Lgs 311/06 by the
+ * partition's kind (vertical, floor, roof) hold for the envelope, not between two zones both in
+ * the calculation. */
 int trasmissione_componente(PG *pg, Zona *z, Divisorio *d, Componente *c, Elemento *e,
                             Componente_Igrometria *ig)
 {
-    double Rs = c->ResistenzaSuperficialeA + c->ResistenzaSuperficialeB, R = 0, U, Ug, f, sol;
-    int j;
+    double Rs = c->ResistenzaSuperficialeA + c->ResistenzaSuperficialeB, R = 0, U, Ug = 0, f, sol, s;
+    double fi = pg->lat_gradi + pg->lat_primi / 60.0;
+    int j, involucro = !(d->localizz == 2 && z[1].tipo == 1);
 
+    c->Capacita_Termica = 0;
+    c->Limite_Trasm = c->Limite_Trasm_Trasparente = 0;
     if (c->tipo == 20) {
         U = c->Trasm_ponte;     /* psi (W/mK) over the length in sup_totale */
         sol = 0;
@@ -511,13 +664,21 @@ int trasmissione_componente(PG *pg, Zona *z, Divisorio *d, Componente *c, Elemen
             f = c->Frazione_Tempo_Imposte / 24;
             U = U * (1 - f) + f / (1 / U + c->Res_Addizionale_Imposte);
         }
-        c->Verifica_Vetro = c->Limite_Trasm_Trasparente > 0 && Ug > c->Limite_Trasm_Trasparente;
+        if (involucro) {
+            c->Limite_Trasm = limite(pg, 3);
+            c->Limite_Trasm_Trasparente = limite(pg, 4);
+        }
         sol = c->Fattore_Solare_G * c->Fattore_Tenda * c->sup_trasparente;
     } else {
         for (j = 0; j < c->n_el; j++)
             R += resistenza_strato(&e[j]);
         if (c->n_el > 0) c->Resistenza_Struttura = R; else R = c->Resistenza_Struttura;
         U = Rs + R > 0 ? 1 / (Rs + R) : 0;
+        if (involucro)
+            c->Limite_Trasm = limite(pg, d->tipo == 2 ? 1 : d->tipo == 1 ? 2 : 0);
+        /* areal heat capacity (J/m2K) of the inner 10 cm (UNI EN ISO 13786, simplified) */
+        for (j = 0, s = 0; j < c->n_el && s < 0.1; s += e[j++].spessore / 100)
+            c->Capacita_Termica += e[j].densita * e[j].Cal_specifico * fmin(e[j].spessore / 100, 0.1 - s);
         /* absorptance 0.3/0.6/0.9 by colour, re-emitted share Rse U */
         sol = (0.3 + 0.3 * c->Id_Colore) * c->ResistenzaSuperficialeB * U * c->sup_totale;
         if (c->n_el > 0)
@@ -527,9 +688,14 @@ int trasmissione_componente(PG *pg, Zona *z, Divisorio *d, Componente *c, Elemen
     c->resistenza = U > 0 ? 1 / U : 0;
     c->coeff_H = U * c->sup_totale;
     c->Verifica_TRASM = c->Limite_Trasm > 0 && U > c->Limite_Trasm;
+    c->Verifica_Vetro = c->Limite_Trasm_Trasparente > 0 && Ug > c->Limite_Trasm_Trasparente;
     scambio(pg, z, d->localizz, c->coeff_H, &c->Q_trasmessoI, &c->Q_trasmessoE, &c->P_trasmessoI, &c->P_trasmessoE);
     if (c->Sceta_Ombra == 1)
         sol *= 1 - c->Fraz_ombra / 100;
+    else
+        sol *= ombreggiamento(&f_orizzonte[0][0][0], ang_orizzonte, 5, d->Id_orientazione, fi, c->Angolo_Ombra_Esterni) *
+               ombreggiamento(&f_aggetto[0][0][0], ang_aggetti, 4, d->Id_orientazione, fi, c->Angolo_Ombra_Agg_Oriz) *
+               ombreggiamento(&f_alette[0][0][0], ang_aggetti, 4, d->Id_orientazione, fi, c->Angolo_Ombra_Agg_Verti);
     c->Q_SolareI = sol * irradiazione(pg, d, 0);
     c->Q_SolareE = sol * irradiazione(pg, d, 1);
     c->P_SolareI = pg->Tempo[0] > 0 ? c->Q_SolareI * 1e6 / pg->Tempo[0] : 0;
@@ -543,12 +709,14 @@ int trasmissione_componente(PG *pg, Zona *z, Divisorio *d, Componente *c, Elemen
     return 0;
 }
 
-/* Sums over its n_comp components; without components, its own U (or R) over its area. */
+/* Sums over its n_comp components; without components, its own U (or R) over its area. Its heat
+ * capacity (J/K) is that of its opaque components' areas. */
 int trasmissione_divisorio(PG *pg, Zona *z, Divisorio *d, Componente *c)
 {
     double H = 0, A = 0;
     int i;
 
+    d->Capacita_Termica = 0;
     d->Q_trasmessoI = d->Q_trasmessoE = d->P_trasmessoI = d->P_trasmessoE = 0;
     d->Q_ApportiSolari_OpacoI = d->Q_ApportiSolari_OpacoE = d->P_ApportiSolari_OpacoI = d->P_ApportiSolari_OpacoE = 0;
     d->Q_ApportiSolari_FinestraI = d->Q_ApportiSolari_FinestraE = 0;
@@ -562,6 +730,7 @@ int trasmissione_divisorio(PG *pg, Zona *z, Divisorio *d, Componente *c)
     for (i = 0; i < d->n_comp; i++) {
         H += c[i].coeff_H;
         if (c[i].tipo != 20) A += c[i].sup_totale;
+        d->Capacita_Termica += c[i].Capacita_Termica * c[i].sup_totale;
         d->Q_trasmessoI += c[i].Q_trasmessoI;
         d->Q_trasmessoE += c[i].Q_trasmessoE;
         d->P_trasmessoI += c[i].P_trasmessoI;
@@ -595,22 +764,37 @@ int trasmissione_divisorio(PG *pg, Zona *z, Divisorio *d, Componente *c)
     return 0;
 }
 
-/* H = 0.34 (n V + mechanical flow over its hours a day) W/K. */
+/* H = 0.34 (n V + mechanical flow over its hours a day) W/K. In winter a heat recovery
+ * temperature (Temperatura_Rec_Q, 0 = none) above the outside air is that of the mechanical
+ * flow's supply air. */
 int ventilazione_zona(Zona *z, PG *pg)
 {
-    double H = 0.34 * (z->RicAriaN * z->Volume + z->RicAriaF * z->DurataGionaliera / 24);
+    double Hn = 0.34 * z->RicAriaN * z->Volume, Hm = 0.34 * z->RicAriaF * z->DurataGionaliera / 24;
+    double tm = pg->T_Med_Inv, tp = pg->T_Max_Inv, H = Hn + Hm;
 
-    z->Q_PerditeVentilazioneI = -H * (z->temp_progettoI - pg->T_Med_Inv) * pg->Tempo[0] / 1e6;
+    if (z->Temperatura_Rec_Q != 0) {
+        tm = fmax(tm, z->Temperatura_Rec_Q);
+        tp = fmax(tp, z->Temperatura_Rec_Q);
+    }
+    z->Q_PerditeVentilazioneI = -(Hn * (z->temp_progettoI - pg->T_Med_Inv) + Hm * (z->temp_progettoI - tm)) * pg->Tempo[0] / 1e6;
     z->Q_PerditeVentilazioneE = -H * (z->temp_progettoE - pg->T_Med_Est) * pg->Tempo[1] / 1e6;
-    z->P_PerditeVentilazioneI = -H * (z->temp_progettoI - pg->T_Max_Inv);
+    z->P_PerditeVentilazioneI = -(Hn * (z->temp_progettoI - pg->T_Max_Inv) + Hm * (z->temp_progettoI - tp));
     z->P_PerditeVentilazioneE = -H * (z->temp_progettoE - pg->T_Max_Est);
     return 0;
 }
 
 /* Sums over its n_div partitions, internal gains (W/m2) over the floor area, and the need:
- * losses minus gains in winter, gains minus losses in summer. Reads only z[0]. */
+ * gains minus losses in summer; in winter (UNI EN 832) losses L minus the gains G used, eta G,
+ * eta = (1 - g^a) / (1 - g^(a+1)) (a / (a+1) at g = 1), g = G / L, a = 1 + tau / 16 h, tau = C / H
+ * the zone's time constant: H its partitions' and ventilation's W/K, C the heat capacity of its
+ * partitions (Capacita_Termica >= 0, then set to C per volume) or typed per volume (< 0), in
+ * kJ/m3K. Heating on fewer than 21 hours a day (tempo_accensione, a share f of the day) is
+ * intermittent: the need is reduced by the factor 1 - 3 (15 h / tau) g (1 - f), not below f
+ * (UNI EN ISO 13790, 13.2.2). Reads only z[0]. */
 int fabbisogno_zona(PG *pg, Zona *z, Divisorio *d)
 {
+    double H = 0.34 * (z->RicAriaN * z->Volume + z->RicAriaF * z->DurataGionaliera / 24), C = 0;
+    double tau, a, L, G, g, f = pg->tempo_accensione / 24;
     int i;
 
     z->Q_trasmessoI = z->Q_trasmessoE = z->P_trasmessoI = z->P_trasmessoE = 0;
@@ -632,6 +816,8 @@ int fabbisogno_zona(PG *pg, Zona *z, Divisorio *d)
         z->P_ApportiSolari_FinestraI += d[i].P_ApportiSolari_FinestraI;
         z->P_ApportiSolari_FinestraE += d[i].P_ApportiSolari_FinestraE;
         if (d[i].localizz != 2) z->Sup_Tot_Esterna += d[i].sup_totale;
+        H += d[i].coeff_H;
+        C += d[i].Capacita_Termica;
     }
     for (i = 0; i < z->n_div; i++) {
         d[i].PerditaZonaI = quota(d[i].Q_trasmessoI, z->Q_trasmessoI);
@@ -643,8 +829,18 @@ int fabbisogno_zona(PG *pg, Zona *z, Divisorio *d)
     z->P_ApportiInterniI = z->P_ApportiInterniE = z->Q_tot_Interno * z->sup_calpestabile;
     z->Q_ApportiInterniI = z->P_ApportiInterniI * pg->Tempo[0] / 1e6;
     z->Q_ApportiInterniE = z->P_ApportiInterniE * pg->Tempo[1] / 1e6;
-    z->FabbisognoI = fmax(0, -(z->Q_trasmessoI + z->Q_PerditeVentilazioneI) -
-                             (z->Q_ApportiSolari_OpacoI + z->Q_ApportiSolari_FinestraI + z->Q_ApportiInterniI));
+    if (z->Capacita_Termica >= 0)
+        z->Capacita_Termica = z->Volume > 0 ? C / z->Volume / 1000 : 0;
+    else
+        C = -z->Capacita_Termica * 1000 * z->Volume;
+    tau = H > 0 ? C / H / 3600 : 0;
+    a = 1 + tau / 16;
+    L = -(z->Q_trasmessoI + z->Q_PerditeVentilazioneI);
+    G = z->Q_ApportiSolari_OpacoI + z->Q_ApportiSolari_FinestraI + z->Q_ApportiInterniI;
+    g = L > 0 ? G / L : 0;
+    z->FabbisognoI = L > 0 ? fmax(0, L - G * (fabs(g - 1) < 1e-9 ? a / (a + 1) : (1 - pow(g, a)) / (1 - pow(g, a + 1)))) : 0;
+    if (pg->tempo_accensione > 0 && pg->tempo_accensione < 21)
+        z->FabbisognoI *= fmin(1, fmax(f, 1 - 3 * 15 / fmax(tau, 1e-9) * g * (1 - f)));
     z->FabbisognoE = fmax(0, z->Q_trasmessoE + z->Q_PerditeVentilazioneE +
                              z->Q_ApportiSolari_OpacoE + z->Q_ApportiSolari_FinestraE + z->Q_ApportiInterniE);
     return 0;
@@ -705,21 +901,18 @@ int rendimento_generatore(PG *pg)
 }
 
 /* Solar hot water: daily and monthly demand (MJ) and the monthly share the collectors give, by
- * the f-chart with the irradiation on the tilted south-facing collector (isotropic sky). */
+ * the f-chart with the irradiation on the collector of its tilt and azimuth (isotropic sky). */
 int energia_solare(PG *pg)
 {
     double fi = (pg->lat_gradi + pg->lat_primi / 60.0) * M_PI / 180, beta = pg->Inclin_collettore * M_PI / 180;
     double acc = pg->Volume_accumulo > 0 ? pow(pg->Volume_accumulo / 75, -0.25) : 1;
-    double dec, ws, ws1, Rb, HT, L, X, Y, f;
+    double dec, Rb, HT, L, X, Y, f;
     int m, n = 0;
 
     pg->Q_Giorno_H20Sani[0] = pg->Vol_H20Sani * 4.186e-3 * (pg->T_Out_H2OSani - pg->T_IN_H2OSani);
     for (m = 0; m < 12; n += giorni_mese[m++]) {
-        dec = 23.45 * M_PI / 180 * sin(2 * M_PI * (284 + n + 15) / 365);
-        ws = acos(-tan(fi) * tan(dec));
-        ws1 = fmin(ws, acos(-tan(fi - beta) * tan(dec)));
-        Rb = (cos(fi - beta) * cos(dec) * sin(ws1) + ws1 * sin(fi - beta) * sin(dec)) /
-             (cos(fi) * cos(dec) * sin(ws) + ws * sin(fi) * sin(dec));
+        dec = declinazione_giorno(n + 15);
+        Rb = rapporto_diretta(fi, dec, beta, pg->Azimuth_collettore * M_PI / 180);
         HT = pg->Irr_Hbh[m] * Rb + pg->Irr_Hdh[m] * (1 + cos(beta)) / 2 +
              (pg->Irr_Hbh[m] + pg->Irr_Hdh[m]) * pg->Albedo * (1 - cos(beta)) / 2;
         L = pg->Q_Giorno_H20Sani[0] * giorni_mese[m];
