@@ -273,13 +273,7 @@ Public Class CalcoliTests
         Nuovo_Comp(Coord(0, 0, 0), COMPONENTE_TIPO_DLL.PARETE, Function(K) Comp_Muro(K, Strato(30, 0.25)))
         Assert.Equal(0, Calcolo_Generale())
         Dim P As Parametri_Generali = ProgettoTemporaneo.IProgetto
-        Assert.Equal(90 * 95 * 95 * 95 / 1000000.0, P.Rend_Tot_Generatore(0), TOLL)
         Assert.Equal(P.Fabbisogno_termico(0) * 100 / P.Rend_Tot_Generatore(0), P.Fabbisogno_Totale_Termico(0), TOLL)
-        ' A full-load efficiency typed for the generator is its generation efficiency.
-        P.Ren100Gen = 80
-        Assert.Equal(0, RendimentoGeneratore(P))
-        Assert.Equal(80.0, P.Rendimento_Generatore)
-        Assert.Equal(80 * 95 * 95 * 95 / 1000000.0, P.Rend_Tot_Generatore(0), TOLL)
 
         ' Degree-days give the climatic zone (E) and heating days; the typed temperatures stay.
         P.gradi_giorno = 2404
@@ -315,6 +309,112 @@ Public Class CalcoliTests
             Fraz(CInt(Sup / 2) - 1) = P.fraz_solare_acqua.Take(12).Sum()
         Next
         Assert.True(Fraz(1) > Fraz(0) AndAlso Fraz(0) > 0)
+    End Sub
+
+    ''' <summary>
+    ''' Generator efficiencies as the whole-building run leaves them: emission, regulation and
+    ''' distribution from the UNI/TS 11300-2 items chosen (the typed one for "Definito dall'utente"),
+    ''' generation at the mean load between the 30 % and full-load efficiencies, a heat pump's COP,
+    ''' and the limit 75 + 3 log10 Pn.
+    ''' </summary>
+    <Fact>
+    Public Sub Generatore_Rendimenti_DaiProspetti_O_DallUtente()
+        Progetto_Di_Prova()
+        NuovaZONA(0, "Locale")
+        Nuova_Parete(0, 0, 0)
+        Nuovo_Comp(Coord(0, 0, 0), COMPONENTE_TIPO_DLL.PARETE, Function(K) Comp_Muro(K, Strato(30, 0.25)))
+        Assert.Equal(0, Calcolo_Generale())
+        Dim P As Parametri_Generali = ProgettoTemporaneo.IProgetto
+        Dim Qn As Double = P.Fabbisogno_termico(0)
+        ' Radiators on an inside wall, room controller on/off, risers over one floor; a volume
+        ' that gives a mean load of 7 W/m3 over the 183 days.
+        P.Flag_Calcolo_Automatico = 0
+        P.Volume_Int_Edificio = Qn * 1000000.0 / (183 * 86400) / 7
+        P.idTerminaleErog = 1
+        P.idSistemaReg = 1
+        P.idTipologiaReg = 0
+        P.idTipoTerminali = 0
+        P.idDistribuzione = 3
+        ' 96 % at 30 % load, 90 % at full load; 12 h a day at 65 % of the nominal power.
+        P.Ren30Gen = 96
+        P.Ren100Gen = 90
+        P.tempo_accensione = 12
+        P.P_Generatore = Qn * 1000000.0 / (0.95 * 0.94 * 0.936) / (183 * 12 * 3600.0) / 1000 / 0.65
+        ProgettoTemporaneo.IProgetto = P
+        Assert.Equal(0, Calcolo_Generale())
+        P = ProgettoTemporaneo.IProgetto
+        Assert.Equal({95.0, 94.0, 93.6, 93.0}, {P.Rendimento_Emissione, P.Rendimento_Regolazione, P.Rendimento_Distribuzione, P.Rendimento_Generatore}.Select(Function(X) Math.Round(X, 6)))
+        Assert.Equal(93 * 0.95 * 0.94 * 0.936, P.Rend_Tot_Generatore(0), TOLL)
+        Assert.Equal(75 + 3 * Math.Log10(P.P_Generatore), P.Rend_Tot_Sistema(0), TOLL)
+
+        ' User's emission efficiency; outside-only control with panels insulated from the structure:
+        ' 0.98 less 0.6 times the share of the losses the gains cover. A heat pump gives its COP.
+        P.idTerminaleErog = 9
+        P.Rendimento_Emissione = 88
+        P.idSistemaReg = 0
+        P.idTipoTerminali = 1
+        P.idTipoGeneratore = 6
+        P.Indice_COP = 3.2
+        ProgettoTemporaneo.IProgetto = P
+        Assert.Equal(0, Calcolo_Generale())
+        P = ProgettoTemporaneo.IProgetto
+        Dim Qls As Double = -(P.Q_trasmesso_edificio(0) + P.Q_ventilazione(0))
+        Assert.Equal(88.0, P.Rendimento_Emissione)
+        Assert.Equal(100 * (0.98 - 0.6 * (Qls - P.Fabbisogno_termico(0)) / Qls), P.Rendimento_Regolazione, TOLL)
+        Assert.Equal(320.0, P.Rendimento_Generatore, TOLL)
+    End Sub
+
+    ''' <summary>
+    ''' Primary energy of the whole-building run: the heat drawn times the fuel's factor, the pumps,
+    ''' burner and fans over the hours the system runs; EP per m2 (E.1) or per m3 against the
+    ''' D.Lgs 311/06 Allegato C limit at its degree-days and S/V, and the check flag.
+    ''' </summary>
+    <Fact>
+    Public Sub EnergiaPrimaria_IndiceEP_LimiteDLgs311_Verifica()
+        Progetto_Di_Prova()
+        NuovaZONA(0, "Locale")
+        Nuova_Parete(0, 0, 0)
+        Nuovo_Comp(Coord(0, 0, 0), COMPONENTE_TIPO_DLL.PARETE, Function(K) Comp_Muro(K, Strato(30, 0.25)))
+        Dim P As Parametri_Generali = ProgettoTemporaneo.IProgetto
+        P.Flag_Calcolo_Automatico = 0
+        P.SuperficieUtile = 10
+        P.Superficie_Ext_Edificio = 300
+        P.Volume_Int_Edificio = 600
+        P.IdDataLimiti = 2
+        P.idCombustibile = 0
+        P.PotPompeImpanto = 60
+        P.PotMotoriBrucia = 40
+        P.Pot_Emissione_Terminali = 20
+        P.tempo_accensione = 10
+        P.P_Generatore = 100
+        ProgettoTemporaneo.IProgetto = P
+        Assert.Equal(0, Calcolo_Generale())
+        P = ProgettoTemporaneo.IProgetto
+        Dim Elettrico As Double = 120 * 183 * 10 / 1000.0
+        Assert.Equal(Elettrico, P.Fabbisogno_Totale_Elettrico(0), TOLL)
+        Assert.Equal({1.36, 2.77}, {P.FattoreConversioneTermico, P.FattoreConversioneElettrico})
+        Assert.Equal(P.Fabbisogno_Totale_Termico(0) * 1.36 + Elettrico * 3.6 * 2.77, P.Energia_Primaria(0), TOLL)
+        Dim Qpl As Double = P.Fabbisogno_Totale_Termico(0) + Elettrico * 3.6 * 0.187 * 11.63
+        Assert.Equal(Qpl, P.Q_acqua_san(0), TOLL)
+        Assert.Equal(Qpl / 3.6 / 10, P.FEP_KwhM2Anno(0), TOLL)
+        ' 2010 table 1.3 at 2400 degree-days (a third of the way from 2100 to 3000) and S/V 0.5.
+        Dim Basso As Double = 34 + (46.8 - 34) / 3, Alto As Double = 88 + (116 - 88) / 3
+        Assert.Equal(Basso + (Alto - Basso) * 0.3 / 0.7, P.Limite_Legge_KWhM2Anno(0), TOLL)
+        ' EP above its limit, and the overall efficiency below 75 + 3 log10(100) = 81 %.
+        Assert.True(P.Rend_Tot_Generatore(0) < 81)
+        Assert.Equal(11, P.Flag_Verifica)
+
+        ' Offices: EP per m3 against table 2.3, 50 % more for a new heating system.
+        P.IdClasse = 3
+        P.EdificioNuovo = 2
+        ProgettoTemporaneo.IProgetto = P
+        Assert.Equal(0, Calcolo_Generale())
+        P = ProgettoTemporaneo.IProgetto
+        Assert.Equal(Qpl / 3.6 / 600, P.FEP_KwhM2Anno(0), TOLL)
+        Basso = 9.6 + (12.7 - 9.6) / 3
+        Alto = 22.5 + (31 - 22.5) / 3
+        Assert.Equal((Basso + (Alto - Basso) * 0.3 / 0.7) * 1.5, P.Limite_Legge_KWhM2Anno(0), TOLL)
+        Assert.Equal(10, P.Flag_Verifica)
     End Sub
 
     ' ---------------------------------------------------------------------------------------------

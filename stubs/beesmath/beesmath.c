@@ -3,6 +3,11 @@
  * with plain textbook formulas (UNI EN ISO 6946, 10077-1, 13788 Glaser, 0.34 n V ventilation,
  * f-chart) from the data it is handed, and holds no legal or climatic tables (only the
  * degree-day bounds of the climatic zones and their heating days).
+ * Apart from that, for the generator and the primary energy it holds published tables: the
+ * emission, regulation and distribution efficiencies of UNI/TS 11300-2 (prospetti 17, 20, 21) and
+ * UNI 10348, the EP limits of D.Lgs 311/06 Allegato C point 1 (interpolated by degree-days and
+ * S/V) and its 75 + 3 log10 Pn limit of the overall efficiency; the fuel factors are those the
+ * program's fuel combo shows.
  * Built with gcc -shared -fPIC as libBeesmath.so beside BEES.exe; BEES.exe.config maps
  * Beesmath.dll and its decorated entry names (_energia_solare@4 ...) to the plain names below.
  * The structs match the VB Structures of LibraryStrutture.vb as Mono marshals them. Units: energy
@@ -691,16 +696,115 @@ int fabbisogno_edificio(PG *pg, Zona *z)
     return 0;
 }
 
-/* Generation x regulation x distribution x emission efficiency (%), and the need it draws. The
- * generation efficiency is the full-load one typed for the generator, when there is one. */
+/* UNI/TS 11300-2 prospetto 17: emission efficiency of the terminals ComboBox36 lists (rooms up to
+ * 4 m high), by the mean yearly heat load below 4, 4 to 10 and above 10 W/m3. */
+static const double emissione[9][3] = {
+    {0.95, 0.94, 0.92}, {0.96, 0.95, 0.92}, {0.96, 0.95, 0.94}, {0.94, 0.93, 0.92}, {0.94, 0.92, 0.90},
+    {0.99, 0.98, 0.97}, {0.98, 0.96, 0.94}, {0.97, 0.95, 0.93}, {0.97, 0.95, 0.93}};
+/* UNI/TS 11300-2 prospetto 20: regulation efficiency by system (room, outside + room, zone,
+ * outside + zone), controller (on/off, proportional band 1 K, 2 K) and terminals (radiators,
+ * convectors, fan coils; panels insulated from the structure; panels not insulated). The
+ * outside-only control has 1, 0.98, 0.94 less 0.6 times the gains utilisation times the
+ * gain/loss ratio. */
+static const double regolazione[4][3][3] = {
+    {{0.94, 0.92, 0.88}, {0.97, 0.96, 0.92}, {0.95, 0.94, 0.91}},
+    {{0.96, 0.95, 0.93}, {0.98, 0.97, 0.96}, {0.97, 0.96, 0.95}},
+    {{0.93, 0.91, 0.87}, {0.98, 0.97, 0.95}, {0.94, 0.92, 0.88}},
+    {{0.96, 0.95, 0.93}, {0.97, 0.96, 0.95}, {0.96, 0.95, 0.94}}};
+static const double regolazione_climatica[3] = {1, 0.98, 0.94};
+/* UNI 10348 / UNI/TS 11300-2 distribution efficiency, pipes insulated as the law asks: own
+ * systems, central ones with horizontal mains up to 3 floors and above, central ones with risers
+ * over 1, 2, 3, 4, 5 or more floors. */
+static const double distribuzione[8] = {0.99, 0.95, 0.96, 0.936, 0.947, 0.958, 0.965, 0.972};
+/* Primary energy factors the fuel combo shows (methane, LPG, fuel oil, wood, coal, electricity). */
+static const double fattore_combustibile[6] = {1.36, 1.36, 1.35, 1.06, 1.53, 2.77};
+/* For the legal figure: fuels count 1, electricity 0.187 toe/MWh x 11.63 MWh/toe. */
+#define FP_ELETTRICO_LEGGE (0.187 * 11.63)
+/* D.Lgs 311/06 Allegato C point 1: EP limits for E.1 buildings (kWh/m2 year) and the others
+ * (kWh/m3 year), from 1 Jan 2006, 2008, 2010: the limit at S/V <= 0.2 and >= 0.9 for 600, 900,
+ * 1400, 2100 and 3000 degree-days. */
+static const double limite_EP[2][3][2][5] = {
+    {{{10, 15, 25, 40, 55}, {45, 60, 85, 110, 145}},
+     {{9.5, 14, 23, 37, 52}, {41, 55, 78, 100, 133}},
+     {{8.5, 12.8, 21.3, 34, 46.8}, {36, 48, 68, 88, 116}}},
+    {{{2.5, 4.5, 7.5, 12, 16}, {11, 17, 23, 30, 41}},
+     {{2.5, 4.5, 6.5, 10.5, 14.5}, {9, 14, 20, 26, 36}},
+     {{2, 3.6, 6, 9.6, 12.7}, {8.2, 12.8, 17.3, 22.5, 31}}}};
+static const double gg_limite[5] = {600, 900, 1400, 2100, 3000};
+
+/* EP limit for the project: linear in the degree-days between the table's columns (constant
+ * outside them) and in S/V between 0.2 and 0.9; 50 % more for a new heating system in an
+ * existing building (EdificioNuovo 2). */
+static double limite_legge(const PG *pg)
+{
+    int d = pg->IdDataLimiti < 0 ? 0 : pg->IdDataLimiti > 2 ? 2 : pg->IdDataLimiti, r, k = 0;
+    double gg = fmin(fmax(pg->gradi_giorno, gg_limite[0]), gg_limite[4]), v[2], x;
+
+    while (k < 3 && gg > gg_limite[k + 1])
+        k++;
+    for (r = 0; r < 2; r++) {
+        const double *t = limite_EP[pg->IdClasse < 3 ? 0 : 1][d][r];
+        v[r] = t[k] + (t[k + 1] - t[k]) * (gg - gg_limite[k]) / (gg_limite[k + 1] - gg_limite[k]);
+    }
+    x = (fmin(fmax(pg->Rapporto_S_V, 0.2), 0.9) - 0.2) / 0.7;
+    return (v[0] + (v[1] - v[0]) * x) * (pg->EdificioNuovo == 2 ? 1.5 : 1);
+}
+
+/* Emission, regulation and distribution efficiencies (%) from the tables for the chosen items
+ * (the typed ones for "Definito dall'utente"), generation efficiency, their product and its
+ * limit 75 + 3 log10 Pn (84 from 1000 kW; Pn the nominal power, else the effective one), the heat and auxiliary electricity drawn, primary
+ * energy (Qp with the fuel's factor, the legal Qp,l in Q_acqua_san), EP per useful area (E.1) or
+ * volume and its limit; Flag_Verifica 1 when EP is above the limit, 10 when the product is below
+ * its own. */
 int rendimento_generatore(PG *pg)
 {
-    if (pg->Ren100Gen > 0)
+    double Qn = pg->Fabbisogno_termico[0], Qls = -(pg->Q_trasmesso_edificio[0] + pg->Q_ventilazione[0]);
+    double ore = pg->Tempo[0] / 86400 * (pg->tempo_accensione > 0 ? pg->tempo_accensione : 24);
+    double carico, Pn, fi, ecd, fp, div;
+    int t = pg->idTipoTerminali, s = pg->idSistemaReg, c = pg->idTipologiaReg;
+
+    carico = pg->Tempo[0] > 0 && pg->Volume_Int_Edificio > 0 ? Qn * 1e6 / pg->Tempo[0] / pg->Volume_Int_Edificio : 0;
+    if (pg->idTerminaleErog >= 0 && pg->idTerminaleErog < 9)
+        pg->Rendimento_Emissione = 100 * emissione[pg->idTerminaleErog][carico < 4 ? 0 : carico <= 10 ? 1 : 2];
+    if (t >= 0 && t < 3 && s == 0)
+        pg->Rendimento_Regolazione = 100 * (regolazione_climatica[t] - 0.6 * (Qls > 0 ? fmin(1, fmax(0, (Qls - Qn) / Qls)) : 0));
+    if (t >= 0 && t < 3 && s > 0 && s < 5 && c >= 0 && c < 3)
+        pg->Rendimento_Regolazione = 100 * regolazione[s - 1][c][t];
+    if (pg->idDistribuzione >= 0 && pg->idDistribuzione < 8)
+        pg->Rendimento_Distribuzione = 100 * distribuzione[pg->idDistribuzione];
+    ecd = pg->Rendimento_Emissione * pg->Rendimento_Regolazione * pg->Rendimento_Distribuzione / 1e6;
+
+    /* generation: a heat pump's COP; a boiler's efficiency at its mean load over the hours it
+     * runs, interpolated between 30 % and full load of its nominal power */
+    Pn = pg->P_Generatore;
+    if (pg->idTipoGeneratore == 6) {
+        if (pg->Indice_COP > 0) pg->Rendimento_Generatore = 100 * pg->Indice_COP;
+    } else if (pg->Ren30Gen > 0 && pg->Ren100Gen > 0 && Pn > 0 && ore > 0 && ecd > 0) {
+        fi = fmin(1, fmax(0.3, Qn * 1e6 / ecd / (ore * 3600) / 1000 / Pn));
+        pg->Rendimento_Generatore = pg->Ren30Gen + (pg->Ren100Gen - pg->Ren30Gen) * (fi - 0.3) / 0.7;
+    } else if (pg->Ren100Gen > 0) {
         pg->Rendimento_Generatore = pg->Ren100Gen;
-    pg->Rend_Tot_Generatore[0] = pg->Rendimento_Generatore * pg->Rendimento_Regolazione *
-                                 pg->Rendimento_Distribuzione * pg->Rendimento_Emissione / 1e6;
-    pg->Fabbisogno_Totale_Termico[0] = pg->Rend_Tot_Generatore[0] > 0 ?
-                                       pg->Fabbisogno_termico[0] * 100 / pg->Rend_Tot_Generatore[0] : 0;
+    } else if (pg->Ren30Gen > 0) {
+        pg->Rendimento_Generatore = pg->Ren30Gen;
+    }
+    pg->Rend_Tot_Generatore[0] = pg->Rendimento_Generatore * ecd;
+    pg->Fabbisogno_Totale_Termico[0] = pg->Rend_Tot_Generatore[0] > 0 ? Qn * 100 / pg->Rend_Tot_Generatore[0] : 0;
+    if (Pn <= 0) Pn = pg->Potenza_Utile_Efficace_Write;
+    pg->Rend_Tot_Sistema[0] = Pn <= 0 ? 0 : Pn >= 1000 ? 84 : 75 + 3 * log10(Pn);
+
+    /* auxiliaries (W) over the hours the system runs, in kWh; primary energy in MJ */
+    pg->Fabbisogno_Totale_Elettrico[0] = (pg->PotPompeImpanto + pg->PotMotoriBrucia + pg->Pot_Emissione_Terminali) * ore / 1000;
+    pg->FattoreConversioneTermico = pg->idCombustibile >= 0 && pg->idCombustibile < 6 ? fattore_combustibile[pg->idCombustibile] : 1;
+    pg->FattoreConversioneElettrico = fattore_combustibile[5];
+    pg->Energia_Primaria[0] = pg->Fabbisogno_Totale_Termico[0] * pg->FattoreConversioneTermico +
+                              pg->Fabbisogno_Totale_Elettrico[0] * 3.6 * pg->FattoreConversioneElettrico;
+    fp = pg->idCombustibile == 5 ? FP_ELETTRICO_LEGGE : 1;
+    pg->Q_acqua_san[0] = pg->Fabbisogno_Totale_Termico[0] * fp + pg->Fabbisogno_Totale_Elettrico[0] * 3.6 * FP_ELETTRICO_LEGGE;
+    div = pg->IdClasse < 3 ? pg->SuperficieUtile : pg->Volume_Int_Edificio;
+    pg->FEP_KwhM2Anno[0] = div > 0 ? pg->Q_acqua_san[0] / 3.6 / div : 0;
+    pg->Limite_Legge_KWhM2Anno[0] = limite_legge(pg);
+    pg->Flag_Verifica = (pg->FEP_KwhM2Anno[0] > pg->Limite_Legge_KWhM2Anno[0] ? 1 : 0) +
+                        (pg->Rend_Tot_Sistema[0] > 0 && pg->Rend_Tot_Generatore[0] < pg->Rend_Tot_Sistema[0] ? 10 : 0);
     return 0;
 }
 
