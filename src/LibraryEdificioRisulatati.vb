@@ -68,7 +68,7 @@ Module LibraryEdificioRisulatati
         R_DefaultStr(7) = ""
         R_DefaultStr(8) = Mes(120)
         R_DefaultStr(9) = ""
-        R_DefaultStr(10) = Mes(120)
+        R_DefaultStr(10) = Mes(133)
         R_DefaultStr(11) = ""
         R_DefaultStr(12) = Mes(120)
         R_DefaultStr(13) = Mes(120)

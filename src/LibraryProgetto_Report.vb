@@ -562,9 +562,9 @@ Module LibraryProgetto_Report
         If ProgettoTemporaneo.IProgetto.Q_acqua_san(0) <> 0 Then
             ' Prints the value divided by 3.6, for example 360 gives 100. Both branches print 0
             ' for a zero value.
-            add_riga(IndiceRec, Mes(709), ProgettoTemporaneo.IProgetto.Q_acqua_san(0) / 3.6, "", Mes(120))
+            add_riga(IndiceRec, Mes(709), ProgettoTemporaneo.IProgetto.Q_acqua_san(0) / 3.6, "", Mes(133))
         Else
-            add_riga(IndiceRec, Mes(709), 0.0, "", Mes(120))
+            add_riga(IndiceRec, Mes(709), 0.0, "", Mes(133))
         End If
 
         LIMITE_str = ""
