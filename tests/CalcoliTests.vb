@@ -128,6 +128,47 @@ Public Class CalcoliTests
         Assert.Equal(1 / (RSI + 1.5 + RSE), Leggi_Comp(C).IComponente.trasmittanza, TOLL)
     End Sub
 
+    ''' <summary>
+    ''' A window's solar gain under the shading angles (UNI EN ISO 13790 Annex G, south, 45° and
+    ''' 55° of latitude): horizon, overhang and fins multiply, linear between the table's angles and
+    ''' latitudes; the shaded fraction typed in replaces them once chosen.
+    ''' </summary>
+    <Fact>
+    Public Sub CalcoloComponente_Finestra_AngoliOmbreggiamento()
+        Progetto_Di_Prova()
+        ProgettoTemporaneo.IProgetto.lat_gradi = 45
+        NuovaZONA(0, "Locale")
+        Nuova_Parete(0, 0, 0)
+        Dim C As StrAlb_Gestore = Coord(0, 0, 0)
+        Set_Up_Calcolo_ZonaE()
+        Dim Qsol As Func(Of Double, Double, Double, Double, Double) =
+            Function(Orizzonte, Aggetto, Alette, Frazione)
+                Nuovo_Comp(C, COMPONENTE_TIPO_DLL.FINESTRA,
+                           Function(K)
+                               K.IComponente.sup_totale = 2
+                               K.IComponente.sup_trasparente = 1.6
+                               K.IComponente.sup_telaio = 0.4
+                               K.IComponente.Trasmittanza_Vetro = 1.4
+                               K.IComponente.Fattore_Solare_G = 0.6
+                               K.IComponente.Angolo_Ombra_Esterni = Orizzonte
+                               K.IComponente.Angolo_Ombra_Agg_Oriz = Aggetto
+                               K.IComponente.Angolo_Ombra_Agg_Verti = Alette
+                               K.IComponente.Fraz_ombra = Frazione
+                               If Frazione > 0 Then K.IComponente.Sceta_Ombra = 1
+                               Return K
+                           End Function)
+                Assert.Equal(0, CalcoloCOMP_Progetto(C))
+                Return Leggi_Comp(C).IComponente.Q_SolareI
+            End Function
+        Dim Q0 As Double = Qsol(0, 0, 0, 0)
+        Assert.True(Q0 > 0)
+        Assert.Equal(Q0 * 0.85 * 0.74 * 0.94, Qsol(20, 45, 30, 0), TOLL)
+        Assert.Equal(Q0 * (0.85 + 0.62) / 2, Qsol(25, 0, 0, 0), TOLL)
+        Assert.Equal(Q0 * 0.6, Qsol(20, 45, 30, 40), TOLL)
+        ProgettoTemporaneo.IProgetto.lat_gradi = 50
+        Assert.Equal(Q0 * (0.9 + 0.93) / 2, Qsol(0, 30, 0, 0), TOLL)
+    End Sub
+
     <Fact>
     Public Sub Glaser_LanaInternaCondensa_Invertita_No_E_GrigliaMesi()
         Progetto_Di_Prova()
@@ -174,6 +215,35 @@ Public Class CalcoliTests
             Next
             Assert.True(CDbl(Gri.Rows(0).Cells(1).Value) > CDbl(Gri.Rows(0).Cells(2).Value))
         End Using
+    End Sub
+
+    ''' <summary>
+    ''' A wall of 11 layers (10 cm of wool in ten layers, then concrete) in a damp room: U over all
+    ''' of them, the Glaser check within the 11 interfaces the hygrometric arrays hold, condensing
+    ''' at the tenth and on the inner surface, and the building run goes on.
+    ''' </summary>
+    <Fact>
+    Public Sub Glaser_Parete11Strati_EntroGliArray()
+        Progetto_Di_Prova()
+        ProgettoTemporaneo.IProgetto.Umid_Interna = 98
+        NuovaZONA(0, "Locale")
+        Nuova_Parete(0, 0, 0)
+        Dim Strati(10) As EElemento
+        For i As Integer = 0 To 9
+            Strati(i) = Strato(1, 0.04, 150)
+        Next
+        Strati(10) = Strato(20, 2.0, 3)
+        Dim C As StrAlb_Gestore = Coord(0, 0, 0)
+        Nuovo_Comp(C, COMPONENTE_TIPO_DLL.PARETE, Function(K) Comp_Muro(K, Strati))
+        Assert.Equal(0, Calcolo_Generale())
+        Dim K11 As EComponente = Leggi_Comp(C)
+        Assert.Equal(1 / (RSI + 2.5 + 0.1 + RSE), K11.IComponente.trasmittanza, TOLL)
+        Dim Igro As Componente_Igrometria = K11.Igrometria
+        Assert.Equal(132, Igro.gtot_strato.Length)
+        Assert.Equal({1, 1}, {Igro.flagcondensa, Igro.flagcondensa_SUP})
+        Assert.Equal(10, Igro.IndiceStratoNF)
+        Assert.Contains(Igro.gtot_strato.Skip(120), Function(x) x > 0)
+        Assert.Equal(0, Calcolo_Generale())
     End Sub
 
     <Fact>
@@ -285,6 +355,33 @@ Public Class CalcoliTests
     End Sub
 
     ''' <summary>
+    ''' Solar hot water (Button2): a collector turned 45° away from south gets less, alike towards
+    ''' east and west.
+    ''' </summary>
+    <Fact>
+    Public Sub SolareAcquaSanitaria_AzimuthCollettore()
+        Progetto_Di_Prova()
+        Dim Energia As New List(Of Double)
+        For Each Az As Double In {0, 45, -45}
+            Dim P As Parametri_Generali = ProgettoTemporaneo.IProgetto
+            P.lat_gradi = 45
+            P.Vol_H20Sani = 70
+            P.T_IN_H2OSani = 15
+            P.T_Out_H2OSani = 40
+            P.Sup_collettore = 2
+            P.Inclin_collettore = 45
+            P.Azimuth_collettore = Az
+            P.Tau_alfa = 0.82
+            P.Coeff_dispersione = 8
+            ProgettoTemporaneo.IProgetto = P
+            Assert.Equal(0, Calcolo_Solare_AcquaSanitaria())
+            Energia.Add(ProgettoTemporaneo.IProgetto.energia_pannello_solare.Take(12).Sum())
+        Next
+        Assert.True(Energia(0) > Energia(1) AndAlso Energia(1) > 0)
+        Assert.Equal(Energia(1), Energia(2), TOLL)
+    End Sub
+
+    ''' <summary>
     ''' Generator efficiencies as the whole-building run leaves them: emission, regulation and
     ''' distribution from the UNI/TS 11300-2 items chosen (the typed one for "Definito dall'utente"),
     ''' generation at the mean load between the 30 % and full-load efficiencies, a heat pump's COP,
@@ -388,6 +485,176 @@ Public Class CalcoliTests
         Alto = 22.5 + (31 - 22.5) / 3
         Assert.Equal((Basso + (Alto - Basso) * 0.3 / 0.7) * 1.5, P.Limite_Legge_KWhM2Anno(0), TOLL)
         Assert.Equal(10, P.Flag_Verifica)
+    End Sub
+
+    ''' <summary>
+    ''' D.Lgs 311/06 limits in zone E (degree-days 2404) from the date chosen, run by
+    ''' Calcolo_Generale: one wall (U 0.348) checked against the wall, roof and floor tables by its
+    ''' partition's kind, towards the outside or another zone alike; a window against the window
+    ''' and glass tables. From 2010 the lower limits fail the wall and the glass.
+    ''' </summary>
+    <Fact>
+    Public Sub CalcoloGenerale_Limiti311_ZonaDataTipoParete()
+        Progetto_Di_Prova()
+        Dim P As Parametri_Generali = ProgettoTemporaneo.IProgetto
+        P.gradi_giorno = 2404
+        Assert.Equal(0, Dammi_DatiClimatici(P))
+        P.IdDataLimiti = 1
+        ProgettoTemporaneo.IProgetto = P
+        NuovaZONA(0, "Locale")
+        NuovaZONA(1, "Vicino")
+        Nuova_Parete(0, 0, 0)
+        Nuova_Parete(0, 1, 0)
+        Nuova_Parete(0, 2, 1)
+        Nuova_Parete(0, 3, 2, 1)
+        Dim Z As EZona = VettoreZone(0)
+        For ID As Integer = 1 To 2
+            Dim D As EDivisorio = Z.VettoreDivisori(ID)
+            D.IDivisorio.tipo = 3 - ID
+            Z.VettoreDivisori(ID) = D
+        Next
+        For ID As Integer = 0 To 3
+            Nuovo_Comp(Coord(0, ID, 0), COMPONENTE_TIPO_DLL.PARETE, Function(K) Comp_Muro(K, Strato(30, 0.25), Strato(6, 0.04)))
+        Next
+        Nuovo_Comp(Coord(0, 0, 1), COMPONENTE_TIPO_DLL.FINESTRA,
+                   Function(K)
+                       K.IComponente.sup_totale = 2
+                       K.IComponente.sup_trasparente = 1.6
+                       K.IComponente.sup_telaio = 0.4
+                       K.IComponente.Trasmittanza_Vetro = 2.5
+                       K.IComponente.Trasmittanza_Telaio = 2
+                       Return K
+                   End Function)
+        Assert.Equal(0, Calcolo_Generale())
+
+        ' Vertical 0.37, roof 0.32, floor 0.38 (2008, zone E); vertical towards the other zone.
+        Dim Limiti() As Double = {0.37, 0.32, 0.38, 0.37}
+        Dim Esiti() As Integer = {0, 1, 0, 0}
+        For ID As Integer = 0 To 3
+            Dim K As Componente = Leggi_Comp(Coord(0, ID, 0)).IComponente
+            Assert.Equal(1 / (RSI + 1.2 + 1.5 + RSE), K.trasmittanza, TOLL)
+            Assert.Equal(Limiti(ID), K.Limite_Trasm)
+            Assert.Equal(Esiti(ID), K.Verifica_TRASM)
+        Next
+        ' Uw (1.6 x 1.754 + 0.4 x 2) / 2 = 1.80 under 2.4; Ug 1 / (1/2.5 + 0.17) = 1.754 under 1.9.
+        Dim Fin As Componente = Leggi_Comp(Coord(0, 0, 1)).IComponente
+        Assert.Equal({2.4, 1.9}, {Fin.Limite_Trasm, Fin.Limite_Trasm_Trasparente})
+        Assert.Equal({0, 0}, {Fin.Verifica_TRASM, Fin.Verifica_Vetro})
+
+        ' From 1 January 2010: wall 0.34, window 2.2, glass 1.7.
+        ProgettoTemporaneo.IProgetto.IdDataLimiti = 2
+        Assert.Equal(0, Calcolo_Generale())
+        Dim Muro As Componente = Leggi_Comp(Coord(0, 0, 0)).IComponente
+        Assert.Equal(0.34, Muro.Limite_Trasm)
+        Assert.Equal(1, Muro.Verifica_TRASM)
+        Fin = Leggi_Comp(Coord(0, 0, 1)).IComponente
+        Assert.Equal({2.2, 1.7}, {Fin.Limite_Trasm, Fin.Limite_Trasm_Trasparente})
+        Assert.Equal({0, 1}, {Fin.Verifica_TRASM, Fin.Verifica_Vetro})
+    End Sub
+
+    ''' <summary>
+    ''' Monthly climatic data after a town (what Button13 and Button5 call): from Milano's
+    ''' latitude, altitude and degree-days the heating season gives back its degree-days; more
+    ''' degree-days lower every month by their difference over the heating days; the same latitude
+    ''' higher up gets more sun by the clear-sky fraction; a temperature typed in afterwards is
+    ''' kept and used by the calculation.
+    ''' </summary>
+    <Fact>
+    Public Sub DatiClimatici_DaLatitudineAltitudineGradiGiorno_PoiUtente()
+        Progetto_Di_Prova()
+        Dim P As Parametri_Generali = ProgettoTemporaneo.IProgetto
+        P.lat_gradi = 45
+        P.lat_primi = 28
+        P.altezza_slm = 122
+        P.gradi_giorno = 2404
+        Assert.Equal(0, Dammi_DatiClimatici(P))
+        ' Heating days 16 October - 17 April (183 centred on mid-January).
+        Dim Giorni() As Double = {31, 28, 31, 16.5, 0, 0, 0, 0, 0, 15.5, 30, 31}
+        Dim GG As Double = 0
+        For m As Integer = 0 To 11
+            GG += Giorni(m) * (20 - P.T_media_mese(m))
+        Next
+        Assert.InRange(GG, 2404 * 0.97, 2404 * 1.03)
+        Assert.Equal(P.T_media_mese.Min(), P.T_media_mese(0))
+        Assert.Equal(P.T_media_mese.Max(), P.T_media_mese(6))
+        Assert.True(P.Irr_Hv_S(0) > P.Irr_Hv_OE(0) AndAlso P.Irr_Hv_OE(0) > P.Irr_Hv_N(0))
+        Assert.True(P.Irr_Hbh(6) + P.Irr_Hdh(6) > P.Irr_Hbh(0) + P.Irr_Hdh(0))
+        Dim T() As Double = CType(P.T_media_mese.Clone(), Double())
+        Dim H As Double = P.Irr_Hbh(0) + P.Irr_Hdh(0)
+
+        P.gradi_giorno = 2604
+        P.altezza_slm = 1122
+        Dammi_DatiClimatici(P)
+        For m As Integer = 0 To 11
+            Assert.Equal(T(m) - 200 / 183, P.T_media_mese(m), TOLL)
+        Next
+        Assert.Equal(H * (0.75 + 0.00002 * 1122) / (0.75 + 0.00002 * 122), P.Irr_Hbh(0) + P.Irr_Hdh(0), TOLL)
+
+        ' -3 °C typed for January, a January calculation of a wall (U 1/(0.17 + 1.2), 10 m²).
+        P.T_media_mese(0) = -3
+        ProgettoTemporaneo.IProgetto = P
+        STR_DatiE.TipoCalcolo_Progetto = 0
+        NuovaZONA(0, "Locale")
+        Nuova_Parete(0, 0, 0)
+        Nuovo_Comp(Coord(0, 0, 0), COMPONENTE_TIPO_DLL.PARETE, Function(K) Comp_Muro(K, Strato(30, 0.25)))
+        Assert.Equal(0, Calcolo_Generale())
+        Assert.Equal(-3.0, ProgettoTemporaneo.IProgetto.T_media_mese(0))
+        Assert.Equal(-10 / (RSI + 1.2 + RSE) * 23 * 31 * 86400 / 1000000.0, Leggi_Comp(Coord(0, 0, 0)).IComponente.Q_trasmessoI, TOLL)
+    End Sub
+
+    ''' <summary>
+    ''' The zone's need by Calcolo_Generale: the mechanical air supplied at the heat recovery's
+    ''' 15 °C; the gains used by the factor of UNI EN 832 with the heat capacity of the inner 10 cm
+    ''' of the walls, or typed per volume (more capacity, less need); heating 8 hours a day reduces
+    ''' it by 1 - 3 (15 h / tau) g (1 - 1/3).
+    ''' </summary>
+    <Fact>
+    Public Sub CalcoloGenerale_Locale_Recupero_CapacitaTermica_Intermittenza()
+        Progetto_Di_Prova()
+        ProgettoTemporaneo.IProgetto.tempo_accensione = 24
+        NuovaZONA(0, "Locale")
+        Dim Z As EZona = VettoreZone(0)
+        Z.IZona.Volume = 60
+        Z.IZona.sup_calpestabile = 20
+        Z.IZona.RicAriaF = 100
+        Z.IZona.DurataGionaliera = 24
+        Z.IZona.Temperatura_Rec_Q = 15
+        Z.IZona.Q_tot_Interno = 5
+        VettoreZone(0) = Z
+        Nuova_Parete(0, 0, 0)
+        Dim Cls As EElemento = Strato(20, 2.0)
+        Cls.IElemento.densita = 2400
+        Cls.IElemento.Cal_specifico = 1000
+        Nuovo_Comp(Coord(0, 0, 0), COMPONENTE_TIPO_DLL.PARETE, Function(K) Comp_Muro(K, Cls, Strato(10, 0.04)))
+        Assert.Equal(0, Calcolo_Generale())
+        Z = VettoreZone(0)
+        Assert.Equal(-34.0 * (20 - 15), Z.IZona.P_PerditeVentilazioneI, TOLL)
+        Assert.Equal(-34.0 * (20 - 15) * 183 * 86400 / 1000000.0, Z.IZona.Q_PerditeVentilazioneI, TOLL)
+        ' 2400 kg/m³ x 1000 J/kgK x 0.1 m x 10 m² over 60 m³, in kJ/m³K.
+        Assert.Equal(40.0, Z.IZona.Capacita_Termica, TOLL)
+
+        Dim H As Double = 10 / (RSI + 0.1 + 2.5 + RSE) + 34
+        Dim L As Double = -(Z.IZona.Q_trasmessoI + Z.IZona.Q_PerditeVentilazioneI)
+        Dim g As Double = (Z.IZona.Q_ApportiSolari_OpacoI + Z.IZona.Q_ApportiSolari_FinestraI + Z.IZona.Q_ApportiInterniI) / L
+        Dim Fabb As Func(Of Double, Double) =
+            Function(Tau)
+                Dim a As Double = 1 + Tau / 16
+                Return L - g * L * (1 - g ^ a) / (1 - g ^ (a + 1))
+            End Function
+        Dim F1 As Double = Fabb(2400000.0 / H / 3600)
+        Assert.Equal(F1, Z.IZona.FabbisognoI, TOLL)
+
+        Z.IZona.Capacita_Termica = -130
+        VettoreZone(0) = Z
+        Assert.Equal(0, Calcolo_Generale())
+        Dim Tau2 As Double = 130000.0 * 60 / H / 3600
+        Dim F2 As Double = Fabb(Tau2)
+        Assert.Equal(F2, VettoreZone(0).IZona.FabbisognoI, TOLL)
+        Assert.True(F2 < F1)
+
+        ProgettoTemporaneo.IProgetto.tempo_accensione = 8
+        Assert.Equal(0, Calcolo_Generale())
+        Assert.Equal(F2 * Math.Max(1 / 3, 1 - 3 * 15 / Tau2 * g * 2 / 3), VettoreZone(0).IZona.FabbisognoI, TOLL)
     End Sub
 
     ' ---------------------------------------------------------------------------------------------
@@ -542,6 +809,43 @@ Public Class CalcoliTests
     End Sub
 
     ''' <summary>
+    ''' Panel 3, a window: shown again, the shutter combo selects its item and the resistance
+    ''' stays the one stored; Button8 shows the glass limit of zone E from 2010 (1.7) and colours
+    ''' Ug by it.
+    ''' </summary>
+    <Fact>
+    Public Sub Panel3_Finestra_ImposteRiaperta_LimiteVetro()
+        Dim F As FormMain = Finestra_Con_Parete()
+        ProgettoTemporaneo.IProgetto.zona_clima = 4
+        ProgettoTemporaneo.IProgetto.IdDataLimiti = 2
+        Dim C As StrAlb_Gestore = Coord(0, 0, 0)
+        Nuovo_Comp(C, COMPONENTE_TIPO_DLL.FINESTRA,
+                   Function(K)
+                       K.IComponente.sup_totale = 2
+                       K.IComponente.sup_trasparente = 1.6
+                       K.IComponente.sup_telaio = 0.4
+                       K.IComponente.Trasmittanza_Vetro = 2.5
+                       K.IComponente.Trasmittanza_Telaio = 2
+                       K.Indice_Fattore_Imposte = 3
+                       K.IComponente.Res_Addizionale_Imposte = 0.2
+                       Return K
+                   End Function)
+        ComponenteTemporaneo = Leggi_Comp(C)
+        Set_Data_To_Panel3(F, ComponenteTemporaneo, 0)
+        Assert.Equal(3, F.ComboBox30.SelectedIndex)
+        Assert.Equal(String.Format(Mes(414), 0.2), F.TextBox135.Text)
+
+        ' Ug 1 / (1/2.5 + 0.17) = 1.75 above 1.7; with glass of 1.4, 1.13 within it.
+        Premi(F.Button8)
+        Assert.Equal(N2(1.7), F.TextBox146.Text)
+        Assert.Equal(N2(2.2), F.TextBox101.Text)
+        Assert.Equal(Drawing.Color.Tomato, F.TextBox6.BackColor)
+        F.TextBox132.Text = N2(1.4)
+        Premi(F.Button8)
+        Assert.Equal(Drawing.Color.LightGreen, F.TextBox6.BackColor)
+    End Sub
+
+    ''' <summary>
     ''' Button3 (panel 2): a partition without components from its U (or R) and area; one with
     ''' components from theirs, the U/R boxes locked and H x W not matching their area flagged.
     ''' </summary>
@@ -640,310 +944,6 @@ Public Class CalcoliTests
         Premi(F.Button4)
         Assert.Equal((0.9 + 0.74) * 20, Cella(Gri, 4, 4), TOLL)
         Assert.Equal({1, 1}, {F.ComboBox7.SelectedIndex, F.ComboBox43.SelectedIndex})
-    End Sub
-
-    ''' <summary>
-    ''' D.Lgs 311/06 limits in zone E (degree-days 2404) from the date chosen, run by
-    ''' Calcolo_Generale: one wall (U 0.348) checked against the wall, roof and floor tables by its
-    ''' partition's kind, towards the outside or another zone alike; a window against the window
-    ''' and glass tables. From 2010 the lower limits fail the wall and the glass.
-    ''' </summary>
-    <Fact>
-    Public Sub CalcoloGenerale_Limiti311_ZonaDataTipoParete()
-        Progetto_Di_Prova()
-        Dim P As Parametri_Generali = ProgettoTemporaneo.IProgetto
-        P.gradi_giorno = 2404
-        Assert.Equal(0, Dammi_DatiClimatici(P))
-        P.IdDataLimiti = 1
-        ProgettoTemporaneo.IProgetto = P
-        NuovaZONA(0, "Locale")
-        NuovaZONA(1, "Vicino")
-        Nuova_Parete(0, 0, 0)
-        Nuova_Parete(0, 1, 0)
-        Nuova_Parete(0, 2, 1)
-        Nuova_Parete(0, 3, 2, 1)
-        Dim Z As EZona = VettoreZone(0)
-        For ID As Integer = 1 To 2
-            Dim D As EDivisorio = Z.VettoreDivisori(ID)
-            D.IDivisorio.tipo = 3 - ID
-            Z.VettoreDivisori(ID) = D
-        Next
-        For ID As Integer = 0 To 3
-            Nuovo_Comp(Coord(0, ID, 0), COMPONENTE_TIPO_DLL.PARETE, Function(K) Comp_Muro(K, Strato(30, 0.25), Strato(6, 0.04)))
-        Next
-        Nuovo_Comp(Coord(0, 0, 1), COMPONENTE_TIPO_DLL.FINESTRA,
-                   Function(K)
-                       K.IComponente.sup_totale = 2
-                       K.IComponente.sup_trasparente = 1.6
-                       K.IComponente.sup_telaio = 0.4
-                       K.IComponente.Trasmittanza_Vetro = 2.5
-                       K.IComponente.Trasmittanza_Telaio = 2
-                       Return K
-                   End Function)
-        Assert.Equal(0, Calcolo_Generale())
-
-        ' Vertical 0.37, roof 0.32, floor 0.38 (2008, zone E); vertical towards the other zone.
-        Dim Limiti() As Double = {0.37, 0.32, 0.38, 0.37}
-        Dim Esiti() As Integer = {0, 1, 0, 0}
-        For ID As Integer = 0 To 3
-            Dim K As Componente = Leggi_Comp(Coord(0, ID, 0)).IComponente
-            Assert.Equal(1 / (RSI + 1.2 + 1.5 + RSE), K.trasmittanza, TOLL)
-            Assert.Equal(Limiti(ID), K.Limite_Trasm)
-            Assert.Equal(Esiti(ID), K.Verifica_TRASM)
-        Next
-        ' Uw (1.6 x 1.754 + 0.4 x 2) / 2 = 1.80 under 2.4; Ug 1 / (1/2.5 + 0.17) = 1.754 under 1.9.
-        Dim Fin As Componente = Leggi_Comp(Coord(0, 0, 1)).IComponente
-        Assert.Equal({2.4, 1.9}, {Fin.Limite_Trasm, Fin.Limite_Trasm_Trasparente})
-        Assert.Equal({0, 0}, {Fin.Verifica_TRASM, Fin.Verifica_Vetro})
-
-        ' From 1 January 2010: wall 0.34, window 2.2, glass 1.7.
-        ProgettoTemporaneo.IProgetto.IdDataLimiti = 2
-        Assert.Equal(0, Calcolo_Generale())
-        Dim Muro As Componente = Leggi_Comp(Coord(0, 0, 0)).IComponente
-        Assert.Equal(0.34, Muro.Limite_Trasm)
-        Assert.Equal(1, Muro.Verifica_TRASM)
-        Fin = Leggi_Comp(Coord(0, 0, 1)).IComponente
-        Assert.Equal({2.2, 1.7}, {Fin.Limite_Trasm, Fin.Limite_Trasm_Trasparente})
-        Assert.Equal({0, 1}, {Fin.Verifica_TRASM, Fin.Verifica_Vetro})
-    End Sub
-
-    ''' <summary>
-    ''' Monthly climatic data after a town (what Button13 and Button5 call): from Milano's
-    ''' latitude, altitude and degree-days the heating season gives back its degree-days; more
-    ''' degree-days lower every month by their difference over the heating days; the same latitude
-    ''' higher up gets more sun by the clear-sky fraction; a temperature typed in afterwards is
-    ''' kept and used by the calculation.
-    ''' </summary>
-    <Fact>
-    Public Sub DatiClimatici_DaLatitudineAltitudineGradiGiorno_PoiUtente()
-        Progetto_Di_Prova()
-        Dim P As Parametri_Generali = ProgettoTemporaneo.IProgetto
-        P.lat_gradi = 45
-        P.lat_primi = 28
-        P.altezza_slm = 122
-        P.gradi_giorno = 2404
-        Assert.Equal(0, Dammi_DatiClimatici(P))
-        ' Heating days 16 October - 17 April (183 centred on mid-January).
-        Dim Giorni() As Double = {31, 28, 31, 16.5, 0, 0, 0, 0, 0, 15.5, 30, 31}
-        Dim GG As Double = 0
-        For m As Integer = 0 To 11
-            GG += Giorni(m) * (20 - P.T_media_mese(m))
-        Next
-        Assert.InRange(GG, 2404 * 0.97, 2404 * 1.03)
-        Assert.Equal(P.T_media_mese.Min(), P.T_media_mese(0))
-        Assert.Equal(P.T_media_mese.Max(), P.T_media_mese(6))
-        Assert.True(P.Irr_Hv_S(0) > P.Irr_Hv_OE(0) AndAlso P.Irr_Hv_OE(0) > P.Irr_Hv_N(0))
-        Assert.True(P.Irr_Hbh(6) + P.Irr_Hdh(6) > P.Irr_Hbh(0) + P.Irr_Hdh(0))
-        Dim T() As Double = CType(P.T_media_mese.Clone(), Double())
-        Dim H As Double = P.Irr_Hbh(0) + P.Irr_Hdh(0)
-
-        P.gradi_giorno = 2604
-        P.altezza_slm = 1122
-        Dammi_DatiClimatici(P)
-        For m As Integer = 0 To 11
-            Assert.Equal(T(m) - 200 / 183, P.T_media_mese(m), TOLL)
-        Next
-        Assert.Equal(H * (0.75 + 0.00002 * 1122) / (0.75 + 0.00002 * 122), P.Irr_Hbh(0) + P.Irr_Hdh(0), TOLL)
-
-        ' -3 °C typed for January, a January calculation of a wall (U 1/(0.17 + 1.2), 10 m²).
-        P.T_media_mese(0) = -3
-        ProgettoTemporaneo.IProgetto = P
-        STR_DatiE.TipoCalcolo_Progetto = 0
-        NuovaZONA(0, "Locale")
-        Nuova_Parete(0, 0, 0)
-        Nuovo_Comp(Coord(0, 0, 0), COMPONENTE_TIPO_DLL.PARETE, Function(K) Comp_Muro(K, Strato(30, 0.25)))
-        Assert.Equal(0, Calcolo_Generale())
-        Assert.Equal(-3.0, ProgettoTemporaneo.IProgetto.T_media_mese(0))
-        Assert.Equal(-10 / (RSI + 1.2 + RSE) * 23 * 31 * 86400 / 1000000.0, Leggi_Comp(Coord(0, 0, 0)).IComponente.Q_trasmessoI, TOLL)
-    End Sub
-
-    ''' <summary>
-    ''' A window's solar gain under the shading angles (UNI EN ISO 13790 Annex G, south, 45° and
-    ''' 55° of latitude): horizon, overhang and fins multiply, linear between the table's angles and
-    ''' latitudes; the shaded fraction typed in replaces them once chosen.
-    ''' </summary>
-    <Fact>
-    Public Sub CalcoloComponente_Finestra_AngoliOmbreggiamento()
-        Progetto_Di_Prova()
-        ProgettoTemporaneo.IProgetto.lat_gradi = 45
-        NuovaZONA(0, "Locale")
-        Nuova_Parete(0, 0, 0)
-        Dim C As StrAlb_Gestore = Coord(0, 0, 0)
-        Set_Up_Calcolo_ZonaE()
-        Dim Qsol As Func(Of Double, Double, Double, Double, Double) =
-            Function(Orizzonte, Aggetto, Alette, Frazione)
-                Nuovo_Comp(C, COMPONENTE_TIPO_DLL.FINESTRA,
-                           Function(K)
-                               K.IComponente.sup_totale = 2
-                               K.IComponente.sup_trasparente = 1.6
-                               K.IComponente.sup_telaio = 0.4
-                               K.IComponente.Trasmittanza_Vetro = 1.4
-                               K.IComponente.Fattore_Solare_G = 0.6
-                               K.IComponente.Angolo_Ombra_Esterni = Orizzonte
-                               K.IComponente.Angolo_Ombra_Agg_Oriz = Aggetto
-                               K.IComponente.Angolo_Ombra_Agg_Verti = Alette
-                               K.IComponente.Fraz_ombra = Frazione
-                               If Frazione > 0 Then K.IComponente.Sceta_Ombra = 1
-                               Return K
-                           End Function)
-                Assert.Equal(0, CalcoloCOMP_Progetto(C))
-                Return Leggi_Comp(C).IComponente.Q_SolareI
-            End Function
-        Dim Q0 As Double = Qsol(0, 0, 0, 0)
-        Assert.True(Q0 > 0)
-        Assert.Equal(Q0 * 0.85 * 0.74 * 0.94, Qsol(20, 45, 30, 0), TOLL)
-        Assert.Equal(Q0 * (0.85 + 0.62) / 2, Qsol(25, 0, 0, 0), TOLL)
-        Assert.Equal(Q0 * 0.6, Qsol(20, 45, 30, 40), TOLL)
-        ProgettoTemporaneo.IProgetto.lat_gradi = 50
-        Assert.Equal(Q0 * (0.9 + 0.93) / 2, Qsol(0, 30, 0, 0), TOLL)
-    End Sub
-
-    ''' <summary>
-    ''' The zone's need by Calcolo_Generale: the mechanical air supplied at the heat recovery's
-    ''' 15 °C; the gains used by the factor of UNI EN 832 with the heat capacity of the inner 10 cm
-    ''' of the walls, or typed per volume (more capacity, less need); heating 8 hours a day reduces
-    ''' it by 1 - 3 (15 h / tau) g (1 - 1/3).
-    ''' </summary>
-    <Fact>
-    Public Sub CalcoloGenerale_Locale_Recupero_CapacitaTermica_Intermittenza()
-        Progetto_Di_Prova()
-        ProgettoTemporaneo.IProgetto.tempo_accensione = 24
-        NuovaZONA(0, "Locale")
-        Dim Z As EZona = VettoreZone(0)
-        Z.IZona.Volume = 60
-        Z.IZona.sup_calpestabile = 20
-        Z.IZona.RicAriaF = 100
-        Z.IZona.DurataGionaliera = 24
-        Z.IZona.Temperatura_Rec_Q = 15
-        Z.IZona.Q_tot_Interno = 5
-        VettoreZone(0) = Z
-        Nuova_Parete(0, 0, 0)
-        Dim Cls As EElemento = Strato(20, 2.0)
-        Cls.IElemento.densita = 2400
-        Cls.IElemento.Cal_specifico = 1000
-        Nuovo_Comp(Coord(0, 0, 0), COMPONENTE_TIPO_DLL.PARETE, Function(K) Comp_Muro(K, Cls, Strato(10, 0.04)))
-        Assert.Equal(0, Calcolo_Generale())
-        Z = VettoreZone(0)
-        Assert.Equal(-34.0 * (20 - 15), Z.IZona.P_PerditeVentilazioneI, TOLL)
-        Assert.Equal(-34.0 * (20 - 15) * 183 * 86400 / 1000000.0, Z.IZona.Q_PerditeVentilazioneI, TOLL)
-        ' 2400 kg/m³ x 1000 J/kgK x 0.1 m x 10 m² over 60 m³, in kJ/m³K.
-        Assert.Equal(40.0, Z.IZona.Capacita_Termica, TOLL)
-
-        Dim H As Double = 10 / (RSI + 0.1 + 2.5 + RSE) + 34
-        Dim L As Double = -(Z.IZona.Q_trasmessoI + Z.IZona.Q_PerditeVentilazioneI)
-        Dim g As Double = (Z.IZona.Q_ApportiSolari_OpacoI + Z.IZona.Q_ApportiSolari_FinestraI + Z.IZona.Q_ApportiInterniI) / L
-        Dim Fabb As Func(Of Double, Double) =
-            Function(Tau)
-                Dim a As Double = 1 + Tau / 16
-                Return L - g * L * (1 - g ^ a) / (1 - g ^ (a + 1))
-            End Function
-        Dim F1 As Double = Fabb(2400000.0 / H / 3600)
-        Assert.Equal(F1, Z.IZona.FabbisognoI, TOLL)
-
-        Z.IZona.Capacita_Termica = -130
-        VettoreZone(0) = Z
-        Assert.Equal(0, Calcolo_Generale())
-        Dim Tau2 As Double = 130000.0 * 60 / H / 3600
-        Dim F2 As Double = Fabb(Tau2)
-        Assert.Equal(F2, VettoreZone(0).IZona.FabbisognoI, TOLL)
-        Assert.True(F2 < F1)
-
-        ProgettoTemporaneo.IProgetto.tempo_accensione = 8
-        Assert.Equal(0, Calcolo_Generale())
-        Assert.Equal(F2 * Math.Max(1 / 3, 1 - 3 * 15 / Tau2 * g * 2 / 3), VettoreZone(0).IZona.FabbisognoI, TOLL)
-    End Sub
-
-    ''' <summary>
-    ''' Solar hot water (Button2): a collector turned 45° away from south gets less, alike towards
-    ''' east and west.
-    ''' </summary>
-    <Fact>
-    Public Sub SolareAcquaSanitaria_AzimuthCollettore()
-        Progetto_Di_Prova()
-        Dim Energia As New List(Of Double)
-        For Each Az As Double In {0, 45, -45}
-            Dim P As Parametri_Generali = ProgettoTemporaneo.IProgetto
-            P.lat_gradi = 45
-            P.Vol_H20Sani = 70
-            P.T_IN_H2OSani = 15
-            P.T_Out_H2OSani = 40
-            P.Sup_collettore = 2
-            P.Inclin_collettore = 45
-            P.Azimuth_collettore = Az
-            P.Tau_alfa = 0.82
-            P.Coeff_dispersione = 8
-            ProgettoTemporaneo.IProgetto = P
-            Assert.Equal(0, Calcolo_Solare_AcquaSanitaria())
-            Energia.Add(ProgettoTemporaneo.IProgetto.energia_pannello_solare.Take(12).Sum())
-        Next
-        Assert.True(Energia(0) > Energia(1) AndAlso Energia(1) > 0)
-        Assert.Equal(Energia(1), Energia(2), TOLL)
-    End Sub
-
-    ''' <summary>
-    ''' A wall of 11 layers (10 cm of wool in ten layers, then concrete) in a damp room: U over all
-    ''' of them, the Glaser check within the 11 interfaces the hygrometric arrays hold, condensing
-    ''' at the tenth and on the inner surface, and the building run goes on.
-    ''' </summary>
-    <Fact>
-    Public Sub Glaser_Parete11Strati_EntroGliArray()
-        Progetto_Di_Prova()
-        ProgettoTemporaneo.IProgetto.Umid_Interna = 98
-        NuovaZONA(0, "Locale")
-        Nuova_Parete(0, 0, 0)
-        Dim Strati(10) As EElemento
-        For i As Integer = 0 To 9
-            Strati(i) = Strato(1, 0.04, 150)
-        Next
-        Strati(10) = Strato(20, 2.0, 3)
-        Dim C As StrAlb_Gestore = Coord(0, 0, 0)
-        Nuovo_Comp(C, COMPONENTE_TIPO_DLL.PARETE, Function(K) Comp_Muro(K, Strati))
-        Assert.Equal(0, Calcolo_Generale())
-        Dim K11 As EComponente = Leggi_Comp(C)
-        Assert.Equal(1 / (RSI + 2.5 + 0.1 + RSE), K11.IComponente.trasmittanza, TOLL)
-        Dim Igro As Componente_Igrometria = K11.Igrometria
-        Assert.Equal(132, Igro.gtot_strato.Length)
-        Assert.Equal({1, 1}, {Igro.flagcondensa, Igro.flagcondensa_SUP})
-        Assert.Equal(10, Igro.IndiceStratoNF)
-        Assert.Contains(Igro.gtot_strato.Skip(120), Function(x) x > 0)
-        Assert.Equal(0, Calcolo_Generale())
-    End Sub
-
-    ''' <summary>
-    ''' Panel 3, a window: shown again, the shutter combo selects its item and the resistance
-    ''' stays the one stored; Button8 shows the glass limit of zone E from 2010 (1.7) and colours
-    ''' Ug by it.
-    ''' </summary>
-    <Fact>
-    Public Sub Panel3_Finestra_ImposteRiaperta_LimiteVetro()
-        Dim F As FormMain = Finestra_Con_Parete()
-        ProgettoTemporaneo.IProgetto.zona_clima = 4
-        ProgettoTemporaneo.IProgetto.IdDataLimiti = 2
-        Dim C As StrAlb_Gestore = Coord(0, 0, 0)
-        Nuovo_Comp(C, COMPONENTE_TIPO_DLL.FINESTRA,
-                   Function(K)
-                       K.IComponente.sup_totale = 2
-                       K.IComponente.sup_trasparente = 1.6
-                       K.IComponente.sup_telaio = 0.4
-                       K.IComponente.Trasmittanza_Vetro = 2.5
-                       K.IComponente.Trasmittanza_Telaio = 2
-                       K.Indice_Fattore_Imposte = 3
-                       K.IComponente.Res_Addizionale_Imposte = 0.2
-                       Return K
-                   End Function)
-        ComponenteTemporaneo = Leggi_Comp(C)
-        Set_Data_To_Panel3(F, ComponenteTemporaneo, 0)
-        Assert.Equal(3, F.ComboBox30.SelectedIndex)
-        Assert.Equal(String.Format(Mes(414), 0.2), F.TextBox135.Text)
-
-        ' Ug 1 / (1/2.5 + 0.17) = 1.75 above 1.7; with glass of 1.4, 1.13 within it.
-        Premi(F.Button8)
-        Assert.Equal(N2(1.7), F.TextBox146.Text)
-        Assert.Equal(N2(2.2), F.TextBox101.Text)
-        Assert.Equal(Drawing.Color.Tomato, F.TextBox6.BackColor)
-        F.TextBox132.Text = N2(1.4)
-        Premi(F.Button8)
-        Assert.Equal(Drawing.Color.LightGreen, F.TextBox6.BackColor)
     End Sub
 
 End Class
