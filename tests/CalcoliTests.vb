@@ -97,6 +97,17 @@ Public Class CalcoliTests
         Return Comp
     End Function
 
+    ''' <summary>A window of 2 m²: 1.6 m² of glass of the given U, 0.4 m² of frame (U 2), g 0.6.</summary>
+    Private Function Comp_Finestra(ByVal Comp As EComponente, ByVal UVetro As Double) As EComponente
+        Comp.IComponente.sup_totale = 2
+        Comp.IComponente.sup_trasparente = 1.6
+        Comp.IComponente.sup_telaio = 0.4
+        Comp.IComponente.Trasmittanza_Vetro = UVetro
+        Comp.IComponente.Trasmittanza_Telaio = 2
+        Comp.IComponente.Fattore_Solare_G = 0.6
+        Return Comp
+    End Function
+
     Private Function Leggi_Comp(ByVal C As StrAlb_Gestore) As EComponente
         Dim Z As EZona = VettoreZone(C.Indice_ZONA_Albero)
         Dim D As EDivisorio = Z.VettoreDivisori(C.Indice_DIVISORIO_Albero)
@@ -145,11 +156,7 @@ Public Class CalcoliTests
             Function(Orizzonte, Aggetto, Alette, Frazione)
                 Nuovo_Comp(C, COMPONENTE_TIPO_DLL.FINESTRA,
                            Function(K)
-                               K.IComponente.sup_totale = 2
-                               K.IComponente.sup_trasparente = 1.6
-                               K.IComponente.sup_telaio = 0.4
-                               K.IComponente.Trasmittanza_Vetro = 1.4
-                               K.IComponente.Fattore_Solare_G = 0.6
+                               K = Comp_Finestra(K, 1.4)
                                K.IComponente.Angolo_Ombra_Esterni = Orizzonte
                                K.IComponente.Angolo_Ombra_Agg_Oriz = Aggetto
                                K.IComponente.Angolo_Ombra_Agg_Verti = Alette
@@ -259,16 +266,7 @@ Public Class CalcoliTests
         Nuova_Parete(0, 0, 0)
         Nuovo_Comp(Coord(0, 0, 0), COMPONENTE_TIPO_DLL.PARETE,
                    Function(K) Comp_Muro(K, Strato(1.5, 0.7), Strato(30, 0.25), Strato(8, 0.04)))
-        Nuovo_Comp(Coord(0, 0, 1), COMPONENTE_TIPO_DLL.FINESTRA,
-                   Function(K)
-                       K.IComponente.sup_totale = 2
-                       K.IComponente.sup_trasparente = 1.6
-                       K.IComponente.sup_telaio = 0.4
-                       K.IComponente.Trasmittanza_Vetro = 1.4
-                       K.IComponente.Trasmittanza_Telaio = 2
-                       K.IComponente.Fattore_Solare_G = 0.6
-                       Return K
-                   End Function)
+        Nuovo_Comp(Coord(0, 0, 1), COMPONENTE_TIPO_DLL.FINESTRA, Function(K) Comp_Finestra(K, 1.4))
         Nuovo_Comp(Coord(0, 0, 2), COMPONENTE_TIPO_DLL.PONTE,
                    Function(K)
                        K.IComponente.sup_totale = 5
@@ -516,15 +514,7 @@ Public Class CalcoliTests
         For ID As Integer = 0 To 3
             Nuovo_Comp(Coord(0, ID, 0), COMPONENTE_TIPO_DLL.PARETE, Function(K) Comp_Muro(K, Strato(30, 0.25), Strato(6, 0.04)))
         Next
-        Nuovo_Comp(Coord(0, 0, 1), COMPONENTE_TIPO_DLL.FINESTRA,
-                   Function(K)
-                       K.IComponente.sup_totale = 2
-                       K.IComponente.sup_trasparente = 1.6
-                       K.IComponente.sup_telaio = 0.4
-                       K.IComponente.Trasmittanza_Vetro = 2.5
-                       K.IComponente.Trasmittanza_Telaio = 2
-                       Return K
-                   End Function)
+        Nuovo_Comp(Coord(0, 0, 1), COMPONENTE_TIPO_DLL.FINESTRA, Function(K) Comp_Finestra(K, 2.5))
         Assert.Equal(0, Calcolo_Generale())
 
         ' Vertical 0.37, roof 0.32, floor 0.38 (2008, zone E); vertical towards the other zone.
@@ -821,11 +811,7 @@ Public Class CalcoliTests
         Dim C As StrAlb_Gestore = Coord(0, 0, 0)
         Nuovo_Comp(C, COMPONENTE_TIPO_DLL.FINESTRA,
                    Function(K)
-                       K.IComponente.sup_totale = 2
-                       K.IComponente.sup_trasparente = 1.6
-                       K.IComponente.sup_telaio = 0.4
-                       K.IComponente.Trasmittanza_Vetro = 2.5
-                       K.IComponente.Trasmittanza_Telaio = 2
+                       K = Comp_Finestra(K, 2.5)
                        K.Indice_Fattore_Imposte = 3
                        K.IComponente.Res_Addizionale_Imposte = 0.2
                        Return K
