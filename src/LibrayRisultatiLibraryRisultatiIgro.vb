@@ -100,8 +100,8 @@ Module LibrayRisultatiLibraryRisultatiIgro
     ''' <summary>
     ''' Indice 0 shows the interior and exterior vapour pressures, Indice k the condensate Gc and
     ''' Ma at the interface between layers k and k+1. Values sit at interface * 12 + month, where
-    ''' interface 0 is the inner surface and interface n (n layers) the outer one. Rows start at
-    ''' the month Indice_mese.
+    ''' interface 0 is the inner surface and interface n (n layers) the outer one, or the last the
+    ''' arrays hold when n is more. Rows start at the month Indice_mese.
     ''' </summary>
     Function Set_Dati_GrigliaRisultati_Igro(ByRef gri As DataGridView, ByVal Indice As Integer, ByVal MyComp As EComponente) As Boolean
         Dim r As DataRow
@@ -114,7 +114,7 @@ Module LibrayRisultatiLibraryRisultatiIgro
         Call Compila_Grilgia_Risultati_Igro(gri, Indice = 0)
         Try
             Mesi = DammiVettore_mesi(MyComp.Igrometria.Indice_mese)
-            Est = MyComp.VettoreElementi.Count * 12
+            Est = Math.Min(MyComp.VettoreElementi.Count * 12, MyComp.Igrometria.Pvap_strato.Length - 12)
             For Xj = 0 To 11
                 r = DataTableDispayRisultatiIgro.Rows(Xj)
                 r(0) = Mes(340 + Mesi(Xj))

@@ -553,7 +553,7 @@ Partial Public Class frmViewArchiveComponenti
         End If
     End Sub
     Private Sub inputValidazioneNumeroPorteFinestre_LostFocus(sender As Object, e As EventArgs) Handles NUM_ANTETextBox.LostFocus, _
-        TRASM_TELAIOTextBox.LostFocus, TIPO_LEGNOTextBox.LostFocus, SPESSORETextBox.LostFocus
+        TRASM_TELAIOTextBox.LostFocus, TIPO_LEGNOTextBox.LostFocus, SPESSORETextBox.LostFocus, NUM_ANTETextBox.Validating, TRASM_TELAIOTextBox.Validating, SPESSORETextBox.Validating
         Dim txt As System.Windows.Forms.TextBox = sender
         Dim newVal As Double
         ' test numerico

@@ -7,7 +7,7 @@ Partial Public Class frmViewArchiveComponenti
     ''' only when the flag for the field that lost focus is 2. The flag then goes back to 0, so
     ''' later focus changes don't mark it again until the flag is 2 once more.
     ''' </summary>
-    Private Sub inputValidazioneCoerenzaPorteFinestre_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TRASM_VETROTextBox.LostFocus
+    Private Sub inputValidazioneCoerenzaPorteFinestre_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TRASM_VETROTextBox.LostFocus, TRASM_VETROTextBox.Validating
         Dim input As TextBox
         Dim inputValue As Double
 
@@ -64,7 +64,7 @@ Partial Public Class frmViewArchiveComponenti
         End If
     End Sub
 
-    Private Sub inputValidazioneNoCoerenzaPorteFinestre_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles FATT_SOLARE_GTextBox.LostFocus, TRASM_PONTETextBox.LostFocus
+    Private Sub inputValidazioneNoCoerenzaPorteFinestre_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles FATT_SOLARE_GTextBox.LostFocus, TRASM_PONTETextBox.LostFocus, FATT_SOLARE_GTextBox.Validating, TRASM_PONTETextBox.Validating
         Dim input As TextBox
         Dim inputValue As Double
 
@@ -110,7 +110,7 @@ Partial Public Class frmViewArchiveComponenti
         End If
     End Sub
 
-    Private Sub inputValidazioneDoublePontiTermici_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles RES_PONTETextBox.LostFocus
+    Private Sub inputValidazioneDoublePontiTermici_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles RES_PONTETextBox.LostFocus, RES_PONTETextBox.Validating
         Dim input As TextBox
         Dim inputValue As Double
 

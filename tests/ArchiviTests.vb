@@ -197,9 +197,9 @@ Public Class ArchiviTests
         Dim F As frmViewArchiveFattoreG = Apri(Of frmViewArchiveFattoreG)(Sub(X) X.connettiFormEsterni(C))
         F.TbFattoreGBindingSource.Position = 1
         Comando(F, "archivioEsportaItem")
-        Assert.Equal(0.75, CDbl(C.TbPorteFinestreBindingSource.List(C.TbPorteFinestreBindingSource.Position).Row("FATT_SOLARE_G")))
+        Assert.Equal(75.0, CDbl(C.TbPorteFinestreBindingSource.List(C.TbPorteFinestreBindingSource.Position).Row("FATT_SOLARE_G")))
         ' ... and shows in the window's field (Mono leaves a bound field as it was).
-        Assert.Equal(0.75, CDbl(C.FATT_SOLARE_GTextBox.Text))
+        Assert.Equal(75.0, CDbl(C.FATT_SOLARE_GTextBox.Text))
 
         ' A window shown with ShowDialog raises FormClosed and is not disposed: closing saves.
         Comando(F, "archivioNuovoItem")

@@ -97,14 +97,14 @@ Public Class CalcoliTests
         Return Comp
     End Function
 
-    ''' <summary>A window of 2 m²: 1.6 m² of glass of the given U, 0.4 m² of frame (U 2), g 0.6.</summary>
+    ''' <summary>A window of 2 m²: 1.6 m² of glass of the given U, 0.4 m² of frame (U 2), g 60 %.</summary>
     Private Function Comp_Finestra(ByVal Comp As EComponente, ByVal UVetro As Double) As EComponente
         Comp.IComponente.sup_totale = 2
         Comp.IComponente.sup_trasparente = 1.6
         Comp.IComponente.sup_telaio = 0.4
         Comp.IComponente.Trasmittanza_Vetro = UVetro
         Comp.IComponente.Trasmittanza_Telaio = 2
-        Comp.IComponente.Fattore_Solare_G = 0.6
+        Comp.IComponente.Fattore_Solare_G = 60
         Return Comp
     End Function
 
@@ -142,7 +142,8 @@ Public Class CalcoliTests
     ''' <summary>
     ''' A window's solar gain under the shading angles (UNI EN ISO 13790 Annex G, south, 45° and
     ''' 55° of latitude): horizon, overhang and fins multiply, linear between the table's angles and
-    ''' latitudes; the shaded fraction typed in replaces them once chosen.
+    ''' latitudes; the shaded fraction typed in replaces them once chosen. Unshaded, the gain is g,
+    ''' typed in per cent as panel 3 shows it, of the sun on the glass over the heating season.
     ''' </summary>
     <Fact>
     Public Sub CalcoloComponente_Finestra_AngoliOmbreggiamento()
@@ -168,7 +169,7 @@ Public Class CalcoliTests
                 Return Leggi_Comp(C).IComponente.Q_SolareI
             End Function
         Dim Q0 As Double = Qsol(0, 0, 0, 0)
-        Assert.True(Q0 > 0)
+        Assert.Equal(0.6 * 1.6 * 183 * 10, Q0, TOLL)
         Assert.Equal(Q0 * 0.85 * 0.74 * 0.94, Qsol(20, 45, 30, 0), TOLL)
         Assert.Equal(Q0 * (0.85 + 0.62) / 2, Qsol(25, 0, 0, 0), TOLL)
         Assert.Equal(Q0 * 0.6, Qsol(20, 45, 30, 40), TOLL)
@@ -227,7 +228,7 @@ Public Class CalcoliTests
     ''' <summary>
     ''' A wall of 11 layers (10 cm of wool in ten layers, then concrete) in a damp room: U over all
     ''' of them, the Glaser check within the 11 interfaces the hygrometric arrays hold, condensing
-    ''' at the tenth and on the inner surface, and the building run goes on.
+    ''' at the tenth and on the inner surface, a full pressures table, and the building run goes on.
     ''' </summary>
     <Fact>
     Public Sub Glaser_Parete11Strati_EntroGliArray()
@@ -250,6 +251,16 @@ Public Class CalcoliTests
         Assert.Equal({1, 1}, {Igro.flagcondensa, Igro.flagcondensa_SUP})
         Assert.Equal(10, Igro.IndiceStratoNF)
         Assert.Contains(Igro.gtot_strato.Skip(120), Function(x) x > 0)
+        ' The pressures table: each month its inside and, from the last interface held, outside pressure.
+        Using Frm As New Form
+            Dim Gri As New DataGridView
+            Frm.Controls.Add(Gri)
+            Assert.True(Set_Dati_GrigliaRisultati_Igro(Gri, 0, K11))
+            For X As Integer = 0 To 11
+                Assert.True(CDbl(Gri.Rows(X).Cells(1).Value) >= CDbl(Gri.Rows(X).Cells(2).Value))
+                Assert.True(CDbl(Gri.Rows(X).Cells(2).Value) > 0)
+            Next
+        End Using
         Assert.Equal(0, Calcolo_Generale())
     End Sub
 
@@ -768,7 +779,7 @@ Public Class CalcoliTests
                        K.Numero_Ante = 2
                        K.IComponente.Trasmittanza_Vetro = 1.4
                        K.IComponente.Trasmittanza_Telaio = 2
-                       K.IComponente.Fattore_Solare_G = 0.6
+                       K.IComponente.Fattore_Solare_G = 60
                        K.IComponente.Fattore_Tenda = 1
                        Return K
                    End Function)

@@ -71,8 +71,8 @@ CREATE TABLE tbPorteFinestre (ID INTEGER PRIMARY KEY AUTOINCREMENT, NOME VARCHAR
   TRASM_PONTE DOUBLE, FATT_SOLARE_G DOUBLE, PERM_ARIA DOUBLE, TRASMITTANZA DOUBLE, RESISTENZA DOUBLE,
   SALVATAGGIO INTEGER, COERENZA_MAT INTEGER, TIPO_LEGNO VARCHAR(50));
 INSERT INTO tbPorteFinestre VALUES
-(1, 'Finestra legno vetro singolo', 1, 2, 8, 56, 2.0, 250, 0, 0.85, 0, 0, 0, 1, 1, 'Legno tenero 56 mm'),
-(2, 'Finestra legno vetrocamera 4-12-4', 3, 2, 8, 68, 1.8, 5.618, 0.06, 0.75, 0, 0, 0, 1, 1, 'Legno tenero 68 mm');
+(1, 'Finestra legno vetro singolo', 1, 2, 8, 56, 2.0, 250, 0, 85, 0, 0, 0, 1, 1, 'Legno tenero 56 mm'),
+(2, 'Finestra legno vetrocamera 4-12-4', 3, 2, 8, 68, 1.8, 5.618, 0.06, 75, 0, 0, 0, 1, 1, 'Legno tenero 68 mm');
 
 CREATE TABLE tcPorteMateriali (ID INTEGER PRIMARY KEY AUTOINCREMENT, ID_MATERIALI INTEGER,
   ID_COMPONENTI INTEGER, POSIZIONE INTEGER, NOME VARCHAR(50), CODICE_UNI VARCHAR(50), DESCR VARCHAR(50),
@@ -127,8 +127,8 @@ INSERT INTO tbPonteVetroTelaio (NOME, TRASMITTANZA, SALVATAGGIO) VALUES
 
 CREATE TABLE tbFattoreG (ID INTEGER PRIMARY KEY AUTOINCREMENT, NOME VARCHAR(50), FATTOREG DOUBLE, SALVATAGGIO INTEGER);
 INSERT INTO tbFattoreG (NOME, FATTOREG, SALVATAGGIO) VALUES
-('Vetro singolo', 0.85, 1),
-('Doppio vetro normale', 0.75, 1),
-('Doppio vetro basso emissivo', 0.67, 1),
-('Triplo vetro normale', 0.70, 1),
-('Triplo vetro basso emissivo', 0.50, 1);
+('Vetro singolo', 85, 1),
+('Doppio vetro normale', 75, 1),
+('Doppio vetro basso emissivo', 67, 1),
+('Triplo vetro normale', 70, 1),
+('Triplo vetro basso emissivo', 50, 1);

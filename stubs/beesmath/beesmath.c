@@ -409,8 +409,8 @@ static void profilo(int n, const double *Z, const double *ps, const double *Ma, 
 /* Monthly Glaser check (UNI EN ISO 13788) of an opaque wall of n layers, inner first. Interface i
  * (0 inner surface, n outer surface) of month m sits at index i*12 + m; the arrays hold the
  * first 11 interfaces (10 layers), so of a wall of more layers the outer ones are checked but
- * not stored. Starts from the first month that condenses after one that does not; Ma is the
- * condensate built up (g/m2). */
+ * not stored, save the outer surface's vapour pressure, which goes in the last one. Starts from
+ * the first month that condenses after one that does not; Ma is the condensate built up (g/m2). */
 static void glaser(const PG *pg, const Zona *z, const Componente *c, const Elemento *e,
                    Componente_Igrometria *ig)
 {
@@ -467,6 +467,7 @@ static void glaser(const PG *pg, const Zona *z, const Componente *c, const Eleme
             ig->g_strato[i * 12 + m] = g[i];
             ig->gtot_strato[i * 12 + m] = Ma[i];
         }
+        ig->Pvap_strato[(n < ni ? n : ni - 1) * 12 + m] = p[n];
     }
     for (i = 0; i <= n; i++)
         if (Ma[i] > 0 || max > 500) ig->flagverifica = 1;
@@ -669,7 +670,7 @@ int trasmissione_componente(PG *pg, Zona *z, Divisorio *d, Componente *c, Elemen
         }
         c->Limite_Trasm = limite(pg, 3);
         c->Limite_Trasm_Trasparente = limite(pg, 4);
-        sol = c->Fattore_Solare_G * c->Fattore_Tenda * c->sup_trasparente;
+        sol = c->Fattore_Solare_G / 100 * c->Fattore_Tenda * c->sup_trasparente;   /* g in per cent */
     } else {
         for (j = 0; j < c->n_el; j++)
             R += resistenza_strato(&e[j]);
