@@ -60,6 +60,7 @@ Module DataBaseComuni
             dr = cmd.ExecuteReader()
         Catch ex As Exception
             ' False means the query failed; LoadDT is then left with its two columns but no rows.
+            Cn.Close()
             Return (False)
         End Try
 
@@ -92,6 +93,7 @@ Module DataBaseComuni
             dr = cmd.ExecuteReader()
         Catch ex As Exception
             ' -33 signals a failed query. Otherwise 0 is returned, even when no rows are read.
+            Cn.Close()
             Return (-33)
         End Try
 
