@@ -126,7 +126,7 @@ Partial Public Class FormMain
     ''' Handles key presses for the zone fields. On Enter, the surface fields recompute the area;
     ''' otherwise each field is checked against its own type and bounds.
     ''' </summary>
-    Private Sub TB_KeyPress_Zona(ByVal sender As Object, ByVal e As KeyPressEventArgs) Handles TextBox2.KeyPress, TextBox3.KeyPress, TextBox5.KeyPress, TextBox55.KeyPress, TextBox66.KeyPress, TextBox68.KeyPress, TextBox69.KeyPress, TextBox71.KeyPress, TextBox118.KeyPress, TextBox119.KeyPress, TextBox120.KeyPress, TextBox130.KeyPress
+    Private Sub TB_KeyPress_Zona(ByVal sender As Object, ByVal e As KeyPressEventArgs) Handles TextBox2.KeyPress, TextBox3.KeyPress, TextBox5.KeyPress, TextBox117.KeyPress, TextBox55.KeyPress, TextBox66.KeyPress, TextBox68.KeyPress, TextBox69.KeyPress, TextBox71.KeyPress, TextBox118.KeyPress, TextBox119.KeyPress, TextBox120.KeyPress, TextBox130.KeyPress
         Dim TB As TextBox
         TB = CType(sender, TextBox)
 
