@@ -293,7 +293,7 @@ Partial Public Class FormMain
             TextBox145.BackColor = Color.SkyBlue
         Else
             TextBox145.ReadOnly = False
-            TextBox145.BackColor = SystemColors.ActiveCaptionText
+            TextBox145.BackColor = SystemColors.Window
         End If
     End Sub
 

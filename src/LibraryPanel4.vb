@@ -1408,7 +1408,7 @@ Module LibraryPanel4
         myFr.ComboBox37.SelectedIndex = Dammy_TipoCalcolo_PUE()
         System.Windows.Forms.Application.DoEvents()
         MD_GlobalVar.Load_Page_Generatori = False
-        myFr.TextBox145.BackColor = SystemColors.ActiveCaptionText
+        myFr.TextBox145.BackColor = SystemColors.Window
         ' With type 0 the shown effective power is the value in Potenza_Utile_Efficace_Read, and
         ' the box turns SkyBlue. With any other type Write keeps its stored value.
         If Dammy_TipoCalcolo_PUE() = 0 Then
