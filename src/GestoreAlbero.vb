@@ -169,6 +169,7 @@ Module LibraryAlbero
             ' AftarCanc holds the new node's position, so this selects the element just added.
             Selezione_Nodo()
             '
+            Return Ritornare
         End Function
 
         'Operazione di rimozione nell'albero -> EliminaNodoAlbero -> RimuoviNodoAlbero
@@ -374,7 +375,7 @@ Module LibraryAlbero
                 Case Else
                     MsgBox(Mes(303), MsgBoxStyle.OkCancel, Mes(50))
             End Select
-            Return Nothing
+            Return ritornare
         End Function
 
         'Funzione che incolla e salva/carica i dati: per ora solo il nome dello stesso livello 3 e 2 di appartenenza
@@ -472,6 +473,7 @@ Module LibraryAlbero
             Selezione_Nodo()
             '
             TreeCl.Refresh()
+            Return Ritornare
         End Function
         'Operazione di inserimento nell'albero -> CaricaAlbero
         Public Sub CaricaAlbero()
