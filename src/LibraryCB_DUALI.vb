@@ -35,6 +35,7 @@ Module LibraryCB_DUALI
             Return False
         End If
         CBCategorie = New ComboDuale.Combo_Duale(DataTableCategorie, FormMain, Combo, Campi)
+        Return True
     End Function
 #End Region
 
@@ -60,7 +61,8 @@ Module LibraryCB_DUALI
             Return False
         End If
         CBTipoTerreno = New ComboDuale.Combo_Duale(DataTableTipoTErreno, FormMain, Combo, Campi)
-        Combo.SelectedItem = 0
+        Combo.SelectedIndex = 0
+        Return True
     End Function
     Public Function IsertTipoTerreno(ByRef LoadDT As DataTable, ByRef Campi() As String) As Boolean
         'MESSAGGIO 96 97 90,91,92 93,94,95
@@ -120,6 +122,7 @@ Module LibraryCB_DUALI
         End If
         CB_ZoneClimatiche = New ComboDuale.Combo_Duale(DataTableZoneClimatiche, FormMain, Combo, Campi)
 
+        Return True
     End Function
     Public Function IsertZoneClimatiche(ByRef LoadDT As DataTable, ByRef Campi() As String) As Boolean
         'MESSAGGI 375,376 363..368 - 369..374
@@ -175,6 +178,7 @@ Module LibraryCB_DUALI
         End If
         CB_DurataRiscaldamento = New ComboDuale.Combo_Duale(DataTableDurataRiscaldamento, FormMain, Combo, Campi)
 
+        Return True
     End Function
     Public Function IsertDurataRiscaldamento(ByRef LoadDT As DataTable, ByRef Campi() As String) As Boolean
         'MESSAGGI 633,634,635 - 653..658 - 646..651 - 636..641
@@ -231,6 +235,7 @@ Module LibraryCB_DUALI
         End If
         CB_ZonaVento = New ComboDuale.Combo_Duale(DataTableZonaVento, FormMain, Combo, Campi)
 
+        Return True
     End Function
 
     Public Function IsertZonaVento(ByRef LoadDT As DataTable, ByRef Campi() As String) As Boolean
@@ -348,6 +353,7 @@ Module LibraryCB_DUALI
         End If
         CB_CoeffSchermatura = New ComboDuale.Combo_Duale(DataTableCoeffSchermatura, FormMain, Combo, Campi)
 
+        Return True
     End Function
 
     Public Function IsertCoeffSchermatura(ByRef LoadDT As DataTable, ByRef Campi() As String) As Boolean
