@@ -61,7 +61,7 @@ Module LibraryComponete_Report
             add_riga4(Mes(275), Double.NaN, Mes(613 + myC.Orientazione), "")
             ' Colour is listed only for type 0.
             If myC.IComponente.tipo = 0 Then
-                add_riga4(Mes(274), Double.NaN, Mes(840 + myC.IComponente.Id_Colore), Mes(134))
+                add_riga4(Mes(274), Double.NaN, Mes(840 + myC.IComponente.Id_Colore), "")
             End If
             add_riga4(Mes(273), myC.IComponente.Resistenza_Struttura, "", Mes(128))
 
@@ -102,13 +102,13 @@ Module LibraryComponete_Report
 
                 add_riga4(Mes(509), myC.Estensione_Aggetto_Orizzontale, "", Mes(136))
                 add_riga4(Mes(510), myC.Distanza_Centro_Aggetto_Orizzontale, "", Mes(136))
-                add_riga4(Mes(510), myC.IComponente.Angolo_Ombra_Agg_Oriz, "", Mes(124))
+                add_riga4(Mes(511), myC.IComponente.Angolo_Ombra_Agg_Oriz, "", Mes(124))
 
                 add_riga4(Mes(512), Double.NaN, "", "")
 
                 add_riga4(Mes(513), myC.Estensione_Aggetto_Verticale, "", Mes(136))
                 add_riga4(Mes(514), myC.Distanza_Centro_Aggetto_Verticale, "", Mes(136))
-                add_riga4(Mes(515), myC.IComponente.Angolo_Ombra_Agg_Verti, "", Mes(136))
+                add_riga4(Mes(515), myC.IComponente.Angolo_Ombra_Agg_Verti, "", Mes(124))
 
 
             End If
