@@ -87,44 +87,44 @@ Partial Module LibraryDllConn
 #Region "Probabili Procedure di test o momentaneamente non usate"
 
     ''' <summary>
-    ''' The library's return value is dropped and 0 is always returned, so every caller's "= 0"
-    ''' check after this wrapper passes. Results reach the caller only through the ByRef structures.
+    ''' The library's return value is passed back, so a nonzero code fails the caller's "= 0"
+    ''' check after this wrapper. Results reach the caller only through the ByRef structures.
     ''' </summary>
     Private Function Trasm_Comp(ByRef ParamG As LibraryStrutture.Parametri_Generali, _
                                               ByRef VettZ As LibraryStrutture.Zona, ByRef DiviD As LibraryStrutture.Divisorio, _
                                               ByRef OggC As LibraryStrutture.Componente, ByRef VettE As LibraryStrutture.Elemento, _
                                               ByRef IgroM As LibraryStrutture.Componente_Igrometria) As Integer
         Dim Calcolo As Integer = TrasmissioneComponente(ParamG, VettZ, DiviD, OggC, VettE, IgroM)
-        Trasm_Comp = 0
+        Trasm_Comp = Calcolo
     End Function
 
     ''' <summary>
-    ''' Like Trasm_Comp, this always returns 0 whatever the library reports.
+    ''' Like Trasm_Comp, this returns the library's code.
     ''' </summary>
     Private Function Trasm_DIVI(ByRef ParamG As LibraryStrutture.Parametri_Generali, _
                                               ByRef VettZ As LibraryStrutture.Zona, ByRef OggD As LibraryStrutture.Divisorio, _
                                               ByRef VettC As LibraryStrutture.Componente) As Integer
         Dim Calcolo As Integer = TrasmissioneDivisorio(ParamG, VettZ, OggD, VettC)
-        Trasm_DIVI = 0
+        Trasm_DIVI = Calcolo
     End Function
 
     ''' <summary>
-    ''' Always returns 0; the zone demand results come back only through OggZ, VettD and ParamG.
+    ''' Returns the library's code; the zone demand results come back only through OggZ, VettD and ParamG.
     ''' </summary>
     Private Function Trasm_ZONA(ByRef ParamG As LibraryStrutture.Parametri_Generali, _
                                               ByRef OggZ As LibraryStrutture.Zona, ByRef VettD As LibraryStrutture.Divisorio) As Integer
         Dim Calcolo As Integer = FabbisognoZona(ParamG, OggZ, VettD)
-        Trasm_ZONA = 0
+        Trasm_ZONA = Calcolo
     End Function
 
 
     ''' <summary>
-    ''' Always returns 0; the building results come back only through ParamG and VettZ.
+    ''' Returns the library's code; the building results come back only through ParamG and VettZ.
     ''' </summary>
     Private Function Trasm_PROG(ByRef ParamG As LibraryStrutture.Parametri_Generali, _
                                               ByRef VettZ As LibraryStrutture.Zona) As Integer
         Dim Calcolo As Integer = FabbisognoEdificio(ParamG, VettZ)
-        Trasm_PROG = 0
+        Trasm_PROG = Calcolo
     End Function
 
     ''' <summary>
