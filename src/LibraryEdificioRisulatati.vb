@@ -233,6 +233,7 @@ Module LibraryEdificioRisulatati
             Row(3) = ""
             gri.DataSource = DataTableDispayRisultati
 
+            Dim OldFont As Font = gri.Rows(5).DefaultCellStyle.Font
             Font1 = New Font(gri.DefaultCellStyle.Font, FontStyle.Bold)
 
             ' Styles are set on grid rows by index, so they rely on the grid row order matching
@@ -247,6 +248,7 @@ Module LibraryEdificioRisulatati
             gri.Rows(13).DefaultCellStyle.Font = Font1
 
             gri.Rows(6).DefaultCellStyle.Font = Font1
+            If OldFont IsNot Nothing AndAlso OldFont IsNot Font1 Then OldFont.Dispose()
 
 
             ' Rows 6 to 13 have an empty last column, and it is grayed to show it carries no
@@ -298,12 +300,12 @@ Module LibraryEdificioRisulatati
                 Row(3) = ""
                 gri.DataSource = DataTableDispayRisultati
             Else
-                Set_Dati_GrigliaRisultatiEdificio(gri)
+                Return Set_Dati_GrigliaRisultatiEdificio(gri)
             End If
-
+            Return True
 
         Catch
-
+            Return False
         End Try
 
     End Function
