@@ -402,8 +402,18 @@ Module LibraryMatematica
             Myfr.TextBox122.Text = String.Format(Mes(412), SUP_VETRO) ' superficie vetro
 
         Else
-            Dim willsup As Double = CDbl(String.Format(Mes(412), CDbl(Myfr.TextBox122.Text))) 'superficie vetro
-            Dim willd As Double = CDbl(String.Format(Mes(412), CDbl(Myfr.TextBox102.Text))) 'superficie telaio
+            Dim willsup As Double = 0
+            Dim willd As Double = 0
+            Try
+                willsup = CDbl(String.Format(Mes(412), CDbl(Myfr.TextBox122.Text))) 'superficie vetro
+            Catch
+                willsup = 0
+            End Try
+            Try
+                willd = CDbl(String.Format(Mes(412), CDbl(Myfr.TextBox102.Text))) 'superficie telaio
+            Catch
+                willd = 0
+            End Try
             willsup = willsup + willd 'superficie calcolata
             Myfr.TextBox11.Text = String.Format(Mes(412), willsup) ' superficie 
         End If

@@ -764,7 +764,8 @@ Public Class CalcoliTests
     ''' <summary>
     ''' Button8 (window detail, panel 3): frame and glass areas and frame perimeter from H x W,
     ''' frame width and sashes, then U and Ug. A frame wider than half the height (bad input)
-    ''' leaves no glass: all frame, no perimeter, U of the frame.
+    ''' leaves no glass: all frame, no perimeter, U of the frame. With the areas typed in instead,
+    ''' an emptied glass area counts as 0.
     ''' </summary>
     <Fact>
     Public Sub Panel3_Button8_FinestraDettaglio_TelaioTroppoLargo()
@@ -807,6 +808,12 @@ Public Class CalcoliTests
         Assert.Equal(N2(0), F.TextBox123.Text)
         Assert.Equal(N2(2), F.TextBox45.Text)
         Assert.Equal(0.0, Cella(F.DataGridView6, 1, 1))
+
+        F.CheckBox11.Checked = False
+        F.TextBox102.Text = N2(1.5)
+        F.TextBox122.Text = ""
+        Premi(F.Button8)
+        Assert.Equal(N2(1.5), F.TextBox11.Text)
     End Sub
 
     ''' <summary>
