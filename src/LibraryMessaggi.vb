@@ -385,7 +385,7 @@ Module LibraryMessaggi
         Mes(636) = "A" : Mes(637) = "B" : Mes(638) = "C" : Mes(639) = "D" : Mes(640) = "E" : Mes(641) = "F"
         Mes(642) = "" : Mes(643) = "" : Mes(644) = "" : Mes(645) = ""
         Mes(646) = "01_dic   - 15_mar" : Mes(647) = "01_dic   - 31_mar" : Mes(648) = "15_nov - 31_mar" : Mes(649) = "01_nov - 15_apr"
-        Mes(650) = "15_ott   - 15_apr" : Mes(651) = "01_dic   - 31_mar" : Mes(652) = ""
+        Mes(650) = "15_ott   - 15_apr" : Mes(651) = "nessuna limitazione" : Mes(652) = ""
         Mes(653) = "105" : Mes(654) = "121" : Mes(655) = "137" : Mes(656) = "166" : Mes(657) = "183" : Mes(658) = "200"
 
         ' gENERATORE TERMICO BEES LITE 
