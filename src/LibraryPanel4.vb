@@ -158,7 +158,7 @@ Module LibraryPanel4
         For Ind = 0 To 2
             MyFr.ComboBox10.Items.Add(Mes(542 + Ind))
         Next
-        MyFr.ComboBox10.SelectedItem = 0
+        MyFr.ComboBox10.SelectedIndex = 0
         PosizionaElemento_P1(7, 3, 2, 1, MyFr.GroupBox47, True, 0)
         'Committente
         MyFr.GroupBox28.Text = Mes(88) 'Committente
@@ -302,7 +302,7 @@ Module LibraryPanel4
         MyFr.TextBox94.Text = String.Format(Mes(412), 0)
         'Novembre
         MyFr.Label77.Text = Mes(350)
-        MyFr.Label76.TextAlign = ContentAlignment.MiddleCenter
+        MyFr.Label77.TextAlign = ContentAlignment.MiddleCenter
         MyFr.TextBox93.Text = String.Format(Mes(412), 0)
         'Dicembre
         MyFr.Label76.Text = Mes(351)
@@ -735,7 +735,7 @@ Module LibraryPanel4
         For Ind = 50 To 75
             myFr.ComboBox50.Items.Add(String.Format(Mes(412), Ind))
         Next
-        myFr.ComboBox50.SelectedItem = 0
+        myFr.ComboBox50.SelectedIndex = 0
         myFr.Label146.Text = Mes(1009)
         PosizionaElemento_P1(7, 1, 2, 1, myFr.GroupBox205, True, 1)
 
@@ -1010,7 +1010,7 @@ Module LibraryPanel4
         End If
         MyFr.ComboBox16.SelectedIndex = ProgettoTemporaneo.IProgetto.dir_vento
         'Categoria del terreno passata come numero index 0,1,2
-        MyFr.ComboBox6.SelectedItem = ProgettoTemporaneo.IProgetto.IdCatTerreno
+        MyFr.ComboBox6.SelectedIndex = ProgettoTemporaneo.IProgetto.IdCatTerreno
         MyFr.TextBox49.Text = String.Format(Mes(412), ProgettoTemporaneo.IProgetto.cond_terreno)
         MyFr.TextBox50.Text = String.Format(Mes(412), ProgettoTemporaneo.IProgetto.temp_terreno)
         MyFr.Label48.Text = String.Format(Mes(412), ProgettoTemporaneo.IProgetto.T_conv_inv)

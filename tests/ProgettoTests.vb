@@ -222,7 +222,8 @@ Public Class ProgettoTests
     ''' <summary>
     ''' Panel 4, "Opzioni Report": Piante and Elaborati grafici ticked, the page shown again (a tab
     ''' change runs Get_Tutti_Dati_Edificio then Set_Tutti_Dati_Edificio, which call these two), the
-    ''' file written, closed and opened: still ticked.
+    ''' file written, closed and opened: still ticked. The climate page of the opened file shows
+    ''' its ground category.
     ''' </summary>
     <Fact>
     Public Sub Panel4_SpuntePianteProspettiElaborati_SalvaRiapri()
@@ -232,6 +233,7 @@ Public Class ProgettoTests
         Dim Fm As FormMain = Global.BEES.My.MyProject.Forms.FormMain
         Dim F() As Object = {Fm}
         ProgettoAMano()
+        ProgettoTemporaneo.IProgetto.IdCatTerreno = 2
         SetOpz.Invoke(Nothing, F)
         Fm.CheckBox5.Checked = True
         Fm.CheckBox7.Checked = True
@@ -247,6 +249,13 @@ Public Class ProgettoTests
         Assert.Equal({True, False, True}, {STR_DatiE.OpzioniTipologia(1), STR_DatiE.OpzioniTipologia(2), STR_DatiE.OpzioniTipologia(3)})
         SetOpz.Invoke(Nothing, F)
         Assert.Equal({True, False, True}, {Fm.CheckBox5.Checked, Fm.CheckBox6.Checked, Fm.CheckBox7.Checked})
+        ' The window's Load fills the ground categories; showing the page selects the file's one.
+        PrepraTipoTErreno(Fm.ComboBox6)
+        PrepraZoneClimatiche(Fm.ComboBox14)
+        PrepraCoeffSchermatura(Fm.ComboBox34)
+        Modulo.GetMethod("Load_Dati_Climatici", BindingFlags.NonPublic Or BindingFlags.Static).Invoke(Nothing, F)
+        Set_Dati_Climatici(Fm)
+        Assert.Equal(2, Fm.ComboBox6.SelectedIndex)
     End Sub
 
 End Class
