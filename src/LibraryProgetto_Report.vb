@@ -432,7 +432,7 @@ Module LibraryProgetto_Report
 
         add_riga(IndiceRec, Mes(677), Double.NaN, Mes(790 + ProgettoTemporaneo.IProgetto.idSistemaReg), "")
         add_riga(IndiceRec, Mes(678), Double.NaN, Mes(800 + ProgettoTemporaneo.IProgetto.idTipologiaReg), "")
-        add_riga(IndiceRec, Mes(678), Double.NaN, Mes(695 + ProgettoTemporaneo.IProgetto.idTerminaleErog), "")
+        add_riga(IndiceRec, Mes(679), Double.NaN, Mes(695 + ProgettoTemporaneo.IProgetto.idTerminaleErog), "")
         add_riga(IndiceRec, Mes(680), Double.NaN, Mes(830 + ProgettoTemporaneo.IProgetto.idDistribuzione), "")
         add_riga(IndiceRec, Mes(681), Double.NaN, Mes(820 + ProgettoTemporaneo.IProgetto.idTipoTerminali), "")
         add_riga(IndiceRec, Mes(769), ProgettoTemporaneo.IProgetto.Indice_COP, "", "")
