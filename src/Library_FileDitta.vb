@@ -38,11 +38,11 @@ Module Library_FileDitta
             Dim Riga As String
             Dim LeggoDato As String
             inFile = IO.File.ReadAllLines(NomefileDD)
-            For I As Integer = 0 To 10
+            For I As Integer = 0 To Math.Min(10, inFile.Length - 1)
                 Riga = inFile(I)
                 B = Mid(Riga, 1, 3)
                 LeggoDato = Mid(Riga, 4)
-                A = Mid(LeggoDato, 1, InStr(LeggoDato, "#") - 1)
+                A = Mid(LeggoDato, 1, InStrRev(LeggoDato, "#") - 1)
                 Select Case B
                     Case "01#"
                         Dati.Dizione = A
