@@ -24,6 +24,7 @@ Module Report_Dettaglio
         ' Keep it hidden while the report is built
         word.Visible = False
 
+        Try
         'Get a doucmnets collections and add a new document
         doc = word.Documents.Add()
 
@@ -127,6 +128,12 @@ Module Report_Dettaglio
 
         Next
 
+        Catch
+            word.Quit(False)
+            word = Nothing
+            Throw
+        End Try
+
 
         '-------------------------------------------------------------------------------------------
         'Fine
@@ -138,14 +145,14 @@ Module Report_Dettaglio
         ' If Word is registered the document is shown. Otherwise it is saved to the fixed path
         ' below.
         If Not regWord Is Nothing Then
+            regWord.Close()
             word.Visible = True
         Else
             'Se non è attivo word scrivo su c:\report_defualt.doc
             doc = word.ActiveDocument()
             doc.SaveAs("C:\Report_Defualt.doc")
+            word.Quit()
         End If
-
-        word.Quit()
 
         'Release the Memory
         word = Nothing

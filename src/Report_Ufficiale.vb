@@ -480,6 +480,7 @@ Module Report_Ufficiale
         ' ******************************************* Preparazione del file *******************************************
         ' Task: Preparazione dell'applicativo e del documento
         oWord.Visible = False                                 ' Applicazione non-visibile
+        Try
         oDoc = oWord.Documents.Add                            ' Creazione del documento
 
         ' ******************************************* PAGINA - Copertina *******************************************
@@ -850,6 +851,12 @@ Module Report_Ufficiale
 
         Inserisci_Titolo2(oDoc, MsR(399))
         Inserisci_Tabella(oDoc, ListaTabelle(1), TitoliTabelle(1))
+
+        Catch
+            oWord.Quit(False)
+            oWord = Nothing
+            Throw
+        End Try
 
         ' Making Word visible is the last step. The user receives the document only after every
         ' table has been added.

@@ -1,7 +1,8 @@
 ' Stand-in for Microsoft Word (assembly Microsoft.Office.Interop.Word), for places where Word cannot
 ' be had. It is not Word: it keeps what BEES puts into a document (paragraphs with their text and
 ' format, tables with their cells, page breaks) and writes it as a plain HTML file when the document
-' is shown (Visible = True), saved (SaveAs) or Word quits with the document not yet written.
+' is shown (Visible = True), saved (SaveAs) or Word quits with the document not yet written, unless
+' Quit is told not to save.
 ' Only the members BEES calls are here, as classes so that New works.
 ' Files go to the folder named by the environment variable BEES_WORD_DIR (default: the temp folder):
 ' a shown document as DocumentoN.html there; a Windows path given to SaveAs gets '/' for '\' and its
@@ -41,8 +42,8 @@ Namespace Microsoft.Office.Interop.Word
             End Get
         End Property
 
-        Public Sub Quit()
-            Documents.Elenco.Where(Function(d) d.Percorso Is Nothing).ToList().ForEach(Sub(d) d.Scrivi())
+        Public Sub Quit(Optional ByVal SaveChanges As Boolean = True)
+            If SaveChanges Then Documents.Elenco.Where(Function(d) d.Percorso Is Nothing).ToList().ForEach(Sub(d) d.Scrivi())
         End Sub
     End Class
 
