@@ -189,14 +189,14 @@ Module Report_Dettaglio_Text
                     If Posizione_Ultimo_Spazio = -1 Then
                         ' With no space to break on, the text is cut hard at Lzz characters. The
                         ' 1-based Mid then resumes right after the cut.
-                        Pos_Attuale += Lzz + 1
+                        Pos_Attuale += Lzz
                         t1 = Mid(Riga_Stringa, 1, Lzz)
                         t1 = t1 & Padding
                         Riga(c) = Mid(t1, 1, Lzz + 1)
                         If Pos_Attuale >= Stri(r).Length Then
                             Exit Do
                         Else
-                            T2 = Mid(Stri(r), Pos_Attuale)
+                            T2 = Mid(Stri(r), Pos_Attuale + 1)
                             Riga_Stringa = Trim(T2) & Padding
                         End If
                     Else

@@ -85,6 +85,15 @@ Public Class ReportTests
         Assert.Equal("TRASMITTANZE", linee(0))
         Assert.Matches("^r1c1\s+r1c2\s+r1c3\s*$", linee(1))
         Assert.Matches("^r2c1\s+r2c2\s+r2c3\s*$", linee(2))
+
+        ' A cell of one long word goes on over as many lines as it needs, losing no character.
+        Dim lunga As DataTable = Tabella(1)
+        lunga.Rows(0)(0) = String.Concat(Enumerable.Repeat("0123456789", 15))
+        sw = New StreamWriter(nomeFile)
+        Report_Dettaglio_Text.Inserisci_Tabella_Testo(sw, lunga, "Lunga")
+        sw.Close()
+        Dim pezzi = File.ReadAllLines(nomeFile).Where(Function(l) l.Trim() <> "").Skip(1).Select(Function(l) l.Substring(0, 60).Trim())
+        Assert.Equal(lunga.Rows(0)(0), String.Concat(pezzi))
     End Sub
 
     <Fact>
