@@ -616,6 +616,7 @@ Module Report_Ufficiale
         Else
             TestoPagina = TestoPagina & MsR(314) & MsR(316)
         End If
+        Inserisci_Riga1(oDoc, TestoPagina)
         Inserisci_Riga1(oDoc, MsR(317))
         Inserisci_Riga2(oDoc, MsR(318) & gdatiReport.dicDescFunzSistTelegestione)
 

@@ -147,6 +147,7 @@ Module Report_Ufficiale_Text
         Else
             DiCSTemp = DiCSTemp & MsR(314) & MsR(316)
         End If
+        Inserisci_Riga1(fileWriter, DiCSTemp)
         ' Riga2 indents two spaces more than Riga1, which nests these details under the heading
         ' line above.
         Inserisci_Riga1(fileWriter, MsR(317))

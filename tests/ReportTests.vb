@@ -294,6 +294,7 @@ Public Class ReportTests
             Assert.Contains(Zona(iz).NomeZona & "|" & Mes(149) & "|" & N2(Zona(iz).IZona.RicAriaN) & "|" & Mes(105), r)
         Next
         Assert.Contains("Tabella Ricambi Aria Naturale per Locale", r)
+        Assert.Contains(r, Function(x) x.StartsWith(MsR(312)))
     End Sub
 
     <Fact>
@@ -305,6 +306,7 @@ Public Class ReportTests
         Assert.Contains(Uno(MsR(210) & "1"), r)
         ' The minimum temperature after the sentence about the norm, as in the Word report.
         Assert.Contains(Uno(MsR(245) & String.Format(Mes(411), -5.0) & MsR(246)), r)
+        Assert.Contains(r, Function(x) x.StartsWith(Uno(MsR(312))))
         For iz As Integer = 0 To 1
             Dim K As EComponente = Muro(iz)
             Assert.Contains(r, Function(x) x.StartsWith(Uno(K.NomeComponente & " " & Mes(200) & " " & N2(K.IComponente.trasmittanza) & " ")))
