@@ -28,8 +28,8 @@ Module api
 
         Try
             ' Memorizza attuali valori
-            MEMO_VIRGOLA = System.Globalization.CultureInfo.CurrentCulture.NumberFormat.CurrencyDecimalSeparator.ToString
-            MEMO_PUNTO = System.Globalization.CultureInfo.CurrentCulture.NumberFormat.CurrencyGroupSeparator.ToString
+            MEMO_VIRGOLA = System.Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator.ToString
+            MEMO_PUNTO = System.Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberGroupSeparator.ToString
 
             'Set numeric format
             lret = GetSystemDefaultLCID()
