@@ -132,12 +132,14 @@ Partial Public Class frmViewArchiveComponenti
         Dim posRecMat As Integer
         posRecMat = TcParetiMaterialiBindingSource.Find("ID_MATERIALI", IDmateriale)
         If posRecMat >= 0 Then
+            filtraVisualizzaMateriali()
             Return True
         End If
 
         TcPorteMaterialiBindingSource.RemoveFilter()
         posRecMat = TcPorteMaterialiBindingSource.Find("ID_MATERIALI", IDmateriale)
         If posRecMat >= 0 Then
+            filtraVisualizzaMateriali()
             Return True
         End If
 
