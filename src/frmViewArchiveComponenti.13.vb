@@ -108,9 +108,8 @@ Partial Public Class frmViewArchiveComponenti
 
         'Associa la resistenza ricavata alla parete e calcola la trasmittanza
         TbParetiBindingSource.List.Item(indComponente).Row.Item("RESISTENZA") = Math.Round(resistMat, 3)
-        ' With no matching materials, or a sum of zero, RESISTENZA becomes 0 while TRASMITTANZA
-        ' keeps its previous value.
-        If resistMat <> 0 Then TbParetiBindingSource.List.Item(indComponente).Row.Item("TRASMITTANZA") = Math.Round(1 / resistMat, 3)
+        ' With no matching materials, or a sum of zero, RESISTENZA and TRASMITTANZA both become 0.
+        If resistMat <> 0 Then TbParetiBindingSource.List.Item(indComponente).Row.Item("TRASMITTANZA") = Math.Round(1 / resistMat, 3) Else TbParetiBindingSource.List.Item(indComponente).Row.Item("TRASMITTANZA") = 0
         ' The wall is marked consistent even when no material matched.
         TbParetiBindingSource.List.Item(indComponente).Row.Item("COERENZA_MAT") = ENUM_CoerenzaDatiMateriali.CDM_Coerenti
         TbParetiBindingSource.List.Item(indComponente).Row.Item("NUM_ELEMS") = contaMatItem
@@ -151,7 +150,7 @@ Partial Public Class frmViewArchiveComponenti
             trasmVetro = Math.Round(1 / resistMat, 3)
             TbPorteFinestreBindingSource.List.Item(indComponente).Row.Item("TRASM_VETRO") = Math.Round(1 / resistMat, 3)
         Else
-            ' Unlike walls, a zero sum resets the glass transmittance to 0 instead of keeping the
+            ' As for walls, a zero sum resets the glass transmittance to 0 instead of keeping the
             ' old value.
             TbPorteFinestreBindingSource.List.Item(indComponente).Row.Item("TRASM_VETRO") = 0
             trasmVetro = 0
