@@ -225,6 +225,7 @@ Partial Public Class frmViewArchiveComponenti
         ' The panels are refreshed after Panel2 is shown again, because Minimal collapses it
         ' without refreshing it.
         gestioneVisualizzaPannelliItem()
+        ToolStripSeparator9.Visible = True
         tsmiArchivioNuovoOggetto.Visible = True
         tsmiArchivioSalvaOggetto.Visible = True
         tsmiArchivioSalvaTutto.Visible = True
@@ -255,6 +256,7 @@ Partial Public Class frmViewArchiveComponenti
         tsmiVisualizzaStandard.Checked = False
         tsmiVisualizzaCompleta.Checked = True
         spcArchivioAndItem.Panel2Collapsed = False
+        ToolStripSeparator9.Visible = True
         gestioneVisualizzaPannelliItem()
         tsmiArchivioNuovoOggetto.Visible = True
         tsmiArchivioSalvaOggetto.Visible = True
