@@ -152,9 +152,13 @@ Partial Public Class frmViewArchiveComponenti
             Me.tslCoerenza.ForeColor = Color.Black
         End Try
 
-        Dim tmpRowCorrente = TbPorteFinestreBindingSource.List(TbPorteFinestreBindingSource.Position).Row
-        Dim tmpValue As Double
-        tmpValue = CDbl(tmpRowCorrente.Item("TRASM_VETRO"))
+        Try
+            Dim tmpRowCorrente = TbPorteFinestreBindingSource.List(TbPorteFinestreBindingSource.Position).Row
+            Dim tmpValue As Double
+            tmpValue = CDbl(tmpRowCorrente.Item("TRASM_VETRO"))
+        Catch ex As Exception
+
+        End Try
     End Sub
 
 #End Region
