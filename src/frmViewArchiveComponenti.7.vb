@@ -107,6 +107,7 @@ Partial Public Class frmViewArchiveComponenti
             nPontiTermici = TbPontiTermiciTableAdapter.Update(BdsPontiTermici.tbPontiTermici)
         Catch ex As Exception
             Dim riuscito As Boolean = False
+            MsgBox("Impossibile salvare l'archivio: " & ex.Message, MsgBoxStyle.OkOnly, "Attenzione")
         End Try
         'Recupera indici di lavoro
         If nParetiMateriali <> 0 Then
