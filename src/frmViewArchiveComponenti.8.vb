@@ -115,7 +115,7 @@ Partial Public Class frmViewArchiveComponenti
           End Try
         Next
         nuovoComp.TipoNomeComponente = TbPorteFinestreBindingSource.List(TbPorteFinestreBindingSource.Position).Row.Item("NOME")
-        nuovoComp.IComponente.n_el = TcPorteMaterialiBindingSource.List.Count
+        nuovoComp.IComponente.n_el = nuovoComp.VettoreElementi.Count
         nuovoComp.IComponente.Trasmittanza_Vetro = TbPorteFinestreBindingSource.List(TbPorteFinestreBindingSource.Position).Row.Item("TRASM_VETRO")
         nuovoComp.IComponente.Trasmittanza_Telaio = TbPorteFinestreBindingSource.List(TbPorteFinestreBindingSource.Position).Row.Item("TRASM_TELAIO")
         nuovoComp.IComponente.Trasmittanza_Ponte = TbPorteFinestreBindingSource.List(TbPorteFinestreBindingSource.Position).Row.Item("TRASM_PONTE")
