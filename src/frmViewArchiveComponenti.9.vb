@@ -111,7 +111,7 @@ Partial Public Class frmViewArchiveComponenti
         ' Single quotes are doubled so the text stays inside the LIKE literal. For example,
         ' d'angolo becomes NOME like '%d''angolo%'. An empty search gives '%%', which matches
         ' every row with a NOME value.
-        Str = " NOME like '%" & Replace(gStringaRicercaFreeText, "'", "''") & "%'"
+        Str = " NOME like '%" & racchiudiCaratteriJolly(Replace(gStringaRicercaFreeText, "'", "''")) & "%'"
 
         ' The same filter goes on all three lists, so switching category keeps the current search.
         TbParetiBindingSource.Filter = Str
@@ -120,6 +120,20 @@ Partial Public Class frmViewArchiveComponenti
 
 
     End Sub
+
+    Private Function racchiudiCaratteriJolly(ByVal s As String) As String
+        If s Is Nothing Then Return s
+        Dim sb As New System.Text.StringBuilder()
+        For Each c As Char In s
+            Select Case c
+                Case "*"c, "%"c, "["c, "]"c
+                    sb.Append("[").Append(c).Append("]")
+                Case Else
+                    sb.Append(c)
+            End Select
+        Next
+        Return sb.ToString()
+    End Function
 
     ''' <summary>
     ''' Shows the list, item panel and detail panel of the current category only, and sets
@@ -335,6 +349,8 @@ Partial Public Class frmViewArchiveComponenti
                             Fullpath = path & NomeFile
                             PictureBox1.Load(Fullpath)
                             Me.PictureBox1.SizeMode = PictureBoxSizeMode.StretchImage
+                        Else
+                            Throw New FileNotFoundException(path & NomeFile)
                         End If
                     Catch ex As Exception
                         PictureBox1.Image = Nothing

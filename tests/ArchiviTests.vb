@@ -163,6 +163,11 @@ Public Class ArchiviTests
         Assert.Equal(0, F.TbParetiBindingSource.Count)
         Assert.Equal(2, F.TbPorteFinestreBindingSource.Count)
         Assert.Equal(0, F.TbPontiTermiciBindingSource.Count)
+
+        ' Brackets and wildcards in the text are looked for as they are.
+        F.GetType().GetField("gStringaRicercaFreeText", BindingFlags.NonPublic Or BindingFlags.Instance Or BindingFlags.Public).SetValue(F, "[50%")
+        Comando(F, "filtraVisualizzazioneItem")
+        Assert.Equal(0, F.TbParetiBindingSource.Count)
     End Sub
 
     <Fact>
