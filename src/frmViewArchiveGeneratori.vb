@@ -299,8 +299,7 @@ Public Class frmViewArchiveGeneratori
                     pTextBox.Text = "0"
                 ElseIf tscurentval > 100.0 Then
                     pTextBox.Text = "100"
-                End If
-                If tscurentval <> Math.Round(tscurentval, 2) Then
+                ElseIf tscurentval <> Math.Round(tscurentval, 2) Then
                     pTextBox.Text = Math.Round(tscurentval, 2)
                 End If
             Catch ex As Exception
@@ -322,8 +321,7 @@ Public Class frmViewArchiveGeneratori
                 pTextBox.Text = "0"
             ElseIf tscurentval > 100.0 Then
                 pTextBox.Text = "100"
-            End If
-            If tscurentval <> Math.Round(tscurentval, 2) Then
+            ElseIf tscurentval <> Math.Round(tscurentval, 2) Then
                 pTextBox.Text = Math.Round(tscurentval, 2)
             End If
         Catch ex As Exception
@@ -347,9 +345,7 @@ Public Class frmViewArchiveGeneratori
                 ' Power values have a lower bound of 0 only and no upper bound.
                 If tscurentval < 0 Then
                     pTextBox.Text = "0"
-                End If
-
-                If tscurentval <> Math.Round(tscurentval, 2) Then
+                ElseIf tscurentval <> Math.Round(tscurentval, 2) Then
                     pTextBox.Text = Math.Round(tscurentval, 2)
                 End If
             Catch ex As Exception
@@ -372,9 +368,7 @@ Public Class frmViewArchiveGeneratori
             tscurentval = CDbl(pTextBox.Text)
             If tscurentval < 0 Then
                 pTextBox.Text = "0"
-            End If
-
-            If tscurentval <> Math.Round(tscurentval, 2) Then
+            ElseIf tscurentval <> Math.Round(tscurentval, 2) Then
                 pTextBox.Text = Math.Round(tscurentval, 2)
             End If
         Catch ex As Exception
@@ -396,15 +390,13 @@ Public Class frmViewArchiveGeneratori
 
             Try
                 tscurentval = CDbl(pTextBox.Text)
-                If tscurentval < 0 Then
-                    pTextBox.Text = "0"
-                End If
-                If tscurentval > 100 Then
-                    pTextBox.Text = "100"
-                End If
                 ' The temperature is kept in whole degrees between 0 and 100, e.g. 72.6 becomes
                 ' 73.
-                If tscurentval <> Math.Round(tscurentval, 0) Then
+                If tscurentval < 0 Then
+                    pTextBox.Text = "0"
+                ElseIf tscurentval > 100 Then
+                    pTextBox.Text = "100"
+                ElseIf tscurentval <> Math.Round(tscurentval, 0) Then
                     pTextBox.Text = Math.Round(tscurentval, 0)
                 End If
             Catch ex As Exception
@@ -428,11 +420,9 @@ Public Class frmViewArchiveGeneratori
             tscurentval = CDbl(pTextBox.Text)
             If tscurentval < 0 Then
                 pTextBox.Text = "0"
-            End If
-            If tscurentval > 100 Then
+            ElseIf tscurentval > 100 Then
                 pTextBox.Text = "100"
-            End If
-            If tscurentval <> Math.Round(tscurentval, 0) Then
+            ElseIf tscurentval <> Math.Round(tscurentval, 0) Then
                 pTextBox.Text = Math.Round(tscurentval, 0)
             End If
         Catch ex As Exception
@@ -697,6 +687,7 @@ Public Class frmViewArchiveGeneratori
             numberOfUpdate = Me.TbGeneratoriTableAdapter.Update(Me.BdsGeneratori.tbGeneratori)
         Catch ex As Exception
             tsSalvataggioNonEseguito = False        'indica che il salvataggio ha fallito
+            MsgBox("Impossibile salvare l'archivio: " & ex.Message, MsgBoxStyle.OkOnly, "Attenzione")
         End Try
 
         'Se è andato a buon fine aggiorna il datasource con i dati appena salvati per azzerare gli 

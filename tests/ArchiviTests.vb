@@ -272,6 +272,10 @@ Public Class ArchiviTests
         Assert.Equal("100", F.RTU30TextBox.Text)
         Comando(F, "archivioSalvaSingleItem")
         Assert.Equal(100.0, CDbl(Leggi("SELECT RTU30 FROM tbGeneratori WHERE Descrizione = 'Marca generatore Modello generatore'")))
+        ' Enter on a value with decimals past the second keeps the bound too.
+        F.RTU30TextBox.Text = "150.555"
+        GetType(Control).GetMethod("OnKeyPress", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(F.RTU30TextBox, New Object() {New KeyPressEventArgs(ChrW(Keys.Return))})
+        Assert.Equal("100", F.RTU30TextBox.Text)
     End Sub
 
 End Class
