@@ -168,6 +168,7 @@ Public Class frmViewArchiveFattoreG
             numUpdated = TbFattoreGTableAdapter.Update(BdsFattoreG.tbFattoreG)
         Catch ex As Exception
             updatedOk = False
+            MsgBox("Impossibile salvare l'archivio: " & ex.Message, MsgBoxStyle.OkOnly, "Attenzione")
         End Try
 
         ' The table is reloaded only when Update wrote rows. If Update throws, numUpdated stays 0

@@ -155,6 +155,7 @@ Public Class frmViewArchiveLegni
                 result = Me.TbLegniTableAdapter.Update(Me.BdsLegni.tbLegni)
             Catch ex As Exception
                 ret = False
+                MsgBox("Impossibile salvare l'archivio: " & ex.Message, MsgBoxStyle.OkOnly, "Attenzione")
             End Try
             ' A refill happens only when Update wrote at least one row. If Update fails, result
             ' stays 0 and the table is not reloaded.
