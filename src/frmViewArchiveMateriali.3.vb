@@ -158,6 +158,7 @@ Partial Public Class frmViewArchiveMateriali
             ' edited state.
             TbMaterialiBindingSource.EndEdit()
             TbTipoMaterialiBindingSource.EndEdit()
+            gNomeCategoriaPrecedente = control.Text
 
             'Si riattivano i filtri in modo che il source dei materiali sia nuovamente vincolato alla categoria
             '(i filtri vengono riattivati con il sub gestionedettagli e per una motivazione storica viene richiamata questa funzione se si opera

@@ -263,6 +263,23 @@ Public Class ArchiviTests
         Assert.Equal("0", F.LAMBDATextBox.Text)
     End Sub
 
+    ''' <summary>
+    ''' A category renamed with Enter and then left keeps the new name, without a suffix, and its
+    ''' materials follow it.
+    ''' </summary>
+    <Fact>
+    Public Sub Materiali_RinominaCategoria_InvioPoiUscita_UnSoloNome()
+        Dim F As frmViewArchiveMateriali = Apri(Of frmViewArchiveMateriali)(Sub(X) X.connettiFormEsterni(Nothing, Nothing, True))
+        F.TbTipoMaterialiBindingSource.Position = F.TbTipoMaterialiBindingSource.Find("CATEGORIA", "Isolanti")
+        GetType(Control).GetMethod("OnGotFocus", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(F.CATEGORIATextBox, New Object() {EventArgs.Empty})
+        F.CATEGORIATextBox.Text = "Isolanti termici"
+        GetType(Control).GetMethod("OnKeyPress", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(F.CATEGORIATextBox, New Object() {New KeyPressEventArgs(ChrW(Keys.Return))})
+        Lascia(F.CATEGORIATextBox)
+        Comando(F, "archivioSalvaTutto")
+        Assert.Equal("Isolanti termici", F.CATEGORIATextBox.Text)
+        Assert.Equal(2L, CLng(Leggi("SELECT COUNT(*) FROM tbMateriali WHERE CATEGORIA = 'Isolanti termici'")))
+    End Sub
+
     <Fact>
     Public Sub Generatori_RTU30OltreCento_SalvatoCento()
         Dim F As frmViewArchiveGeneratori = Apri(Of frmViewArchiveGeneratori)(Sub(X) X.initVis(False))
