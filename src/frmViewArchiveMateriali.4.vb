@@ -1,6 +1,8 @@
 Partial Public Class frmViewArchiveMateriali
     Inherits System.Windows.Forms.Form
 
+    Private salvataggioDbRiuscito As Boolean = True
+
     '***************
     '*  GESTIONE   *
     '*    DEGLI    *
@@ -100,7 +102,12 @@ Partial Public Class frmViewArchiveMateriali
             gRetMat = Me.TbMaterialiTableAdapter.Update(Me.BdsMateriali.tbMateriali)
         Catch ex As Exception
             noerror = False
+            MsgBox("Impossibile salvare l'archivio: " & ex.Message, MsgBoxStyle.OkOnly, "Attenzione")
         End Try
+        salvataggioDbRiuscito = noerror
+        If Not noerror Then
+            Exit Sub
+        End If
 
         ' The tables are reloaded only when at least one row was written, so later reads such as
         ' the ID see the stored state. If the first Update throws, both counts stay 0 and nothing
@@ -148,9 +155,9 @@ Partial Public Class frmViewArchiveMateriali
                 ' TSI_Temp_Save.
                 tmp_itemStructure.SALVATAGGIO = ENUM_TipoSalvataggioItem.TSI_Temp_No_Save
 
-                ' The category is looked up among the materials, so a category row is added only
-                ' when no listed material uses it yet.
-                indTipMateriali = Me.TbMaterialiBindingSource.Find("CATEGORIA", itemStructure.CATEGORIA)
+                ' The category is looked up among the categories, so a category row is added only
+                ' when the category list does not hold it yet.
+                indTipMateriali = Me.TbTipoMaterialiBindingSource.Find("CATEGORIA", itemStructure.CATEGORIA)
                 If indTipMateriali < 0 Then
                     Me.TbTipoMaterialiBindingSource.AddNew()
                     Me.TbTipoMaterialiBindingSource.List(Me.TbTipoMaterialiBindingSource.Position).Row.Item("CATEGORIA") = itemStructure.CATEGORIA
@@ -232,7 +239,7 @@ Partial Public Class frmViewArchiveMateriali
 
         ' Saving first gives a new row its database ID before it is passed to the components form.
         archivioSalvaDefault()
-        If Me.TbMaterialiBindingSource.Position < 0 Then
+        If Not salvataggioDbRiuscito OrElse Me.TbMaterialiBindingSource.Position < 0 Then
             Exit Sub
         End If
         tmpIDitem = Me.TbMaterialiBindingSource.List(Me.TbMaterialiBindingSource.Position).Row.Item("ID")
@@ -257,6 +264,9 @@ Partial Public Class frmViewArchiveMateriali
             If Not Me.TbMaterialiBindingSource.List(Me.TbMaterialiBindingSource.Position).Row.Item("SALVATAGGIO") = ENUM_TipoSalvataggioItem.TSI_Arch_Default Then
                 ' Saving before reading the ID gives a not yet stored row a real ID.
                 Me.archivioSalvaDefault()
+                If Not salvataggioDbRiuscito Then
+                    Exit Sub
+                End If
                 tmpMaterialeID = Me.TbMaterialiBindingSource.List(Me.TbMaterialiBindingSource.Position).Row.Item("ID")
                 ' With gCancellaCond set, a material used by any component is kept and the user is
                 ' warned.
@@ -275,6 +285,9 @@ Partial Public Class frmViewArchiveMateriali
             bindigSource2ItemStructure(Me.TbMaterialiBindingSource.Position, gItemCopiato)
             If Not Me.TbMaterialiBindingSource.List(Me.TbMaterialiBindingSource.Position).Row.Item("SALVATAGGIO") = ENUM_TipoSalvataggioItem.TSI_Arch_Default Then
                 archivioSalvaDefault()
+                If Not salvataggioDbRiuscito Then
+                    Exit Sub
+                End If
                 tmpMateriale = Me.TbMaterialiBindingSource.List(Me.TbMaterialiBindingSource.Position).Row.Item("ID")
                 ' Without gCancellaCond the material is removed with no usage check.
                 Me.formComponenti.eliminaMaterialeComponenti(tmpMateriale)
@@ -294,11 +307,13 @@ Partial Public Class frmViewArchiveMateriali
         Me.TbMaterialiBindingSource.AddNew()
 
         itemStr = gItemCopiato
-        ' With no current category, the first category row is renamed so the paste has a category
+        ' With no current category, a new category row is added so the paste has a category
         ' to take.
         If CType(Me.TbTipoMaterialiBindingSource.Current, DataRowView) Is Nothing Then
-            Me.TbTipoMaterialiBindingSource.List(0).Row.Item("CATEGORIA") = "Nuovo tipo"
-            Me.TbTipoMaterialiBindingSource.List(0).Row.Item("SALVATAGGIO") = ENUM_TipoSalvataggioItem.TSI_Temp_Save
+            Me.TbTipoMaterialiBindingSource.AddNew()
+            Me.TbTipoMaterialiBindingSource.List(Me.TbTipoMaterialiBindingSource.Position).Row.Item("CATEGORIA") = "Nuovo tipo"
+            Me.TbTipoMaterialiBindingSource.List(Me.TbTipoMaterialiBindingSource.Position).Row.Item("SALVATAGGIO") = ENUM_TipoSalvataggioItem.TSI_Temp_Save
+            Me.TbTipoMaterialiBindingSource.EndEdit()
         End If
         ' The paste goes into the currently selected category, not the copied one.
         itemStr.CATEGORIA = CType(Me.TbTipoMaterialiBindingSource.Current, DataRowView).Item("CATEGORIA")
