@@ -198,6 +198,8 @@ Public Class frmViewArchiveFattoreG
 
     Private Sub modificaIncollaItem()
 
+        If gItemCopiato.NOME Is Nothing Then Exit Sub
+
         Dim NItemG As STR_DatiFattoreG
 
         TbFattoreGBindingSource.AddNew()

@@ -187,6 +187,7 @@ Public Class frmViewArchiveLegni
         Call bindigSource2ItemStructure(TbLegniBindingSource.Position, gItemCopiato)
     End Sub
     Private Sub modificaIncollaItem()
+        If gItemCopiato.NOME Is Nothing Then Exit Sub
         With Me.TbLegniBindingSource
             .AddNew()
             Dim itemStruct As STR_DatiLegni = Nothing

@@ -152,6 +152,7 @@ Public Class frmViewArchivePonteTelaio
         TbPonteVetroTelaioBindingSource.EndEdit()
 
         Dim temppos As Integer = TbPonteVetroTelaioBindingSource.Position
+        If temppos < 0 Then Exit Sub
 
         Dim SALVATAGGIO As ENUM_TipoSalvataggioItem = Me.TbPonteVetroTelaioBindingSource.List(temppos).Row.Item("SALVATAGGIO")
 
@@ -211,6 +212,7 @@ Public Class frmViewArchivePonteTelaio
             tempret = TbPonteVetroTelaioTableAdapter.Update(BdsPonteTelaio.tbPonteVetroTelaio)
         Catch ex As Exception
             tempOk = False
+            MsgBox("Impossibile salvare l'archivio: " & ex.Message, MsgBoxStyle.OkOnly, "Attenzione")
         End Try
         ' The row count is tested as a Boolean. For example, 3 rows written gives a reload, but 0
         ' rows, or a failed Update that leaves tempret at 0, leaves the grid as it is.
@@ -228,6 +230,7 @@ Public Class frmViewArchivePonteTelaio
 
         'devo prima salvare per passare gli ultimi valoir inseriti nella griglia
         archivioSalvaDefault()
+        If TbPonteVetroTelaioBindingSource.Position < 0 Then Exit Sub
 
         ' This is read after the save, so the value includes the last grid edit and comes from the
         ' restored position.
@@ -250,6 +253,8 @@ Public Class frmViewArchivePonteTelaio
 
 
     Private Sub modificaIncollaItem()
+
+        If gItemCopiato.NOME Is Nothing Then Exit Sub
 
         'Inserisco un nuovo elemento per poter effettuare il binding e 
         'inserisco i dati copiati
