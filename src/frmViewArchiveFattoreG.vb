@@ -168,6 +168,7 @@ Public Class frmViewArchiveFattoreG
             numUpdated = TbFattoreGTableAdapter.Update(BdsFattoreG.tbFattoreG)
         Catch ex As Exception
             updatedOk = False
+            MsgBox("Impossibile salvare l'archivio: " & ex.Message, MsgBoxStyle.OkOnly, "Attenzione")
         End Try
 
         ' The table is reloaded only when Update wrote rows. If Update throws, numUpdated stays 0
@@ -196,6 +197,8 @@ Public Class frmViewArchiveFattoreG
     End Sub
 
     Private Sub modificaIncollaItem()
+
+        If gItemCopiato.NOME Is Nothing Then Exit Sub
 
         Dim NItemG As STR_DatiFattoreG
 

@@ -155,6 +155,7 @@ Public Class frmViewArchiveLegni
                 result = Me.TbLegniTableAdapter.Update(Me.BdsLegni.tbLegni)
             Catch ex As Exception
                 ret = False
+                MsgBox("Impossibile salvare l'archivio: " & ex.Message, MsgBoxStyle.OkOnly, "Attenzione")
             End Try
             ' A refill happens only when Update wrote at least one row. If Update fails, result
             ' stays 0 and the table is not reloaded.
@@ -186,6 +187,7 @@ Public Class frmViewArchiveLegni
         Call bindigSource2ItemStructure(TbLegniBindingSource.Position, gItemCopiato)
     End Sub
     Private Sub modificaIncollaItem()
+        If gItemCopiato.NOME Is Nothing Then Exit Sub
         With Me.TbLegniBindingSource
             .AddNew()
             Dim itemStruct As STR_DatiLegni = Nothing

@@ -163,6 +163,11 @@ Public Class ArchiviTests
         Assert.Equal(0, F.TbParetiBindingSource.Count)
         Assert.Equal(2, F.TbPorteFinestreBindingSource.Count)
         Assert.Equal(0, F.TbPontiTermiciBindingSource.Count)
+
+        ' Brackets and wildcards in the text are looked for as they are.
+        F.GetType().GetField("gStringaRicercaFreeText", BindingFlags.NonPublic Or BindingFlags.Instance Or BindingFlags.Public).SetValue(F, "[50%")
+        Comando(F, "filtraVisualizzazioneItem")
+        Assert.Equal(0, F.TbParetiBindingSource.Count)
     End Sub
 
     <Fact>
@@ -258,6 +263,23 @@ Public Class ArchiviTests
         Assert.Equal("0", F.LAMBDATextBox.Text)
     End Sub
 
+    ''' <summary>
+    ''' A category renamed with Enter and then left keeps the new name, without a suffix, and its
+    ''' materials follow it.
+    ''' </summary>
+    <Fact>
+    Public Sub Materiali_RinominaCategoria_InvioPoiUscita_UnSoloNome()
+        Dim F As frmViewArchiveMateriali = Apri(Of frmViewArchiveMateriali)(Sub(X) X.connettiFormEsterni(Nothing, Nothing, True))
+        F.TbTipoMaterialiBindingSource.Position = F.TbTipoMaterialiBindingSource.Find("CATEGORIA", "Isolanti")
+        GetType(Control).GetMethod("OnGotFocus", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(F.CATEGORIATextBox, New Object() {EventArgs.Empty})
+        F.CATEGORIATextBox.Text = "Isolanti termici"
+        GetType(Control).GetMethod("OnKeyPress", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(F.CATEGORIATextBox, New Object() {New KeyPressEventArgs(ChrW(Keys.Return))})
+        Lascia(F.CATEGORIATextBox)
+        Comando(F, "archivioSalvaTutto")
+        Assert.Equal("Isolanti termici", F.CATEGORIATextBox.Text)
+        Assert.Equal(2L, CLng(Leggi("SELECT COUNT(*) FROM tbMateriali WHERE CATEGORIA = 'Isolanti termici'")))
+    End Sub
+
     <Fact>
     Public Sub Generatori_RTU30OltreCento_SalvatoCento()
         Dim F As frmViewArchiveGeneratori = Apri(Of frmViewArchiveGeneratori)(Sub(X) X.initVis(False))
@@ -267,6 +289,10 @@ Public Class ArchiviTests
         Assert.Equal("100", F.RTU30TextBox.Text)
         Comando(F, "archivioSalvaSingleItem")
         Assert.Equal(100.0, CDbl(Leggi("SELECT RTU30 FROM tbGeneratori WHERE Descrizione = 'Marca generatore Modello generatore'")))
+        ' Enter on a value with decimals past the second keeps the bound too.
+        F.RTU30TextBox.Text = "150.555"
+        GetType(Control).GetMethod("OnKeyPress", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(F.RTU30TextBox, New Object() {New KeyPressEventArgs(ChrW(Keys.Return))})
+        Assert.Equal("100", F.RTU30TextBox.Text)
     End Sub
 
 End Class

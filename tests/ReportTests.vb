@@ -85,6 +85,15 @@ Public Class ReportTests
         Assert.Equal("TRASMITTANZE", linee(0))
         Assert.Matches("^r1c1\s+r1c2\s+r1c3\s*$", linee(1))
         Assert.Matches("^r2c1\s+r2c2\s+r2c3\s*$", linee(2))
+
+        ' A cell of one long word goes on over as many lines as it needs, losing no character.
+        Dim lunga As DataTable = Tabella(1)
+        lunga.Rows(0)(0) = String.Concat(Enumerable.Repeat("0123456789", 15))
+        sw = New StreamWriter(nomeFile)
+        Report_Dettaglio_Text.Inserisci_Tabella_Testo(sw, lunga, "Lunga")
+        sw.Close()
+        Dim pezzi = File.ReadAllLines(nomeFile).Where(Function(l) l.Trim() <> "").Skip(1).Select(Function(l) l.Substring(0, 60).Trim())
+        Assert.Equal(lunga.Rows(0)(0), String.Concat(pezzi))
     End Sub
 
     <Fact>
@@ -285,6 +294,7 @@ Public Class ReportTests
             Assert.Contains(Zona(iz).NomeZona & "|" & Mes(149) & "|" & N2(Zona(iz).IZona.RicAriaN) & "|" & Mes(105), r)
         Next
         Assert.Contains("Tabella Ricambi Aria Naturale per Locale", r)
+        Assert.Contains(r, Function(x) x.StartsWith(MsR(312)))
     End Sub
 
     <Fact>
@@ -296,6 +306,7 @@ Public Class ReportTests
         Assert.Contains(Uno(MsR(210) & "1"), r)
         ' The minimum temperature after the sentence about the norm, as in the Word report.
         Assert.Contains(Uno(MsR(245) & String.Format(Mes(411), -5.0) & MsR(246)), r)
+        Assert.Contains(r, Function(x) x.StartsWith(Uno(MsR(312))))
         For iz As Integer = 0 To 1
             Dim K As EComponente = Muro(iz)
             Assert.Contains(r, Function(x) x.StartsWith(Uno(K.NomeComponente & " " & Mes(200) & " " & N2(K.IComponente.trasmittanza) & " ")))
