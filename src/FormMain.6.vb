@@ -188,7 +188,7 @@ Partial Public Class FormMain
             Calcolo_Generale()
             Set_Tutti_Dati_Edificio(Me)
             ' Asks the next DataGridView1 paint to write the results to the screen once more.
-            pippo = True
+            RidisegnaRisultati = True
         End If
 
         If TabControl1.SelectedIndex = 6 Then
@@ -200,7 +200,7 @@ Partial Public Class FormMain
 
             Calcolo_Generale()
             Set_Tutti_Dati_Edificio(Me)
-            pippo = True
+            RidisegnaRisultati = True
         End If
 
         If TabControl1.SelectedIndex = 5 Then
@@ -212,15 +212,15 @@ Partial Public Class FormMain
 
             Calcolo_Generale()
             Set_Tutti_Dati_Edificio(Me)
-            pippo = True
+            RidisegnaRisultati = True
         End If
 
     End Sub
     Private Sub DataGridView1_CellPainting(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellPaintingEventArgs) Handles DataGridView1.CellPainting
 
-        If pippo = True Then
+        If RidisegnaRisultati = True Then
             Set_Tutti_Dati_Edificio(Me)
-            pippo = False
+            RidisegnaRisultati = False
         End If
     End Sub
     'ISTRUZIONI-------------------------------------------------------------------------------------------------

@@ -48,9 +48,8 @@ Partial Public Class FormMain
     Friend WithEvents ComboBox37 As System.Windows.Forms.ComboBox
     Friend WithEvents ComboBox52 As System.Windows.Forms.ComboBox
     ''' <summary>
-    ''' This field is declared with Dim at class level, which makes it a Private field of the form.
-    ''' Unlike the controls above, other code in the assembly cannot reach it through Friend access,
-    ''' and it starts as False on every new instance of the form.
+    ''' Set when a tab of the building's results has recomputed them: the next paint of
+    ''' DataGridView1 shows them once more.
     ''' </summary>
-    Dim pippo As Boolean
+    Dim RidisegnaRisultati As Boolean
 End Class
