@@ -402,20 +402,18 @@ Module LibraryMatematica
             Myfr.TextBox122.Text = String.Format(Mes(412), SUP_VETRO) ' superficie vetro
 
         Else
-            Dim willsup As Double = 0
-            Dim willd As Double = 0
             Try
-                willsup = CDbl(String.Format(Mes(412), CDbl(Myfr.TextBox122.Text))) 'superficie vetro
+                SUP_VETRO = CDbl(String.Format(Mes(412), CDbl(Myfr.TextBox122.Text))) 'superficie vetro
             Catch
-                willsup = 0
+                SUP_VETRO = 0
             End Try
             Try
-                willd = CDbl(String.Format(Mes(412), CDbl(Myfr.TextBox102.Text))) 'superficie telaio
+                SUP_TEL = CDbl(String.Format(Mes(412), CDbl(Myfr.TextBox102.Text))) 'superficie telaio
             Catch
-                willd = 0
+                SUP_TEL = 0
             End Try
-            willsup = willsup + willd 'superficie calcolata
-            Myfr.TextBox11.Text = String.Format(Mes(412), willsup) ' superficie 
+            SUP = SUP_VETRO + SUP_TEL 'superficie calcolata
+            Myfr.TextBox11.Text = String.Format(Mes(412), SUP) ' superficie 
         End If
 
     End Sub
