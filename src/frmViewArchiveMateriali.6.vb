@@ -59,7 +59,7 @@ Partial Public Class frmViewArchiveMateriali
     End Structure
 
 
-#Region "Boh"
+#Region "Riga corrente, filtri e dettagli"
     ''' <summary>
     ''' indSource indexes the binding source's list, which is the filtered view, not the whole
     ''' table.
