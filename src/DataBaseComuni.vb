@@ -29,7 +29,7 @@ Module DataBaseComuni
         End If
         ' Only the folder is created here, not the database file. The other functions build their
         ' connection from pathComuni, so this must run first.
-        pathComuni = IO.Path.Combine(pathComuni, "BeesComGen.mdb")
+        pathComuni = IO.Path.Combine(pathComuni, ARCHIVIOCOMUNI)
 
 
     End Sub

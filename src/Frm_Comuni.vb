@@ -43,7 +43,7 @@ Public Class Frm_Comuni
             System.IO.Directory.CreateDirectory(pathComuni)
         End If
 
-        pathComuni = IO.Path.Combine(pathComuni, "BeesComGen.mdb")
+        pathComuni = IO.Path.Combine(pathComuni, ARCHIVIOCOMUNI)
         '-------------------------Apro Database indirizzi
         Cn = New OdbcConnection(STRINGCONNECT_COMUNI & pathComuni)
         Cn.Open()
