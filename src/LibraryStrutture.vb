@@ -138,8 +138,8 @@ Public Structure Componente
     ''' </summary>
     Public Sub New(ByVal a As Byte)
 
-        Me.ResistenzaSuperficialeA = 0.13
-        Me.ResistenzaSuperficialeB = 0.04
+        Me.ResistenzaSuperficialeA = DEFAULT_RSI
+        Me.ResistenzaSuperficialeB = DEFAULT_RSE
         Me.Fattore_Tenda = 1.0
         Me.Frazione_Tempo_Imposte = 12
 
