@@ -6,13 +6,13 @@ Module LibraryZona
     ''' </summary>
     Public Sub Aggiorna_TSS_EDIT()
         If FormMain.Panel1.Visible Then
-            FormMain.Label136.Text = Mes(520 + GSave.Stato(1))
+            FormMain.Label136.Text = Mes(520 + GSave.Stato(EnumTipo.zona))
         ElseIf FormMain.Panel2.Visible Then
-            FormMain.Label136.Text = Mes(524 + GSave.Stato(2))
+            FormMain.Label136.Text = Mes(524 + GSave.Stato(EnumTipo.divisorio))
         ElseIf FormMain.Panel3.Visible Then
-            FormMain.Label136.Text = Mes(528 + GSave.Stato(3))
+            FormMain.Label136.Text = Mes(528 + GSave.Stato(EnumTipo.componente))
         ElseIf FormMain.Panel4.Visible Then
-            FormMain.Label136.Text = Mes(532 + GSave.Stato(0))
+            FormMain.Label136.Text = Mes(532 + GSave.Stato(EnumTipo.progetto))
         End If
     End Sub
 
