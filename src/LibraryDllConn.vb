@@ -94,8 +94,7 @@ Partial Module LibraryDllConn
                                               ByRef VettZ As LibraryStrutture.Zona, ByRef DiviD As LibraryStrutture.Divisorio, _
                                               ByRef OggC As LibraryStrutture.Componente, ByRef VettE As LibraryStrutture.Elemento, _
                                               ByRef IgroM As LibraryStrutture.Componente_Igrometria) As Integer
-        Dim Calcolo As Integer = TrasmissioneComponente(ParamG, VettZ, DiviD, OggC, VettE, IgroM)
-        Trasm_Comp = Calcolo
+        Return TrasmissioneComponente(ParamG, VettZ, DiviD, OggC, VettE, IgroM)
     End Function
 
     ''' <summary>
@@ -104,8 +103,7 @@ Partial Module LibraryDllConn
     Private Function Trasm_DIVI(ByRef ParamG As LibraryStrutture.Parametri_Generali, _
                                               ByRef VettZ As LibraryStrutture.Zona, ByRef OggD As LibraryStrutture.Divisorio, _
                                               ByRef VettC As LibraryStrutture.Componente) As Integer
-        Dim Calcolo As Integer = TrasmissioneDivisorio(ParamG, VettZ, OggD, VettC)
-        Trasm_DIVI = Calcolo
+        Return TrasmissioneDivisorio(ParamG, VettZ, OggD, VettC)
     End Function
 
     ''' <summary>
@@ -113,8 +111,7 @@ Partial Module LibraryDllConn
     ''' </summary>
     Private Function Trasm_ZONA(ByRef ParamG As LibraryStrutture.Parametri_Generali, _
                                               ByRef OggZ As LibraryStrutture.Zona, ByRef VettD As LibraryStrutture.Divisorio) As Integer
-        Dim Calcolo As Integer = FabbisognoZona(ParamG, OggZ, VettD)
-        Trasm_ZONA = Calcolo
+        Return FabbisognoZona(ParamG, OggZ, VettD)
     End Function
 
 
@@ -123,8 +120,7 @@ Partial Module LibraryDllConn
     ''' </summary>
     Private Function Trasm_PROG(ByRef ParamG As LibraryStrutture.Parametri_Generali, _
                                               ByRef VettZ As LibraryStrutture.Zona) As Integer
-        Dim Calcolo As Integer = FabbisognoEdificio(ParamG, VettZ)
-        Trasm_PROG = Calcolo
+        Return FabbisognoEdificio(ParamG, VettZ)
     End Function
 
     ''' <summary>
