@@ -161,7 +161,7 @@ Partial Module LibraryDllConn
         ' VettZ holds the zone on each side of the partition, but only the address of slot 0 is
         ' passed to the library.
         VettZ(0) = OggZE.IZona
-        If OggDE.IDivisorio.localizz = 2 Then
+        If OggDE.IDivisorio.localizz = DIVISORIO_INTERNO_VERSO.INTERNO_INTERNO Then
             OggZE = MD_GlobalVar.VettoreZone.Item(OggDE.CoordinateDivisorioB.Indice_ZONA_Albero)
         Else
             OggZE = MD_GlobalVar.ZOnaEsterna 'Se localizz = 0 o 1 la zona "esterna" è quella interessata. Vediamone il perché: paretine soprelevate e divisorio verso scala, che magari a scala riscaldata non lo è, viene comunque contato come un esterno normale
@@ -241,7 +241,7 @@ Partial Module LibraryDllConn
         If OggZE.VettoreDivisori Is Nothing Then Return (0)
         OggDE = OggZE.VettoreDivisori.Item(MD_GlobalVar.ComponenteTemporaneo.CoordinateComponente.Indice_DIVISORIO_Albero)
         VettZ(0) = OggZE.IZona
-        If OggDE.IDivisorio.localizz = 2 Then
+        If OggDE.IDivisorio.localizz = DIVISORIO_INTERNO_VERSO.INTERNO_INTERNO Then
             OggZE = MD_GlobalVar.VettoreZone.Item(OggDE.CoordinateDivisorioB.Indice_ZONA_Albero)
         Else
             OggZE = MD_GlobalVar.ZOnaEsterna
@@ -363,7 +363,7 @@ Partial Module LibraryDllConn
         OggD = OggDE.IDivisorio
         VettZ(0) = OggZE.IZona
         ' With localizz 2 the second zone is the project zone found through CoordinateDivisorioB.
-        If OggDE.IDivisorio.localizz = 2 Then
+        If OggDE.IDivisorio.localizz = DIVISORIO_INTERNO_VERSO.INTERNO_INTERNO Then
             OggZE = MD_GlobalVar.VettoreZone.Item(OggDE.CoordinateDivisorioB.Indice_ZONA_Albero)
         Else
             OggZE = MD_GlobalVar.ZOnaEsterna 'Se localizz = 0 o 1 la zona "esterna" è quella interessata. Vediamone il perché: paretine soprelevate e divisorio verso scala, che magari a scala riscaldata non lo è, viene comunque contato come un esterno normale
@@ -442,7 +442,7 @@ Partial Module LibraryDllConn
 
         OggZE = MD_GlobalVar.VettoreZone.Item(IndZonaA)
         VettZ(0) = OggZE.IZona
-        If OggDE.IDivisorio.localizz = 2 Then
+        If OggDE.IDivisorio.localizz = DIVISORIO_INTERNO_VERSO.INTERNO_INTERNO Then
             OggZE = MD_GlobalVar.VettoreZone.Item(OggDE.CoordinateDivisorioB.Indice_ZONA_Albero)
         Else
             OggZE = MD_GlobalVar.ZOnaEsterna
@@ -726,7 +726,7 @@ Partial Module LibraryDllConn
         If OggZE.VettoreDivisori Is Nothing Then Return (0)
         OggDE = OggZE.VettoreDivisori.Item(MD_GlobalVar.ComponenteTemporaneo.CoordinateComponente.Indice_DIVISORIO_Albero)
         VettZ(0) = OggZE.IZona
-        If OggDE.IDivisorio.localizz = 2 Then
+        If OggDE.IDivisorio.localizz = DIVISORIO_INTERNO_VERSO.INTERNO_INTERNO Then
             OggZE = MD_GlobalVar.VettoreZone.Item(OggDE.CoordinateDivisorioB.Indice_ZONA_Albero)
         Else
             OggZE = MD_GlobalVar.ZOnaEsterna
