@@ -122,10 +122,9 @@ Module LibraryCopyPaste
         If CopyPaste_C.ComponenteOccupato = False Then
             Return -1
         End If
-        Dim VecComponente As New EComponente(1)
+        Dim VecComponente As EComponente = CopiaProfonda(CopyPaste_C.Copia)
         Dim TempZona As EZona
         Dim VecDivisori As EDivisorio
-        VecComponente = CopiaProfonda(CopyPaste_C.Copia)
         ' The source coordinates are reset before the target zone and partition indices are
         ' written.
         VecComponente.CoordinateComponente.Indice_COMPONENTE_Albero = -1
@@ -180,9 +179,8 @@ Module LibraryCopyPaste
             Return -1
         End If
         Dim VecComponente As EComponente
-        Dim VecDivisori As New EDivisorio(1)
+        Dim VecDivisori As EDivisorio = CopiaProfonda(CopyPaste_D.Copia)
         Dim TempZona As EZona
-        VecDivisori = CopiaProfonda(CopyPaste_D.Copia)
         With VecDivisori
             Dim Sorgente As ArrayList = .VettoreComponenti
             VecDivisori.VettoreComponenti = New ArrayList
@@ -239,8 +237,7 @@ Module LibraryCopyPaste
         If CopyPaste_Z.ZonaOccupata = False Then
             Return -1
         End If
-        Dim NewZona As New EZona(ProgettoTemporaneo.IProgetto.T_Int_Def_Inv, ProgettoTemporaneo.IProgetto.T_Int_Def_Est)
-        NewZona = CopiaProfonda(CopyPaste_Z.Copia)
+        Dim NewZona As EZona = CopiaProfonda(CopyPaste_Z.Copia)
         NewZona.NomeZona = Mes(49) & CopyPaste_Z.NomeZona
         NewZona.CoorinateZona.Indice_ZONA_Albero = Indice_ZONA_Albero
         Nome = Mes(49) & CopyPaste_Z.NomeZona
