@@ -151,14 +151,6 @@ Partial Public Class frmViewArchiveComponenti
             Me.tslCoerenza.Text = "Assente"
             Me.tslCoerenza.ForeColor = Color.Black
         End Try
-
-        Try
-            Dim tmpRowCorrente = TbPorteFinestreBindingSource.List(TbPorteFinestreBindingSource.Position).Row
-            Dim tmpValue As Double
-            tmpValue = CDbl(tmpRowCorrente.Item("TRASM_VETRO"))
-        Catch ex As Exception
-
-        End Try
     End Sub
 
 #End Region
