@@ -155,12 +155,12 @@ Partial Public Class frmViewArchiveComponenti
 
 #End Region
 
+    Private Delegate Sub AggiornaSpessoreStrato(ByVal indStrato As Integer, ByVal indComponente As Integer, ByVal nuovoSpessore As Double)
+
     ''' <summary>
     ''' Read-only cells are skipped. A value that fails to parse leaves value at its default of 0,
     ''' and that 0 is still passed on as the layer thickness.
     ''' </summary>
-    Private Delegate Sub AggiornaSpessoreStrato(ByVal indStrato As Integer, ByVal indComponente As Integer, ByVal nuovoSpessore As Double)
-
     Private Sub dgvPareti_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvPareti.CellEndEdit
         Dim dataGrid As DataGridView
 
