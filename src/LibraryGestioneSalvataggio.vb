@@ -55,8 +55,8 @@ Module LibraryGestioneSalvataggio
         ''' False: the selection is leaving the open element, ask whether to save it. True: the
         ''' project file was written, so new elements are no longer new. Returns True if asked.
         ''' </summary>
-        Public Function DevoSalvare(ByVal b As Boolean) As Boolean
-            If b Then
+        Public Function DevoSalvare(ByVal FileScritto As Boolean) As Boolean
+            If FileScritto Then
                 Array.Clear(Nuovo, 0, Nuovo.Length)
             ElseIf DaSalvare() Then
                 Return Chiedi(MsgBoxStyle.YesNo)
