@@ -24,277 +24,277 @@
 
 /* Componente */
 typedef struct Componente {
-    int32_t tipo;  /* LibraryStrutture.vb:61 */
-    double sup_totale;  /* LibraryStrutture.vb:64 */
-    int32_t n_el;  /* LibraryStrutture.vb:68 */
-    double ResistenzaSuperficialeA;  /* LibraryStrutture.vb:71 */
-    double ResistenzaSuperficialeB;  /* LibraryStrutture.vb:72 */
-    double Resistenza_Struttura;  /* LibraryStrutture.vb:74 */
-    double Correz_Resistenza;  /* LibraryStrutture.vb:75 */
-    double Angolo_Ombra_Esterni;  /* LibraryStrutture.vb:78 */
-    double Angolo_Ombra_Agg_Oriz;  /* LibraryStrutture.vb:80 */
-    double Angolo_Ombra_Agg_Verti;  /* LibraryStrutture.vb:81 */
-    int32_t Sceta_Ombra;  /* LibraryStrutture.vb:82 */
-    double Fraz_ombra;  /* LibraryStrutture.vb:83 */
-    double sup_telaio;  /* LibraryStrutture.vb:86 */
-    double sup_trasparente;  /* LibraryStrutture.vb:88 */
-    double perimetro_ponte;  /* LibraryStrutture.vb:90 */
-    double Trasmittanza_Telaio;  /* LibraryStrutture.vb:91 */
-    double Trasmittanza_Vetro;  /* LibraryStrutture.vb:92 */
-    double Trasmittanza_Ponte;  /* LibraryStrutture.vb:93 */
-    double Fattore_Solare_G;  /* LibraryStrutture.vb:95 */
-    double Res_Addizionale_Imposte;  /* LibraryStrutture.vb:97 */
-    double Frazione_Tempo_Imposte;  /* LibraryStrutture.vb:98 */
-    double Fattore_Tenda;  /* LibraryStrutture.vb:99 */
-    double Frazione_Tempo_Tenda;  /* LibraryStrutture.vb:100 */
-    int32_t Id_Colore;  /* LibraryStrutture.vb:103 */
-    double Trasm_ponte;  /* LibraryStrutture.vb:107 */
-    double Capacita_Termica;  /* LibraryStrutture.vb:109 */   /* Private in VB */
-    double trasmittanza;  /* LibraryStrutture.vb:110 */
-    double resistenza;  /* LibraryStrutture.vb:111 */
-    double coeff_H;  /* LibraryStrutture.vb:112 */   /* Private in VB */
-    double Q_trasmessoI;  /* LibraryStrutture.vb:113 */
-    double Q_trasmessoE;  /* LibraryStrutture.vb:114 */
-    double P_trasmessoI;  /* LibraryStrutture.vb:115 */
-    double P_trasmessoE;  /* LibraryStrutture.vb:116 */
-    double Q_SolareI;  /* LibraryStrutture.vb:118 */
-    double Q_SolareE;  /* LibraryStrutture.vb:119 */
-    double P_SolareI;  /* LibraryStrutture.vb:120 */
-    double P_SolareE;  /* LibraryStrutture.vb:121 */
-    double Limite_Trasm;  /* LibraryStrutture.vb:122 */
-    double Limite_Trasm_Trasparente;  /* LibraryStrutture.vb:123 */
-    int32_t Verifica_TRASM;  /* LibraryStrutture.vb:124 */
-    int32_t Verifica_Vetro;  /* LibraryStrutture.vb:125 */
-    double PerditaDivisorioI;  /* LibraryStrutture.vb:127 */
-    double PerditaDivisorioE;  /* LibraryStrutture.vb:128 */
-    double PerditaZonaI;  /* LibraryStrutture.vb:129 */
-    double PerditaZonaE;  /* LibraryStrutture.vb:130 */
-    double PerditaEdificioI;  /* LibraryStrutture.vb:131 */
-    double PerditaEdificioE;  /* LibraryStrutture.vb:132 */
+    int32_t tipo;
+    double sup_totale;
+    int32_t n_el;
+    double ResistenzaSuperficialeA;
+    double ResistenzaSuperficialeB;
+    double Resistenza_Struttura;
+    double Correz_Resistenza;
+    double Angolo_Ombra_Esterni;
+    double Angolo_Ombra_Agg_Oriz;
+    double Angolo_Ombra_Agg_Verti;
+    int32_t Sceta_Ombra;
+    double Fraz_ombra;
+    double sup_telaio;
+    double sup_trasparente;
+    double perimetro_ponte;
+    double Trasmittanza_Telaio;
+    double Trasmittanza_Vetro;
+    double Trasmittanza_Ponte;
+    double Fattore_Solare_G;
+    double Res_Addizionale_Imposte;
+    double Frazione_Tempo_Imposte;
+    double Fattore_Tenda;
+    double Frazione_Tempo_Tenda;
+    int32_t Id_Colore;
+    double Trasm_ponte;
+    double Capacita_Termica;  /* Private in VB */
+    double trasmittanza;
+    double resistenza;
+    double coeff_H;  /* Private in VB */
+    double Q_trasmessoI;
+    double Q_trasmessoE;
+    double P_trasmessoI;
+    double P_trasmessoE;
+    double Q_SolareI;
+    double Q_SolareE;
+    double P_SolareI;
+    double P_SolareE;
+    double Limite_Trasm;
+    double Limite_Trasm_Trasparente;
+    int32_t Verifica_TRASM;
+    int32_t Verifica_Vetro;
+    double PerditaDivisorioI;
+    double PerditaDivisorioE;
+    double PerditaZonaI;
+    double PerditaZonaE;
+    double PerditaEdificioI;
+    double PerditaEdificioE;
 } Componente;
 
 /* Componente_Igrometria */
 typedef struct Componente_Igrometria {
-    double T_strato[132];  /* LibraryStrutture.vb:162 */   /* Private in VB */
-    double Pvap_strato[132];  /* LibraryStrutture.vb:163 */
-    double Psat_strato[132];  /* LibraryStrutture.vb:164 */   /* Private in VB */
-    double g_strato[132];  /* LibraryStrutture.vb:165 */
-    double gtot_strato[132];  /* LibraryStrutture.vb:166 */
-    int32_t flagcondensa;  /* LibraryStrutture.vb:167 */
-    int32_t flagverifica;  /* LibraryStrutture.vb:168 */
-    int32_t Indice_mese;  /* LibraryStrutture.vb:173 */
-    int32_t flagcondensa_SUP;  /* LibraryStrutture.vb:175 */
-    int32_t IndiceStratoNF;  /* LibraryStrutture.vb:176 */
+    double T_strato[132];  /* Private in VB */
+    double Pvap_strato[132];
+    double Psat_strato[132];  /* Private in VB */
+    double g_strato[132];
+    double gtot_strato[132];
+    int32_t flagcondensa;
+    int32_t flagverifica;
+    int32_t Indice_mese;
+    int32_t flagcondensa_SUP;
+    int32_t IndiceStratoNF;
 } Componente_Igrometria;
 
 /* Divisorio */
 typedef struct Divisorio {
-    int32_t tipo;  /* LibraryStrutture.vb:202 */
-    int32_t localizz;  /* LibraryStrutture.vb:203 */
-    double sup_totale;  /* LibraryStrutture.vb:209 */
-    int32_t n_comp;  /* LibraryStrutture.vb:210 */
-    int32_t Id_orientazione;  /* LibraryStrutture.vb:213 */
-    double Spess_Med_Pareti_Perim;  /* LibraryStrutture.vb:214 */
-    double Capacita_Termica;  /* LibraryStrutture.vb:218 */   /* Private in VB */
-    double trasmittanza;  /* LibraryStrutture.vb:222 */
-    double resistenza;  /* LibraryStrutture.vb:223 */
-    double coeff_H;  /* LibraryStrutture.vb:224 */   /* Private in VB */
-    double Q_trasmessoI;  /* LibraryStrutture.vb:225 */
-    double Q_trasmessoE;  /* LibraryStrutture.vb:226 */
-    double P_trasmessoI;  /* LibraryStrutture.vb:227 */
-    double P_trasmessoE;  /* LibraryStrutture.vb:228 */
-    double Q_ApportiSolari_OpacoI;  /* LibraryStrutture.vb:229 */
-    double Q_ApportiSolari_OpacoE;  /* LibraryStrutture.vb:230 */
-    double P_ApportiSolari_OpacoI;  /* LibraryStrutture.vb:231 */
-    double P_ApportiSolari_OpacoE;  /* LibraryStrutture.vb:232 */
-    double Q_ApportiSolari_FinestraI;  /* LibraryStrutture.vb:233 */
-    double Q_ApportiSolari_FinestraE;  /* LibraryStrutture.vb:234 */
-    double P_ApportiSolari_FinestraI;  /* LibraryStrutture.vb:235 */
-    double P_ApportiSolari_FinestraE;  /* LibraryStrutture.vb:236 */
-    double PerditaZonaI;  /* LibraryStrutture.vb:239 */
-    double PerditaZonaE;  /* LibraryStrutture.vb:240 */
-    double PerditaEdificioI;  /* LibraryStrutture.vb:241 */
-    double PerditaEdificioE;  /* LibraryStrutture.vb:242 */
+    int32_t tipo;
+    int32_t localizz;
+    double sup_totale;
+    int32_t n_comp;
+    int32_t Id_orientazione;
+    double Spess_Med_Pareti_Perim;
+    double Capacita_Termica;  /* Private in VB */
+    double trasmittanza;
+    double resistenza;
+    double coeff_H;  /* Private in VB */
+    double Q_trasmessoI;
+    double Q_trasmessoE;
+    double P_trasmessoI;
+    double P_trasmessoE;
+    double Q_ApportiSolari_OpacoI;
+    double Q_ApportiSolari_OpacoE;
+    double P_ApportiSolari_OpacoI;
+    double P_ApportiSolari_OpacoE;
+    double Q_ApportiSolari_FinestraI;
+    double Q_ApportiSolari_FinestraE;
+    double P_ApportiSolari_FinestraI;
+    double P_ApportiSolari_FinestraE;
+    double PerditaZonaI;
+    double PerditaZonaE;
+    double PerditaEdificioI;
+    double PerditaEdificioE;
 } Divisorio;
 
 /* Zona */
 typedef struct Zona {
-    int32_t tipo;  /* LibraryStrutture.vb:259 */
-    int32_t Tipoclima_LocalePredefinito;  /* LibraryStrutture.vb:260 */
-    int32_t n_div;  /* LibraryStrutture.vb:261 */
-    double temp_progettoI;  /* LibraryStrutture.vb:263 */
-    double temp_progettoE;  /* LibraryStrutture.vb:264 */
-    double sup_calpestabile;  /* LibraryStrutture.vb:266 */
-    double AltezzaMedia;  /* LibraryStrutture.vb:267 */
-    double Volume;  /* LibraryStrutture.vb:268 */
-    double Sup_Tot_Esterna;  /* LibraryStrutture.vb:270 */   /* Private in VB */
-    double Capacita_Termica;  /* LibraryStrutture.vb:274 */
-    double RicAriaN;  /* LibraryStrutture.vb:275 */
-    double RicAriaF;  /* LibraryStrutture.vb:276 */
-    double Temperatura_Rec_Q;  /* LibraryStrutture.vb:277 */
-    double DurataGionaliera;  /* LibraryStrutture.vb:278 */
-    double Q_Occupanti;  /* LibraryStrutture.vb:279 */
-    double Q_Apparati;  /* LibraryStrutture.vb:280 */
-    double Q_Illuminazione;  /* LibraryStrutture.vb:281 */
-    double Q_Condutture;  /* LibraryStrutture.vb:282 */
-    double Lunghezza_Condutture;  /* LibraryStrutture.vb:283 */
-    double Q_SistemiInterni;  /* LibraryStrutture.vb:284 */
-    int32_t Check_dettagli_App_Int;  /* LibraryStrutture.vb:285 */
-    double Q_tot_Interno;  /* LibraryStrutture.vb:289 */
-    double Q_trasmessoI;  /* LibraryStrutture.vb:291 */
-    double Q_trasmessoE;  /* LibraryStrutture.vb:292 */
-    double P_trasmessoI;  /* LibraryStrutture.vb:293 */
-    double P_trasmessoE;  /* LibraryStrutture.vb:294 */
-    double Q_PerditeVentilazioneI;  /* LibraryStrutture.vb:296 */
-    double Q_PerditeVentilazioneE;  /* LibraryStrutture.vb:297 */
-    double P_PerditeVentilazioneI;  /* LibraryStrutture.vb:298 */
-    double P_PerditeVentilazioneE;  /* LibraryStrutture.vb:299 */
-    double Q_ApportiSolari_OpacoI;  /* LibraryStrutture.vb:301 */
-    double Q_ApportiSolari_OpacoE;  /* LibraryStrutture.vb:302 */
-    double P_ApportiSolari_OpacoI;  /* LibraryStrutture.vb:303 */
-    double P_ApportiSolari_OpacoE;  /* LibraryStrutture.vb:304 */
-    double Q_ApportiSolari_FinestraI;  /* LibraryStrutture.vb:305 */
-    double Q_ApportiSolari_FinestraE;  /* LibraryStrutture.vb:306 */
-    double P_ApportiSolari_FinestraI;  /* LibraryStrutture.vb:307 */
-    double P_ApportiSolari_FinestraE;  /* LibraryStrutture.vb:308 */
-    double Q_ApportiInterniI;  /* LibraryStrutture.vb:310 */
-    double Q_ApportiInterniE;  /* LibraryStrutture.vb:311 */
-    double P_ApportiInterniI;  /* LibraryStrutture.vb:312 */
-    double P_ApportiInterniE;  /* LibraryStrutture.vb:313 */
-    double FabbisognoI;  /* LibraryStrutture.vb:316 */
-    double FabbisognoE;  /* LibraryStrutture.vb:317 */
+    int32_t tipo;
+    int32_t Tipoclima_LocalePredefinito;
+    int32_t n_div;
+    double temp_progettoI;
+    double temp_progettoE;
+    double sup_calpestabile;
+    double AltezzaMedia;
+    double Volume;
+    double Sup_Tot_Esterna;  /* Private in VB */
+    double Capacita_Termica;
+    double RicAriaN;
+    double RicAriaF;
+    double Temperatura_Rec_Q;
+    double DurataGionaliera;
+    double Q_Occupanti;
+    double Q_Apparati;
+    double Q_Illuminazione;
+    double Q_Condutture;
+    double Lunghezza_Condutture;
+    double Q_SistemiInterni;
+    int32_t Check_dettagli_App_Int;
+    double Q_tot_Interno;
+    double Q_trasmessoI;
+    double Q_trasmessoE;
+    double P_trasmessoI;
+    double P_trasmessoE;
+    double Q_PerditeVentilazioneI;
+    double Q_PerditeVentilazioneE;
+    double P_PerditeVentilazioneI;
+    double P_PerditeVentilazioneE;
+    double Q_ApportiSolari_OpacoI;
+    double Q_ApportiSolari_OpacoE;
+    double P_ApportiSolari_OpacoI;
+    double P_ApportiSolari_OpacoE;
+    double Q_ApportiSolari_FinestraI;
+    double Q_ApportiSolari_FinestraE;
+    double P_ApportiSolari_FinestraI;
+    double P_ApportiSolari_FinestraE;
+    double Q_ApportiInterniI;
+    double Q_ApportiInterniE;
+    double P_ApportiInterniI;
+    double P_ApportiInterniE;
+    double FabbisognoI;
+    double FabbisognoE;
 } Zona;
 
 /* Parametri_Generali */
 typedef struct Parametri_Generali {
-    int32_t IdProvincia;  /* LibraryStrutture.vb:337 */
-    int32_t IdComune;  /* LibraryStrutture.vb:338 */
-    int32_t IdClasse;  /* LibraryStrutture.vb:339 */
-    int32_t IdDataLimiti;  /* LibraryStrutture.vb:340 */
-    int32_t Nabitative;  /* LibraryStrutture.vb:342 */
-    int32_t zona_clima;  /* LibraryStrutture.vb:343 */
-    int32_t IdZonaGeo;  /* LibraryStrutture.vb:344 */
-    double gradi_giorno;  /* LibraryStrutture.vb:345 */
-    double altezza_slm;  /* LibraryStrutture.vb:346 */
-    int32_t lat_gradi;  /* LibraryStrutture.vb:347 */
-    int32_t lat_primi;  /* LibraryStrutture.vb:348 */
-    int32_t lon_gradi;  /* LibraryStrutture.vb:349 */
-    int32_t lon_primi;  /* LibraryStrutture.vb:350 */
-    int32_t IdZonaVento;  /* LibraryStrutture.vb:351 */
-    double vel_vento;  /* LibraryStrutture.vb:352 */
-    int32_t dir_vento;  /* LibraryStrutture.vb:353 */
-    int32_t Id_vento_Schermo;  /* LibraryStrutture.vb:354 */
-    int32_t IdCatTerreno;  /* LibraryStrutture.vb:356 */
-    double cond_terreno;  /* LibraryStrutture.vb:357 */
-    double temp_terreno;  /* LibraryStrutture.vb:358 */
-    double T_conv_inv;  /* LibraryStrutture.vb:359 */
-    double T_Max_Inv;  /* LibraryStrutture.vb:360 */
-    double T_Max_Est;  /* LibraryStrutture.vb:361 */
-    double T_Med_Inv;  /* LibraryStrutture.vb:362 */   /* Private in VB */
-    double T_Med_Est;  /* LibraryStrutture.vb:363 */   /* Private in VB */
-    double T_media_mese[12];  /* LibraryStrutture.vb:367 */
-    double T_Int_Def_Inv;  /* LibraryStrutture.vb:370 */
-    double T_Int_Def_Est;  /* LibraryStrutture.vb:371 */
-    int32_t Durata_riscaldamento;  /* LibraryStrutture.vb:373 */
-    double Umid_Interna;  /* LibraryStrutture.vb:374 */
-    double Umid_Esterna;  /* LibraryStrutture.vb:375 */
-    double correz_esposizione[8];  /* LibraryStrutture.vb:380 */
-    int32_t Usa_Correzione_ESP;  /* LibraryStrutture.vb:382 */
-    double Irr_Hdh[12];  /* LibraryStrutture.vb:383 */
-    double Irr_Hbh[12];  /* LibraryStrutture.vb:384 */
-    double Irr_Hv_N[12];  /* LibraryStrutture.vb:385 */
-    double Irr_Hv_NoNe[12];  /* LibraryStrutture.vb:386 */
-    double Irr_Hv_OE[12];  /* LibraryStrutture.vb:387 */
-    double Irr_Hv_SoSe[12];  /* LibraryStrutture.vb:388 */
-    double Irr_Hv_S[12];  /* LibraryStrutture.vb:389 */
-    int32_t IdProv1;  /* LibraryStrutture.vb:393 */
-    int32_t IdProv2;  /* LibraryStrutture.vb:394 */
-    int32_t idTipoGeneratore;  /* LibraryStrutture.vb:395 */
-    int32_t idCombustibile;  /* LibraryStrutture.vb:396 */
-    int32_t idUbicazioneGeneratore;  /* LibraryStrutture.vb:397 */
-    int32_t IdTermoVettore;  /* LibraryStrutture.vb:398 */
-    double T_Nomi_TermV;  /* LibraryStrutture.vb:399 */
-    double T_Eserc_TermV;  /* LibraryStrutture.vb:400 */
-    double P_Generatore;  /* LibraryStrutture.vb:401 */
-    double Ren30Gen;  /* LibraryStrutture.vb:402 */
-    double Ren100Gen;  /* LibraryStrutture.vb:403 */
-    double Pot_Emissione_Terminali;  /* LibraryStrutture.vb:406 */
-    double PotPompeImpanto;  /* LibraryStrutture.vb:407 */
-    double PotMotoriBrucia;  /* LibraryStrutture.vb:408 */
-    double Temp_Locale_Caldaia;  /* LibraryStrutture.vb:409 */
-    double Rendimento_Generatore;  /* LibraryStrutture.vb:410 */
-    double Rendimento_Regolazione;  /* LibraryStrutture.vb:411 */
-    double Rendimento_Distribuzione;  /* LibraryStrutture.vb:412 */
-    double Rendimento_Emissione;  /* LibraryStrutture.vb:413 */
-    double Indice_COP;  /* LibraryStrutture.vb:414 */
-    double Potenza_Utile_Efficace_Read;  /* LibraryStrutture.vb:416 */
-    double Potenza_Utile_Efficace_Write;  /* LibraryStrutture.vb:417 */
-    double tempo_accensione;  /* LibraryStrutture.vb:419 */
-    int32_t idSistemaReg;  /* LibraryStrutture.vb:421 */
-    int32_t idTipologiaReg;  /* LibraryStrutture.vb:422 */
-    int32_t idTerminaleErog;  /* LibraryStrutture.vb:423 */
-    int32_t idDistribuzione;  /* LibraryStrutture.vb:424 */
-    int32_t idTipoTerminali;  /* LibraryStrutture.vb:426 */
-    double Vol_H20Sani;  /* LibraryStrutture.vb:428 */
-    double T_IN_H2OSani;  /* LibraryStrutture.vb:429 */
-    double T_Out_H2OSani;  /* LibraryStrutture.vb:430 */
-    int32_t IdTipoCalc;  /* LibraryStrutture.vb:432 */
-    double Tempo[2];  /* LibraryStrutture.vb:436 */   /* Private in VB */
-    int32_t n_zone;  /* LibraryStrutture.vb:438 */
-    int32_t n_divisori;  /* LibraryStrutture.vb:439 */   /* Private in VB */
-    int32_t EdificioNuovo;  /* LibraryStrutture.vb:443 */
-    int32_t IdTipologiaEdilizia;  /* LibraryStrutture.vb:444 */
-    double max_trasm_parete;  /* LibraryStrutture.vb:445 */   /* Private in VB */
-    double max_trasm_finestra;  /* LibraryStrutture.vb:446 */   /* Private in VB */
-    double max_trasm_vetro;  /* LibraryStrutture.vb:447 */   /* Private in VB */
-    double Superficie_Ext_Edificio;  /* LibraryStrutture.vb:449 */
-    double Volume_Int_Edificio;  /* LibraryStrutture.vb:450 */
-    double Rapporto_S_V;  /* LibraryStrutture.vb:451 */
-    double SuperficieUtile;  /* LibraryStrutture.vb:453 */
-    int32_t Flag_Calcolo_Automatico;  /* LibraryStrutture.vb:454 */
-    double Rend_Tot_Generatore[2];  /* LibraryStrutture.vb:458 */
-    double Rend_Tot_Sistema[2];  /* LibraryStrutture.vb:463 */
-    double Q_Giorno_H20Sani[2];  /* LibraryStrutture.vb:464 */
-    double Q_trasmesso_edificio[2];  /* LibraryStrutture.vb:468 */
-    double Q_ventilazione[2];  /* LibraryStrutture.vb:469 */
-    double Q_Solare_Opaco[2];  /* LibraryStrutture.vb:470 */
-    double Q_Solare_Finestra[2];  /* LibraryStrutture.vb:471 */
-    double Q_Interno[2];  /* LibraryStrutture.vb:472 */
-    double Q_acqua_san[2];  /* LibraryStrutture.vb:473 */
-    double Fabbisogno_termico[2];  /* LibraryStrutture.vb:474 */
-    double Fabbisogno_Totale_Termico[2];  /* LibraryStrutture.vb:477 */
-    double Fabbisogno_Totale_Elettrico[2];  /* LibraryStrutture.vb:478 */
-    double Energia_Primaria[2];  /* LibraryStrutture.vb:479 */
-    int32_t Flag_Verifica;  /* LibraryStrutture.vb:482 */
-    double FEP_KwhM2Anno[2];  /* LibraryStrutture.vb:483 */
-    double Limite_Legge_KWhM2Anno[2];  /* LibraryStrutture.vb:484 */
-    double FattoreConversioneTermico;  /* LibraryStrutture.vb:487 */
-    double FattoreConversioneElettrico;  /* LibraryStrutture.vb:488 */
-    double Sup_collettore;  /* LibraryStrutture.vb:489 */
-    double Inclin_collettore;  /* LibraryStrutture.vb:490 */
-    double Azimuth_collettore;  /* LibraryStrutture.vb:491 */
-    double Coeff_rimozione;  /* LibraryStrutture.vb:492 */
-    double Coeff_dispersione;  /* LibraryStrutture.vb:493 */
-    double Tau_alfa;  /* LibraryStrutture.vb:494 */
-    double Albedo;  /* LibraryStrutture.vb:495 */
-    double Portata_fluido;  /* LibraryStrutture.vb:496 */
-    double Volume_accumulo;  /* LibraryStrutture.vb:497 */
-    double declinazione[12];  /* LibraryStrutture.vb:498 */   /* Private in VB */
-    double Q_mensile_acqua[13];  /* LibraryStrutture.vb:503 */
-    double fraz_solare_acqua[13];  /* LibraryStrutture.vb:504 */
-    double energia_pannello_solare[13];  /* LibraryStrutture.vb:505 */
+    int32_t IdProvincia;
+    int32_t IdComune;
+    int32_t IdClasse;
+    int32_t IdDataLimiti;
+    int32_t Nabitative;
+    int32_t zona_clima;
+    int32_t IdZonaGeo;
+    double gradi_giorno;
+    double altezza_slm;
+    int32_t lat_gradi;
+    int32_t lat_primi;
+    int32_t lon_gradi;
+    int32_t lon_primi;
+    int32_t IdZonaVento;
+    double vel_vento;
+    int32_t dir_vento;
+    int32_t Id_vento_Schermo;
+    int32_t IdCatTerreno;
+    double cond_terreno;
+    double temp_terreno;
+    double T_conv_inv;
+    double T_Max_Inv;
+    double T_Max_Est;
+    double T_Med_Inv;  /* Private in VB */
+    double T_Med_Est;  /* Private in VB */
+    double T_media_mese[12];
+    double T_Int_Def_Inv;
+    double T_Int_Def_Est;
+    int32_t Durata_riscaldamento;
+    double Umid_Interna;
+    double Umid_Esterna;
+    double correz_esposizione[8];
+    int32_t Usa_Correzione_ESP;
+    double Irr_Hdh[12];
+    double Irr_Hbh[12];
+    double Irr_Hv_N[12];
+    double Irr_Hv_NoNe[12];
+    double Irr_Hv_OE[12];
+    double Irr_Hv_SoSe[12];
+    double Irr_Hv_S[12];
+    int32_t IdProv1;
+    int32_t IdProv2;
+    int32_t idTipoGeneratore;
+    int32_t idCombustibile;
+    int32_t idUbicazioneGeneratore;
+    int32_t IdTermoVettore;
+    double T_Nomi_TermV;
+    double T_Eserc_TermV;
+    double P_Generatore;
+    double Ren30Gen;
+    double Ren100Gen;
+    double Pot_Emissione_Terminali;
+    double PotPompeImpanto;
+    double PotMotoriBrucia;
+    double Temp_Locale_Caldaia;
+    double Rendimento_Generatore;
+    double Rendimento_Regolazione;
+    double Rendimento_Distribuzione;
+    double Rendimento_Emissione;
+    double Indice_COP;
+    double Potenza_Utile_Efficace_Read;
+    double Potenza_Utile_Efficace_Write;
+    double tempo_accensione;
+    int32_t idSistemaReg;
+    int32_t idTipologiaReg;
+    int32_t idTerminaleErog;
+    int32_t idDistribuzione;
+    int32_t idTipoTerminali;
+    double Vol_H20Sani;
+    double T_IN_H2OSani;
+    double T_Out_H2OSani;
+    int32_t IdTipoCalc;
+    double Tempo[2];  /* Private in VB */
+    int32_t n_zone;
+    int32_t n_divisori;  /* Private in VB */
+    int32_t EdificioNuovo;
+    int32_t IdTipologiaEdilizia;
+    double max_trasm_parete;  /* Private in VB */
+    double max_trasm_finestra;  /* Private in VB */
+    double max_trasm_vetro;  /* Private in VB */
+    double Superficie_Ext_Edificio;
+    double Volume_Int_Edificio;
+    double Rapporto_S_V;
+    double SuperficieUtile;
+    int32_t Flag_Calcolo_Automatico;
+    double Rend_Tot_Generatore[2];
+    double Rend_Tot_Sistema[2];
+    double Q_Giorno_H20Sani[2];
+    double Q_trasmesso_edificio[2];
+    double Q_ventilazione[2];
+    double Q_Solare_Opaco[2];
+    double Q_Solare_Finestra[2];
+    double Q_Interno[2];
+    double Q_acqua_san[2];
+    double Fabbisogno_termico[2];
+    double Fabbisogno_Totale_Termico[2];
+    double Fabbisogno_Totale_Elettrico[2];
+    double Energia_Primaria[2];
+    int32_t Flag_Verifica;
+    double FEP_KwhM2Anno[2];
+    double Limite_Legge_KWhM2Anno[2];
+    double FattoreConversioneTermico;
+    double FattoreConversioneElettrico;
+    double Sup_collettore;
+    double Inclin_collettore;
+    double Azimuth_collettore;
+    double Coeff_rimozione;
+    double Coeff_dispersione;
+    double Tau_alfa;
+    double Albedo;
+    double Portata_fluido;
+    double Volume_accumulo;
+    double declinazione[12];  /* Private in VB */
+    double Q_mensile_acqua[13];
+    double fraz_solare_acqua[13];
+    double energia_pannello_solare[13];
 } Parametri_Generali;
 
 /* Elemento */
 typedef struct Elemento {
-    int32_t tipo;  /* LibraryStrutture.vb:871 */
-    double lambda;  /* LibraryStrutture.vb:872 */
-    double spessore;  /* LibraryStrutture.vb:873 */
-    double densita;  /* LibraryStrutture.vb:874 */
-    double Cal_specifico;  /* LibraryStrutture.vb:875 */
-    double Fatt_Permab_Vap;  /* LibraryStrutture.vb:876 */
-    double conduttanza;  /* LibraryStrutture.vb:877 */
-    double resistenza;  /* LibraryStrutture.vb:878 */
+    int32_t tipo;
+    double lambda;
+    double spessore;
+    double densita;
+    double Cal_specifico;
+    double Fatt_Permab_Vap;
+    double conduttanza;
+    double resistenza;
 } Elemento;
 
 
@@ -439,7 +439,7 @@ static void glaser(const PG *pg, const Zona *z, const Componente *c, const Eleme
                 ig->Psat_strato[i * 12 + m] = ps[i];
             }
         }
-        /* Umid_Esterna is not filled in (LibraryStrutture.vb:375: taken from the dew point): the
+        /* Umid_Esterna is not filled in (its VB declaration marks it unused): the
            outside air is taken at its dew point, the monthly mean temperature */
         p[n] = (pg->Umid_Esterna > 0 ? pg->Umid_Esterna / 100 : 1) * psat(te);
         p[0] = fmax(pg->Umid_Interna / 100 * psat(ti), p[n]);
