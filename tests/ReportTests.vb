@@ -230,14 +230,14 @@ Public Class ReportTests
     End Function
 
     ' Text as the text reports write it, without indents and with each run of blanks made one.
-    Private Shared Function Uno(ByVal Riga As String) As String
+    Private Shared Function SpaziUnici(ByVal Riga As String) As String
         Return Regex.Replace(Riga.Trim(), "\s+", " ")
     End Function
 
-    ' The text report's file in the program folder, as its non-empty lines made with Uno.
+    ' The text report's file in the program folder, as its non-empty lines made with SpaziUnici.
     Private Shared Function Righe_Testo(ByVal Nome As String) As List(Of String)
         Dim NomeFile As String = Path.Combine(System.Windows.Forms.Application.StartupPath, Nome)
-        Return File.ReadAllLines(NomeFile).Select(Function(l) Uno(l)).Where(Function(l) l <> "").ToList()
+        Return File.ReadAllLines(NomeFile).Select(Function(l) SpaziUnici(l)).Where(Function(l) l <> "").ToList()
     End Function
 
     ''' <summary>
@@ -302,16 +302,16 @@ Public Class ReportTests
         Assert.Equal(0, Progetto_Calcolato())
         Dim r As List(Of String) = Report_Testo(AddressOf ButtonReportUfficiale_Text, "temp.txt")
 
-        Assert.Contains(Uno(MsR(205) & "Villa Rossi"), r)
-        Assert.Contains(Uno(MsR(210) & "1"), r)
+        Assert.Contains(SpaziUnici(MsR(205) & "Villa Rossi"), r)
+        Assert.Contains(SpaziUnici(MsR(210) & "1"), r)
         ' The minimum temperature after the sentence about the norm, as in the Word report.
-        Assert.Contains(Uno(MsR(245) & String.Format(Mes(411), -5.0) & MsR(246)), r)
-        Assert.Contains(r, Function(x) x.StartsWith(Uno(MsR(312))))
+        Assert.Contains(SpaziUnici(MsR(245) & String.Format(Mes(411), -5.0) & MsR(246)), r)
+        Assert.Contains(r, Function(x) x.StartsWith(SpaziUnici(MsR(312))))
         For iz As Integer = 0 To 1
             Dim K As EComponente = Muro(iz)
-            Assert.Contains(r, Function(x) x.StartsWith(Uno(K.NomeComponente & " " & Mes(200) & " " & N2(K.IComponente.trasmittanza) & " ")))
-            Assert.Contains(Uno(Mes(1025 + K.Igrometria.flagcondensa)), r)
-            Assert.Contains(Uno(Zona(iz).NomeZona & " " & Mes(149) & " " & N2(Zona(iz).IZona.RicAriaN) & " " & Mes(105)), r)
+            Assert.Contains(r, Function(x) x.StartsWith(SpaziUnici(K.NomeComponente & " " & Mes(200) & " " & N2(K.IComponente.trasmittanza) & " ")))
+            Assert.Contains(SpaziUnici(Mes(1025 + K.Igrometria.flagcondensa)), r)
+            Assert.Contains(SpaziUnici(Zona(iz).NomeZona & " " & Mes(149) & " " & N2(Zona(iz).IZona.RicAriaN) & " " & Mes(105)), r)
         Next
     End Sub
 
@@ -340,13 +340,13 @@ Public Class ReportTests
         Assert.Equal(0, Progetto_Calcolato())
         Dim r As List(Of String) = Report_Testo(AddressOf Genera_Report_Dettaglio_Text, "Report_Temp.txt")
 
-        Assert.Contains(Uno(Mes(74) & " Villa Rossi"), r)
+        Assert.Contains(SpaziUnici(Mes(74) & " Villa Rossi"), r)
         For iz As Integer = 0 To 1
             Dim Z As EZona = Zona(iz)
             Dim t As Integer = r.IndexOf(("ID_Z" & (iz + 1) & " - " & Z.NomeZona).ToUpper)
-            Assert.Contains(r.Skip(t), Function(x) x.StartsWith(Uno(Mes(157) & " " & N2(Z.IZona.Q_trasmessoI) & " " & N2(Z.IZona.Q_trasmessoE) & " ")))
+            Assert.Contains(r.Skip(t), Function(x) x.StartsWith(SpaziUnici(Mes(157) & " " & N2(Z.IZona.Q_trasmessoI) & " " & N2(Z.IZona.Q_trasmessoE) & " ")))
             t = r.IndexOf(("ID_D" & (iz + 1) & " - Parete " & Z.NomeZona).ToUpper)
-            Assert.Equal(Uno(Mes(174) & " " & Z.NomeZona), r.Skip(t).First(Function(x) x.StartsWith(Mes(174))))
+            Assert.Equal(SpaziUnici(Mes(174) & " " & Z.NomeZona), r.Skip(t).First(Function(x) x.StartsWith(Mes(174))))
         Next
     End Sub
 
@@ -362,8 +362,8 @@ Public Class ReportTests
         Assert.DoesNotContain(r, Function(x) x.Contains("|"))
 
         r = Report_Testo(AddressOf ButtonReportUfficiale_Text, "temp.txt")
-        Assert.Contains(Uno(MsR(399)), r)
-        Assert.DoesNotContain(Uno(MsR(42)).ToUpper, r)
+        Assert.Contains(SpaziUnici(MsR(399)), r)
+        Assert.DoesNotContain(SpaziUnici(MsR(42)).ToUpper, r)
 
         ButtonReport()
         r = Righe_Word(Path.Combine(Cartella, "Report_Defualt.doc"))
@@ -371,7 +371,7 @@ Public Class ReportTests
         Assert.DoesNotContain(r, Function(x) x.StartsWith("ID_"))
 
         r = Report_Testo(AddressOf Genera_Report_Dettaglio_Text, "Report_Temp.txt")
-        Assert.Contains(Uno(Mes(74) & " Villa Rossi"), r)
+        Assert.Contains(SpaziUnici(Mes(74) & " Villa Rossi"), r)
         Assert.DoesNotContain(r, Function(x) x.StartsWith("ID_"))
     End Sub
 
