@@ -17,11 +17,11 @@ Public Class ArchiviTests
     Private ReadOnly Finestre As New List(Of Form)
 
     Public Sub New()
-        Dim Sql As String = IO.Path.GetDirectoryName(New Uri(GetType(ArchiviTests).Assembly.CodeBase).LocalPath)
-        Do Until IO.File.Exists(IO.Path.Combine(Sql, "src", "GestoreArchivio", "bees.sql"))
-            Sql = IO.Path.GetDirectoryName(Sql)
+        Dim Radice As String = IO.Path.GetDirectoryName(New Uri(GetType(ArchiviTests).Assembly.CodeBase).LocalPath)
+        Do Until IO.File.Exists(IO.Path.Combine(Radice, "src", "GestoreArchivio", "bees.sql"))
+            Radice = IO.Path.GetDirectoryName(Radice)
         Loop
-        Sql = IO.Path.Combine(Sql, "src", "GestoreArchivio", "bees.sql")
+        Dim Sql As String = IO.Path.Combine(Radice, "src", "GestoreArchivio", "bees.sql")
         IO.Directory.CreateDirectory(Cartella)
         Dim Crea As New ProcessStartInfo("sh", "-c ""sqlite3 -bail '" & Database & "' < '" & Sql & "'""") With {.UseShellExecute = False}
         Using P As Process = Process.Start(Crea)
