@@ -66,11 +66,11 @@ Public Class CalcoliTests
     ''' <summary>
     ''' Adds a partition to zone IZ as the tree does, and types in its kind, location, orientation.
     ''' </summary>
-    Private Sub Nuova_Parete(ByVal IZ As Integer, ByVal ID As Integer, ByVal Localizz As Integer, Optional ByVal ZonaB As Integer = -5)
+    Private Sub Nuova_Parete(ByVal IZ As Integer, ByVal ID As Integer, ByVal Localizz As DIVISORIO_INTERNO_VERSO, Optional ByVal ZonaB As Integer = -5)
         NuovoDIVISORIO(IZ, ID, "Parete " & ID)
         Dim Z As EZona = VettoreZone(IZ)
         Dim D As EDivisorio = Z.VettoreDivisori(ID)
-        D.IDivisorio.tipo = 0
+        D.IDivisorio.tipo = DIVISORIO_VERTICALE_SOLAIO_TETTO.VERTICALE
         D.IDivisorio.localizz = Localizz
         D.IDivisorio.Id_orientazione = 4
         D.CoordinateDivisorioB.Indice_ZONA_Albero = ZonaB
@@ -118,7 +118,7 @@ Public Class CalcoliTests
     Public Sub CalcoloComponente_U_Segue_Strati_O_ResistenzaArchivio()
         Progetto_Di_Prova()
         NuovaZONA(0, "Locale")
-        Nuova_Parete(0, 0, 0)
+        Nuova_Parete(0, 0, DIVISORIO_INTERNO_VERSO.INTERNO_ESTERNO)
         Dim C As StrAlb_Gestore = Coord(0, 0, 0)
         Nuovo_Comp(C, COMPONENTE_TIPO_DLL.PARETE,
                    Function(K) Comp_Muro(K, Strato(1.5, 0.7), Strato(30, 0.25), Strato(8, 0.04)))
@@ -150,7 +150,7 @@ Public Class CalcoliTests
         Progetto_Di_Prova()
         ProgettoTemporaneo.IProgetto.lat_gradi = 45
         NuovaZONA(0, "Locale")
-        Nuova_Parete(0, 0, 0)
+        Nuova_Parete(0, 0, DIVISORIO_INTERNO_VERSO.INTERNO_ESTERNO)
         Dim C As StrAlb_Gestore = Coord(0, 0, 0)
         Set_Up_Calcolo_ZonaE()
         Dim Qsol As Func(Of Double, Double, Double, Double, Double) =
@@ -181,7 +181,7 @@ Public Class CalcoliTests
     Public Sub Glaser_LanaInternaCondensa_Invertita_No_E_GrigliaMesi()
         Progetto_Di_Prova()
         NuovaZONA(0, "Locale")
-        Nuova_Parete(0, 0, 0)
+        Nuova_Parete(0, 0, DIVISORIO_INTERNO_VERSO.INTERNO_ESTERNO)
         Dim Lana As EElemento = Strato(10, 0.04, 150)
         Dim Cls As EElemento = Strato(20, 2.0, 3)
         Dim CIn As StrAlb_Gestore = Coord(0, 0, 0)
@@ -235,7 +235,7 @@ Public Class CalcoliTests
         Progetto_Di_Prova()
         ProgettoTemporaneo.IProgetto.Umid_Interna = 98
         NuovaZONA(0, "Locale")
-        Nuova_Parete(0, 0, 0)
+        Nuova_Parete(0, 0, DIVISORIO_INTERNO_VERSO.INTERNO_ESTERNO)
         Dim Strati(10) As EElemento
         For i As Integer = 0 To 9
             Strati(i) = Strato(1, 0.04, 150)
@@ -274,7 +274,7 @@ Public Class CalcoliTests
         VettoreZone(1) = ZB
 
         ' Zone A: outside wall with a wall, a window and a thermal bridge.
-        Nuova_Parete(0, 0, 0)
+        Nuova_Parete(0, 0, DIVISORIO_INTERNO_VERSO.INTERNO_ESTERNO)
         Nuovo_Comp(Coord(0, 0, 0), COMPONENTE_TIPO_DLL.PARETE,
                    Function(K) Comp_Muro(K, Strato(1.5, 0.7), Strato(30, 0.25), Strato(8, 0.04)))
         Nuovo_Comp(Coord(0, 0, 1), COMPONENTE_TIPO_DLL.FINESTRA, Function(K) Comp_Finestra(K, 1.4))
@@ -285,9 +285,9 @@ Public Class CalcoliTests
                        Return K
                    End Function)
         ' Zone B: an outside wall, and a wall towards zone A (warmer, so it gains heat).
-        Nuova_Parete(1, 0, 0)
+        Nuova_Parete(1, 0, DIVISORIO_INTERNO_VERSO.INTERNO_ESTERNO)
         Nuovo_Comp(Coord(1, 0, 0), COMPONENTE_TIPO_DLL.PARETE, Function(K) Comp_Muro(K, Strato(30, 0.25)))
-        Nuova_Parete(1, 1, 2, 0)
+        Nuova_Parete(1, 1, DIVISORIO_INTERNO_VERSO.INTERNO_INTERNO, 0)
         Nuovo_Comp(Coord(1, 1, 0), COMPONENTE_TIPO_DLL.PARETE, Function(K) Comp_Muro(K, Strato(12, 0.5)))
 
         Assert.Equal(0, Calcolo_Generale())
@@ -339,7 +339,7 @@ Public Class CalcoliTests
     Public Sub Generatore_SolareAcquaSanitaria()
         Progetto_Di_Prova()
         NuovaZONA(0, "Locale")
-        Nuova_Parete(0, 0, 0)
+        Nuova_Parete(0, 0, DIVISORIO_INTERNO_VERSO.INTERNO_ESTERNO)
         Nuovo_Comp(Coord(0, 0, 0), COMPONENTE_TIPO_DLL.PARETE, Function(K) Comp_Muro(K, Strato(30, 0.25)))
         Assert.Equal(0, Calcolo_Generale())
         Dim P As Parametri_Generali = ProgettoTemporaneo.IProgetto
@@ -401,7 +401,7 @@ Public Class CalcoliTests
         Progetto_Di_Prova()
         ProgettoTemporaneo.IProgetto.tempo_accensione = 12
         NuovaZONA(0, "Locale")
-        Nuova_Parete(0, 0, 0)
+        Nuova_Parete(0, 0, DIVISORIO_INTERNO_VERSO.INTERNO_ESTERNO)
         Nuovo_Comp(Coord(0, 0, 0), COMPONENTE_TIPO_DLL.PARETE, Function(K) Comp_Muro(K, Strato(30, 0.25)))
         Assert.Equal(0, Calcolo_Generale())
         Dim P As Parametri_Generali = ProgettoTemporaneo.IProgetto
@@ -452,7 +452,7 @@ Public Class CalcoliTests
     Public Sub EnergiaPrimaria_IndiceEP_LimiteDLgs311_Verifica()
         Progetto_Di_Prova()
         NuovaZONA(0, "Locale")
-        Nuova_Parete(0, 0, 0)
+        Nuova_Parete(0, 0, DIVISORIO_INTERNO_VERSO.INTERNO_ESTERNO)
         Nuovo_Comp(Coord(0, 0, 0), COMPONENTE_TIPO_DLL.PARETE, Function(K) Comp_Muro(K, Strato(30, 0.25)))
         Dim P As Parametri_Generali = ProgettoTemporaneo.IProgetto
         P.Flag_Calcolo_Automatico = 0
@@ -512,10 +512,10 @@ Public Class CalcoliTests
         ProgettoTemporaneo.IProgetto = P
         NuovaZONA(0, "Locale")
         NuovaZONA(1, "Vicino")
-        Nuova_Parete(0, 0, 0)
-        Nuova_Parete(0, 1, 0)
-        Nuova_Parete(0, 2, 1)
-        Nuova_Parete(0, 3, 2, 1)
+        Nuova_Parete(0, 0, DIVISORIO_INTERNO_VERSO.INTERNO_ESTERNO)
+        Nuova_Parete(0, 1, DIVISORIO_INTERNO_VERSO.INTERNO_ESTERNO)
+        Nuova_Parete(0, 2, DIVISORIO_INTERNO_VERSO.INTERNO_TERRENO)
+        Nuova_Parete(0, 3, DIVISORIO_INTERNO_VERSO.INTERNO_INTERNO, 1)
         Dim Z As EZona = VettoreZone(0)
         For ID As Integer = 1 To 2
             Dim D As EDivisorio = Z.VettoreDivisori(ID)
@@ -596,7 +596,7 @@ Public Class CalcoliTests
         ProgettoTemporaneo.IProgetto = P
         STR_DatiE.TipoCalcolo_Progetto = 0
         NuovaZONA(0, "Locale")
-        Nuova_Parete(0, 0, 0)
+        Nuova_Parete(0, 0, DIVISORIO_INTERNO_VERSO.INTERNO_ESTERNO)
         Nuovo_Comp(Coord(0, 0, 0), COMPONENTE_TIPO_DLL.PARETE, Function(K) Comp_Muro(K, Strato(30, 0.25)))
         Assert.Equal(0, Calcolo_Generale())
         Assert.Equal(-3.0, ProgettoTemporaneo.IProgetto.T_media_mese(0))
@@ -622,7 +622,7 @@ Public Class CalcoliTests
         Z.IZona.Temperatura_Rec_Q = 15
         Z.IZona.Q_tot_Interno = 5
         VettoreZone(0) = Z
-        Nuova_Parete(0, 0, 0)
+        Nuova_Parete(0, 0, DIVISORIO_INTERNO_VERSO.INTERNO_ESTERNO)
         Dim Cls As EElemento = Strato(20, 2.0)
         Cls.IElemento.densita = 2400
         Cls.IElemento.Cal_specifico = 1000
@@ -690,7 +690,7 @@ Public Class CalcoliTests
         Progetto_Di_Prova()
         Dim F As FormMain = Finestra()
         NuovaZONA(0, "Locale")
-        Nuova_Parete(0, 0, 0)
+        Nuova_Parete(0, 0, DIVISORIO_INTERNO_VERSO.INTERNO_ESTERNO)
         Return F
     End Function
 
@@ -856,7 +856,7 @@ Public Class CalcoliTests
     <Fact>
     Public Sub Panel2_Button3_ParteDaiCampi_O_DaiComponenti()
         Dim F As FormMain = Finestra_Con_Parete()
-        Nuova_Parete(0, 1, 0)
+        Nuova_Parete(0, 1, DIVISORIO_INTERNO_VERSO.INTERNO_ESTERNO)
         Nuovo_Comp(Coord(0, 1, 0), COMPONENTE_TIPO_DLL.PARETE, Function(K) Comp_Muro(K, Strato(30, 0.25)))
         Nuovo_Comp(Coord(0, 1, 1), COMPONENTE_TIPO_DLL.PARETE,
                    Function(K)

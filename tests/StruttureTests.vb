@@ -75,22 +75,22 @@ Public Class StruttureTests
         ' the project file is already out of date.
         GSave.resetEventi()
         GTree.InserisciElementoAlbero(1)
-        Assert.Equal(1, GSave.Stato(1))
+        Assert.Equal(1, GSave.Stato(EnumTipo.zona))
         Assert.Equal(2, GestorePRG.Stato_Progetto())
 
         ' Showing it (Selezione): the flags raised while filling Panel1 are dropped, "new" stays.
         GSave.Zona_Modificata()
         GSave.resetEventiDOPOSelezione()
-        Assert.Equal(3, GSave.Stato(1))
+        Assert.Equal(3, GSave.Stato(EnumTipo.zona))
         GSave.Zona_Modificata()
-        Assert.Equal(0, GSave.Stato(1))
+        Assert.Equal(0, GSave.Stato(EnumTipo.zona))
 
         ' Save or delete of the open zone acts on that zone itself: no question.
         Assert.True(GSave.PossoAgire(1))
 
         ' The project file was written: no longer new, still modified, still not asked about.
         Assert.False(GSave.DevoSalvare(True))
-        Assert.Equal(2, GSave.Stato(1))
+        Assert.Equal(2, GSave.Stato(EnumTipo.zona))
         Assert.True(GSave.PossoAgire(1))
     End Sub
 
@@ -105,7 +105,7 @@ Public Class StruttureTests
         Dim TempZona As EZona = VettoreZone(1)
         Dim D As EDivisorio = TempZona.VettoreDivisori(0)
         D.IDivisorio.Id_orientazione = 3
-        D.IDivisorio.localizz = 2
+        D.IDivisorio.localizz = DIVISORIO_INTERNO_VERSO.INTERNO_INTERNO
         TempZona.VettoreDivisori(0) = D
         GTree.InserisciElementoAlbero(3, COMPONENTE_TIPO_DLL.FINESTRA)
         GTree.InserisciElementoAlbero(3, COMPONENTE_TIPO_DLL.PONTETERMICO)
