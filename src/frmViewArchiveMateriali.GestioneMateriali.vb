@@ -1,8 +1,6 @@
 Partial Public Class frmViewArchiveMateriali
     Inherits System.Windows.Forms.Form
 
-    Private salvataggioDbRiuscito As Boolean = True
-
     '***************
     '*  GESTIONE   *
     '*    DEGLI    *
@@ -84,7 +82,10 @@ Partial Public Class frmViewArchiveMateriali
 
     End Sub
 
-    Private Sub archivioSalvaDefault()
+    ''' <summary>
+    ''' Returns False when the database could not be written; the tables are then left as they are.
+    ''' </summary>
+    Private Function archivioSalvaDefault() As Boolean
         Dim indexTipoMateriali As Integer, indexMateriali As Integer, gRetMat As Integer, gRetTipoMat As Integer
         Dim noerror As Boolean
 
@@ -104,9 +105,8 @@ Partial Public Class frmViewArchiveMateriali
             noerror = False
             MsgBox("Impossibile salvare l'archivio: " & ex.Message, MsgBoxStyle.OkOnly, "Attenzione")
         End Try
-        salvataggioDbRiuscito = noerror
         If Not noerror Then
-            Exit Sub
+            Return False
         End If
 
         ' The tables are reloaded only when at least one row was written, so later reads such as
@@ -120,7 +120,8 @@ Partial Public Class frmViewArchiveMateriali
             Me.TbTipoMaterialiBindingSource.Position = indexTipoMateriali
             Me.TbMaterialiBindingSource.Position = indexMateriali
         End If
-    End Sub
+        Return True
+    End Function
 #End Region
 
 #Region "FUNZIONI PER MODIFICARE I DATI DEL DB"
@@ -238,8 +239,7 @@ Partial Public Class frmViewArchiveMateriali
         Dim tmpIDitem As Integer
 
         ' Saving first gives a new row its database ID before it is passed to the components form.
-        archivioSalvaDefault()
-        If Not salvataggioDbRiuscito OrElse Me.TbMaterialiBindingSource.Position < 0 Then
+        If Not archivioSalvaDefault() OrElse Me.TbMaterialiBindingSource.Position < 0 Then
             Exit Sub
         End If
         tmpIDitem = Me.TbMaterialiBindingSource.List(Me.TbMaterialiBindingSource.Position).Row.Item("ID")
@@ -263,8 +263,7 @@ Partial Public Class frmViewArchiveMateriali
             bindigSource2ItemStructure(Me.TbMaterialiBindingSource.Position, gItemCopiato)
             If Not Me.TbMaterialiBindingSource.List(Me.TbMaterialiBindingSource.Position).Row.Item("SALVATAGGIO") = ENUM_TipoSalvataggioItem.TSI_Arch_Default Then
                 ' Saving before reading the ID gives a not yet stored row a real ID.
-                Me.archivioSalvaDefault()
-                If Not salvataggioDbRiuscito Then
+                If Not Me.archivioSalvaDefault() Then
                     Exit Sub
                 End If
                 tmpMaterialeID = Me.TbMaterialiBindingSource.List(Me.TbMaterialiBindingSource.Position).Row.Item("ID")
@@ -284,8 +283,7 @@ Partial Public Class frmViewArchiveMateriali
         Else
             bindigSource2ItemStructure(Me.TbMaterialiBindingSource.Position, gItemCopiato)
             If Not Me.TbMaterialiBindingSource.List(Me.TbMaterialiBindingSource.Position).Row.Item("SALVATAGGIO") = ENUM_TipoSalvataggioItem.TSI_Arch_Default Then
-                archivioSalvaDefault()
-                If Not salvataggioDbRiuscito Then
+                If Not archivioSalvaDefault() Then
                     Exit Sub
                 End If
                 tmpMateriale = Me.TbMaterialiBindingSource.List(Me.TbMaterialiBindingSource.Position).Row.Item("ID")
