@@ -109,7 +109,11 @@ Partial Public Class frmViewArchiveComponenti
         'Associa la resistenza ricavata alla parete e calcola la trasmittanza
         TbParetiBindingSource.List.Item(indComponente).Row.Item("RESISTENZA") = Math.Round(resistMat, 3)
         ' With no matching materials, or a sum of zero, RESISTENZA and TRASMITTANZA both become 0.
-        If resistMat <> 0 Then TbParetiBindingSource.List.Item(indComponente).Row.Item("TRASMITTANZA") = Math.Round(1 / resistMat, 3) Else TbParetiBindingSource.List.Item(indComponente).Row.Item("TRASMITTANZA") = 0
+        If resistMat <> 0 Then
+            TbParetiBindingSource.List.Item(indComponente).Row.Item("TRASMITTANZA") = Math.Round(1 / resistMat, 3)
+        Else
+            TbParetiBindingSource.List.Item(indComponente).Row.Item("TRASMITTANZA") = 0
+        End If
         ' The wall is marked consistent even when no material matched.
         TbParetiBindingSource.List.Item(indComponente).Row.Item("COERENZA_MAT") = ENUM_CoerenzaDatiMateriali.CDM_Coerenti
         TbParetiBindingSource.List.Item(indComponente).Row.Item("NUM_ELEMS") = contaMatItem
