@@ -230,6 +230,11 @@ Public Class ArchiviTests
     End Sub
 
     ' Leaves a box as the focus change does: Validating, then LostFocus unless the focus is kept.
+    ''' <summary>Enter pressed in the box, as its KeyPress handlers get it.</summary>
+    Private Shared Sub Invio(ByVal Casella As Control)
+        GetType(Control).GetMethod("OnKeyPress", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Casella, New Object() {New KeyPressEventArgs(ChrW(Keys.Return))})
+    End Sub
+
     Private Shared Function Lascia(ByVal Casella As Control) As Boolean
         Dim Args As New System.ComponentModel.CancelEventArgs
         GetType(Control).GetMethod("OnValidating", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Casella, New Object() {Args})
@@ -273,7 +278,7 @@ Public Class ArchiviTests
         F.TbTipoMaterialiBindingSource.Position = F.TbTipoMaterialiBindingSource.Find("CATEGORIA", "Isolanti")
         GetType(Control).GetMethod("OnGotFocus", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(F.CATEGORIATextBox, New Object() {EventArgs.Empty})
         F.CATEGORIATextBox.Text = "Isolanti termici"
-        GetType(Control).GetMethod("OnKeyPress", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(F.CATEGORIATextBox, New Object() {New KeyPressEventArgs(ChrW(Keys.Return))})
+        Invio(F.CATEGORIATextBox)
         Lascia(F.CATEGORIATextBox)
         Comando(F, "archivioSalvaTutto")
         Assert.Equal("Isolanti termici", F.CATEGORIATextBox.Text)
@@ -291,7 +296,7 @@ Public Class ArchiviTests
         Assert.Equal(100.0, CDbl(Leggi("SELECT RTU30 FROM tbGeneratori WHERE Descrizione = 'Marca generatore Modello generatore'")))
         ' Enter on a value with decimals past the second keeps the bound too.
         F.RTU30TextBox.Text = "150.555"
-        GetType(Control).GetMethod("OnKeyPress", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(F.RTU30TextBox, New Object() {New KeyPressEventArgs(ChrW(Keys.Return))})
+        Invio(F.RTU30TextBox)
         Assert.Equal("100", F.RTU30TextBox.Text)
     End Sub
 
