@@ -117,7 +117,8 @@ Partial Public Class FormMain
         If risp = MsgBoxResult.Yes Then
 
             ' The form is closed only after ChiudiProgetto has closed the project. Answering No
-            ' here, or Cancel to its save question, leaves both the project and the window open.
+            ' here, Cancel to its save question, or a save that fails, leaves both the project and
+            ' the window open.
             If Not ChiudiProgetto() Then Exit Sub
 
             'ESCE dall'applicazione

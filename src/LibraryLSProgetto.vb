@@ -14,6 +14,8 @@ Module LibraryLSProgetto
             If Not GSave.PossoAgire(-1) Then Exit Sub
             If Not GestorePRG.PossoAgire Then
                 SalvaProgetto()
+                ' A save cancelled or not written keeps the project open.
+                If Not GestorePRG.PossoAgire Then Exit Sub
             End If
         End If
         NomeFileProgetto = ""
@@ -32,11 +34,13 @@ Module LibraryLSProgetto
         FormMain.Panel5.Visible = False
     End Sub
 
-    'False se l'utente annulla: il progetto resta aperto.
+    'False se l'utente annulla o il progetto non si salva: il progetto resta aperto.
     Public Function ChiudiProgetto() As Boolean
         If Not GSave.PossoAgire(0) Then Return False
         If Not GestorePRG.PossoAgire Then
             SalvaProgetto()
+            ' A save cancelled or not written keeps the project open.
+            If Not GestorePRG.PossoAgire Then Return False
         End If
         'Pulizia struttura Progetto temporaneo
         LibraryGestSTRU.Clear_ProgettoTemporaneo()
@@ -83,6 +87,7 @@ Module LibraryLSProgetto
         Dim STRUTTURA As New LibraryStrutture.Str_SalvaProgetto(1)
         Dim Vettore_Bytes() As Byte
         Dim STR_Ritorno As LibraryStrutture.Str_SalvaProgetto
+        GESTIONE_STRUTTURA.Binder = New TipiDelProgetto
         Vettore_Bytes = IO.File.ReadAllBytes(NomeFilePRG)
         Memstrem = New MemoryStream(Vettore_Bytes)
         Try
@@ -109,11 +114,39 @@ Module LibraryLSProgetto
         End Try
     End Sub
 
+    ''' <summary>
+    ''' The types a project file may bring back: the program's own, the primitive ones, String and
+    ''' ArrayList, and arrays of these. Any other type named in the file stops the load before it
+    ''' is built.
+    ''' </summary>
+    Private Class TipiDelProgetto
+        Inherits Runtime.Serialization.SerializationBinder
+
+        Public Overrides Function BindToType(ByVal assemblyName As String, ByVal typeName As String) As Type
+            Dim Tipo As Type = Nothing
+            Dim Nome As String = New Reflection.AssemblyName(assemblyName).Name
+            If Nome = GetType(TipiDelProgetto).Assembly.GetName().Name Then
+                Tipo = GetType(TipiDelProgetto).Assembly.GetType(typeName)
+            ElseIf Nome = GetType(String).Assembly.GetName().Name Then
+                Tipo = GetType(String).Assembly.GetType(typeName)
+                Dim Elemento As Type = Tipo
+                Do While Not Elemento Is Nothing AndAlso Elemento.IsArray
+                    Elemento = Elemento.GetElementType()
+                Loop
+                If Not Elemento Is Nothing AndAlso Not (Elemento.IsPrimitive Or Elemento Is GetType(String) Or Elemento Is GetType(ArrayList)) Then Tipo = Nothing
+            End If
+            If Tipo Is Nothing Then Throw New Runtime.Serialization.SerializationException(typeName)
+            Return Tipo
+        End Function
+    End Class
+
     Public Sub ApriProgetto()
         Dim N As String = ""
         If GSave.PossoAgire(-1) Then
             If Not GestorePRG.PossoAgire Then
                 SalvaProgetto()
+                ' A save cancelled or not written keeps the project open.
+                If Not GestorePRG.PossoAgire Then Exit Sub
             End If
         End If
         ' Cancelling the dialog, or a file that Apri_Progetto cannot load, leaves the open project

@@ -78,6 +78,19 @@ Public Class ProgettoTests
         Assert.True(IO.File.Exists(FileBes))
         Assert.Equal(0, GestorePRG.Stato_Progetto())
 
+        ' Modified, with its file read-only: the save fails (ME31, closed here as the user's OK)
+        ' and the project stays open.
+        GestorePRG.Progetto_Modificato()
+        IO.File.SetAttributes(FileBes, IO.FileAttributes.ReadOnly)
+        Using T As New Timer
+            AddHandler T.Tick, AddressOf ChiudiMessaggio
+            T.Interval = 300
+            T.Start()
+            Assert.False(ChiudiProgetto())
+        End Using
+        IO.File.SetAttributes(FileBes, IO.FileAttributes.Normal)
+        Assert.Equal(1, VettoreZone.Count)
+
         ChiudiProgetto()
         Assert.Equal(0, VettoreZone.Count)
         Assert.Equal(0, Albero.Nodes.Count)
