@@ -508,13 +508,12 @@ Module LibraryCalcoliPanelloNew
     Private Sub Imposta_formato_Intero(ByVal tipoOB As TipoOggetto, ByRef sender As Object _
                                    , Optional ByVal Minimo As Double = Double.MinValue _
                                    , Optional ByVal Massimo As Double = Double.MaxValue)
-        ' An empty field counts as 0, as when the panels are read.
-        If sender.Text = "" Then sender.Text = String.Format(Mes(412), 0)
+        ' An empty field, or one holding only a sign or a separator, counts as 0, as when the
+        ' panels are read.
+        If Not IsNumeric(sender.Text) Then sender.Text = String.Format(Mes(412), 0)
         Select Case tipoOB
             Case TipoOggetto.COMBO
                 Dim COMBO1 As ComboBox = CType(sender, ComboBox)
-                ' A lone sign or a lone separator cannot convert to Double and throws
-                ' InvalidCastException, and nothing here catches it.
                 Dim NumeroControllo As Double = CType(COMBO1.Text, Double)
                 Controllo_Numerico_NP(NumeroControllo, Minimo, Massimo)
                 ' N0 rounds to whole units and uses the current culture's group separator. For
@@ -538,14 +537,14 @@ Module LibraryCalcoliPanelloNew
     End Sub
 
     ''' <summary>
-    ''' On Enter, parses, clamps and rewrites a decimal value in Formato, falling back to N2. The
-    ''' same conversion exception as in Imposta_formato_Intero applies to sign-only text.
+    ''' On Enter, parses, clamps and rewrites a decimal value in Formato, falling back to N2. Text
+    ''' that is not a number counts as 0, as in Imposta_formato_Intero.
     ''' </summary>
     Private Sub Imposta_formato_Single(ByVal tipoOB As TipoOggetto, ByRef sender As Object _
                                    , Optional ByVal Formato As String = Nothing _
                                    , Optional ByVal Minimo As Double = Double.MinValue _
                                    , Optional ByVal Massimo As Double = Double.MaxValue)
-        If sender.Text = "" Then sender.Text = String.Format(Mes(412), 0)
+        If Not IsNumeric(sender.Text) Then sender.Text = String.Format(Mes(412), 0)
         Select Case tipoOB
             Case TipoOggetto.COMBO
                 Dim COMBO1 As ComboBox = CType(sender, ComboBox)
