@@ -75,6 +75,8 @@ Public Class Frm_Comuni
             cmd = New OdbcCommand(sql, Cn)
             ' Prefix match: "ROM" becomes "ROM%", which matches every Descr starting with ROM.
             cmd.Parameters.AddWithValue("?", CompXPwhere & "%")
+            ' The reader of the previous query is closed first: the connection takes one at a time.
+            If Not dr Is Nothing Then dr.Close()
             Try
                 dr = cmd.ExecuteReader()
             Catch ex As Exception
@@ -185,6 +187,8 @@ Public Class Frm_Comuni
 
             cmd = New OdbcCommand(sql, Cn)
             cmd.Parameters.AddWithValue("?", CompXPwhere & "%")
+            ' The reader of the previous query is closed first: the connection takes one at a time.
+            If Not dr Is Nothing Then dr.Close()
             Try
                 dr = cmd.ExecuteReader()
             Catch ex As Exception
@@ -269,6 +273,7 @@ NoC:
         ' Indice has no wildcard, so LIKE matches only that exact id.
         cmd.Parameters.AddWithValue("?", Indice)
 
+        If Not dr Is Nothing Then dr.Close()
         Try
             dr = cmd.ExecuteReader()
         Catch ex As Exception
@@ -302,14 +307,16 @@ NoC:
         & "WHERE (Prov LIKE ?)"
         cmd = New OdbcCommand(sql, Cn)
         cmd.Parameters.AddWithValue("?", provincia)
+        If Not dr Is Nothing Then dr.Close()
         Try
             dr = cmd.ExecuteReader()
         Catch Ex As Exception
         End Try
         Try
             dr.Read()
-            ' Takes the first matching province. If none matches, -1 is set, and FormMain then
-            ' skips the climatic data even though this function returns 1.
+            ' Takes the first matching province. If none matches or the query failed (the town
+            ' reader is closed), -1 is set, and FormMain then skips the climatic data even though
+            ' this function returns 1.
             ProgettoTemporaneo.IProgetto.IdProvincia = CInt(dr(0).ToString)
         Catch Ex As Exception
 
