@@ -279,11 +279,11 @@ Module LibraryProgetto_Report
             Dim Prov_Short(0) As String
             Dim NumeroProvincie As Integer = DataBaseComuni.Dammi_Elenco_provincie(Prov_Short)
 
-            ' The province rows are added only when the list is not empty. IdProv1 must be a valid
-            ' index into the returned list.
+            ' The province rows are added only when the list is not empty. IdProv1 and IdProv2
+            ' must be valid indices into the returned list.
             If NumeroProvincie > 0 Then
                 add_riga(IndiceRec, Mes(393), Prov_Short(ProgettoTemporaneo.IProgetto.IdProv1), "", "")
-                add_riga(IndiceRec, Mes(394), Prov_Short(ProgettoTemporaneo.IProgetto.IdProv1), "", "")
+                add_riga(IndiceRec, Mes(394), Prov_Short(ProgettoTemporaneo.IProgetto.IdProv2), "", "")
             End If
 
 
