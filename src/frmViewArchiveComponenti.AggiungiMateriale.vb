@@ -171,10 +171,9 @@ Partial Public Class frmViewArchiveComponenti
                     TcPorteMaterialiBindingSource.List.Item(RecMaterialeProg).Row.Item("LAMBDA") = formMateriali.TbMaterialiBindingSource.List.Item(IDmaterialeTemp).Row.Item("LAMBDA")
                     'imposta la tipologia solida di spessore minimo
                     TcPorteMaterialiBindingSource.List.Item(RecMaterialeProg).Row.Item("SPESSORE") = 0.001
-                    ' In this branch the thickness update runs only for materials with a state of
-                    ' aggregation up to 100.
-                    Call aggiornaSpessoreStratoPorteFinestre(RecMaterialeProg, TbPorteFinestreBindingSource.Position, 0.001)
                 End If
+                ' As for walls, the door or window is updated whatever the state of aggregation.
+                Call aggiornaSpessoreStratoPorteFinestre(RecMaterialeProg, TbPorteFinestreBindingSource.Position, 0.001)
 
 
         End Select

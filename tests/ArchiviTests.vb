@@ -196,6 +196,24 @@ Public Class ArchiviTests
         Assert.Equal(2.0, CDbl(Leggi("SELECT RESISTENZA FROM tbPareti WHERE ID = 4")))
     End Sub
 
+    ''' <summary>
+    ''' A material exported from the materials window into the window being edited, as the layers'
+    ''' button opens it: a 12 mm gap (state of aggregation above 100, R from PVU) joins the glass.
+    ''' </summary>
+    <Fact>
+    Public Sub Materiali_EsportaNellaFinestra_IntercapedineRicalcolaIlVetro()
+        Dim C As frmViewArchiveComponenti = Apri(Of frmViewArchiveComponenti)(Sub(X) X.connettiFormEsterni(Nothing, 1, "Finestra legno vetro singolo", True))
+        Dim M As frmViewArchiveMateriali = Apri(Of frmViewArchiveMateriali)(Sub(X) X.connettiFormEsterni(Nothing, C, False))
+        C.GetType().GetField("formMateriali", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(C, M)
+        M.TbTipoMaterialiBindingSource.Position = M.TbTipoMaterialiBindingSource.Find("CATEGORIA", "Intercapedini")
+        M.TbMaterialiBindingSource.Position = M.TbMaterialiBindingSource.Find("ID", 11)
+        Comando(M, "archivioEsportaItem")
+        Dim Finestra As DataRow = C.TbPorteFinestreBindingSource.List(C.TbPorteFinestreBindingSource.Position).Row
+        Assert.Equal(2, CInt(Finestra("NUM_ELEMS")))
+        ' Glass 0.004 and gap 0.17 m²K/W.
+        Assert.Equal(Math.Round(1 / 0.174, 3), CDbl(Finestra("TRASM_VETRO")))
+    End Sub
+
     <Fact>
     Public Sub FattoreG_EsportaNellaFinestra_ChiusuraDopoShowDialogSalva()
         Dim C As frmViewArchiveComponenti = Apri(Of frmViewArchiveComponenti)(Sub(X) X.connettiFormEsterni(Nothing, 1, "Finestra legno vetro singolo", True))
