@@ -249,7 +249,7 @@ Public Class ArchiviTests
 
     ' Leaves a box as the focus change does: Validating, then LostFocus unless the focus is kept.
     ''' <summary>Enter pressed in the box, as its KeyPress handlers get it.</summary>
-    Private Shared Sub Invio(ByVal Casella As Control)
+    Friend Shared Sub Invio(ByVal Casella As Control)
         GetType(Control).GetMethod("OnKeyPress", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Casella, New Object() {New KeyPressEventArgs(ChrW(Keys.Return))})
     End Sub
 

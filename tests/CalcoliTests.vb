@@ -887,7 +887,7 @@ Public Class CalcoliTests
         Assert.Equal(-150.0, Cella(F.DataGridView3, 0, 4), TOLL)
         ' Enter on a lone minus in the signed U box counts it as 0.
         F.TextBox33.Text = "-"
-        GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.TextBox33, {New KeyPressEventArgs(ChrW(Keys.Return))})
+        ArchiviTests.Invio(F.TextBox33)
         Assert.Equal(N2(0), F.TextBox33.Text)
 
         ' With components: area and U are theirs, H x W (3 x 4) checked against their 12 m².
